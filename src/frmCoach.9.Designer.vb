@@ -1,0 +1,4 @@
+Partial Class frmCoach
+    Inherits System.Windows.Forms.Form
+
+End Class

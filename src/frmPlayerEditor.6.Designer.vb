@@ -1,0 +1,4 @@
+Partial Class frmPlayerEditor
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmPlayerEditor
+    Inherits System.Windows.Forms.Form
+
+End Class

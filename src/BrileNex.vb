@@ -17,7 +17,7 @@ Partial Public Class frmStats
     ''' Steps backwards through the schedule, game by game and then day by day, to the nearest
     ''' earlier game the current team played that has a stats file on disk.
     ''' </summary>
-    Private Sub tbBtnBoxPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBtnBoxPrev.Click
+    Private Sub tbBtnBoxPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBtnBoxPrev.Click, tbBtnBoxMiniPrev.Click
         Dim awayTeam, homeTeam As Int16
         ' Restored when the search runs past the first day, so SchedCurrentRecord never stays at
         ' 0.

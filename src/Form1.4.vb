@@ -351,6 +351,7 @@ Partial Public Class Form1
         End If
 
         BallparkGridFile = Application.StartupPath + "\BallparkLocationGrid.XML"
+        xmlBallparkGrid.Load(BallparkGridFile)
 
         ' Division 1 is selected at start.
         DivisionCurrentRecord = 1

@@ -215,7 +215,7 @@ Partial Public Class Form1
             ' A file chosen outside the Uniforms folder does not rebuild into an existing path, so
             ' nothing is shown or saved.
             If File.Exists(FilePath & "Uniforms\" & pictFile) Then
-                picTeamPicture.Image = Image.FromFile(FilePath & "Uniforms\" & pictFile)
+                picTeamPicture.Image = Image.FromFile((FilePath & "Uniforms\" & pictFile).Replace("\", IO.Path.DirectorySeparatorChar))
                 'save to XML
                 xAttrib = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/HELMET")
                 xAttrib.InnerText = pictFile
@@ -340,7 +340,7 @@ Partial Public Class Form1
         pnlBoxScore.SendToBack()
     End Sub
 
-    Private Sub btnForeground_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForeground.Click
+    Private Sub btnForeground_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnForeground.Click, mnuForeColor.Click
         If TeamCurrentRecord < 1 Then
             Exit Sub
         End If
@@ -361,7 +361,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub btnBackground_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackground.Click
+    Private Sub btnBackground_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackground.Click, mnuBackColor.Click
         If TeamCurrentRecord < 1 Then
             Exit Sub
         End If
@@ -399,7 +399,7 @@ Partial Public Class Form1
             ' Same trimming as the uniform picture, relative to the Logos folder.
             pictFile = Mid(pictFile, Len(FilePath & "Logos\") + 1)  'get rid of path if in pictures folder.
             If File.Exists(FilePath & "Logos\" & pictFile) Then
-                picTeamLogo.Image = Image.FromFile(FilePath & "Logos\" & pictFile)
+                picTeamLogo.Image = Image.FromFile((FilePath & "Logos\" & pictFile).Replace("\", IO.Path.DirectorySeparatorChar))
                 'save to XML
                 xAttrib = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/LOGO")
                 xAttrib.InnerText = pictFile

@@ -272,7 +272,7 @@ Partial Public Class Form1
         SaveBBFile(xmlBB, BBFile)
     End Sub
 
-    Private Sub tbBtnPlayerEditor_Click(sender As Object, e As EventArgs) Handles tbBtnPlayerEditor.Click
+    Private Sub tbBtnPlayerEditor_Click(sender As Object, e As EventArgs) Handles tbBtnPlayerEditor.Click, mnuPlayerEditor.Click
         Dim frm As frmPlayerEditor
         frm = New frmPlayerEditor
         frm.ShowDialog()

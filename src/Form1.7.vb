@@ -161,7 +161,7 @@ Partial Public Class Form1
         Dim imagePath As String = Application.StartupPath & "\Pics\Help\Check.png"
         If sender.checked = True Then
             If IO.File.Exists(imagePath) Then
-                sender.BackgroundImage = System.Drawing.Image.FromFile(imagePath)
+                sender.BackgroundImage = System.Drawing.Image.FromFile(imagePath.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 sender.BackgroundImage = Nothing
             End If

@@ -165,7 +165,7 @@ Partial Public Class frmCoach
     Friend WithEvents rdoCloser9Inning As System.Windows.Forms.RadioButton
     Dim CoachStats(,,,,,) As Integer
     Friend WithEvents tbBtnGenerateCoach As System.Windows.Forms.ToolStripButton
-    Dim MasterModifiers() As Single
+    Dim MasterModifiers(40) As Single
     Dim LgIPperStart As Single
     Friend WithEvents tbTxtInfo As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents tbLblTeam As System.Windows.Forms.ToolStripTextBox

@@ -117,7 +117,7 @@ Partial Public Class frmCoach
 
         total += Int(z3).ToString & "~"
         total = total & "6" & "~"
-        ' When no pitcher has more than one save, this field is not written at all.
+        ' When no pitcher has more than one save, this field is 0.
         If newSV > 0 Then
             temp = newW / newSV
             If temp >= 2.5 Then
@@ -125,6 +125,8 @@ Partial Public Class frmCoach
             Else
                 total += "1~"
             End If
+        Else
+            total += "0~"
         End If
 
         Select Case total4

@@ -354,11 +354,11 @@ DoNext7:
     End Sub
 
     Private Sub CreateNewPlayerFileToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CreateNewPlayerFileToolStripMenuItem.Click
-        CreateNewPlayerFile(SaveFileDialog1, tbTxtInfo)
+        Call New frmPlayerEditor().CreateNewLeague()
     End Sub
 
     Private Sub tbBtnMasterImport_Click(sender As System.Object, e As System.EventArgs) Handles tbBtnMasterImport.Click
-        UniversalImport()
+        RegularImport()
     End Sub
 
 End Class

@@ -102,12 +102,13 @@ Partial Public Class frmDataImporter
 
                 If TGID <> 0 Then
                     ' TStats is reused here as a field index, not a STATS node index.
-                    For TStats = 14 To 19
+                    For TStats = 14 To 18
                         ' PosToNum on slot 200 picks which of the nine STATS nodes gets the
-                        ' values. Slots 231 to 236 land in fields 14 to 19, e.g. TStats 14 reads
-                        ' NewFields(231).
+                        ' values. Slots 231 to 235 land in fields 14 to 18, e.g. TStats 14 reads
+                        ' NewFields(231); field 19 (TZL) takes slot 237.
                         Player(TGID, stuff.PosToNum(NewFields(200).Trim), TStats) = Val(NewFields(217 + TStats))
                     Next TStats
+                    Player(TGID, stuff.PosToNum(NewFields(200).Trim), 19) = Val(NewFields(237))
                 Else
                     ParseResult = ParseResult & NewFields(1) & " " & NewFields(2) & ControlChars.CrLf
                     Me.txtNameless.Text = Me.txtNameless.Text & NewFields(1) & " " & NewFields(2) & ControlChars.CrLf

@@ -401,8 +401,8 @@ Partial Public Class frmDataImporter
                             ' The stored IP is reset to "0" at the top of this import, so several
                             ' rows for the same player add up their innings within one run, not on
                             ' top of an earlier import.
-                            bIP_Whole = Int(Val(pxHitterStats.Attributes.Item("IP").InnerText.Trim))
-                            bIP_Frac = CSng(Val(pxHitterStats.Attributes.Item("IP").InnerText.Trim) - bIP_Whole)
+                            bIP_Whole = Int(Val(pxHitterStats.Attributes("IP").InnerText.Trim))
+                            bIP_Frac = CSng(Val(pxHitterStats.Attributes("IP").InnerText.Trim) - bIP_Whole)
 
                             nOuts_Whole = CSng(Int(Val(SS(26))))
                             nOuts_Frac = CSng(Val(SS(26)) - nOuts_Whole)
@@ -425,7 +425,7 @@ Partial Public Class frmDataImporter
 
                             PitchStatOtherBatter(i, 0, 12) = Val(SS(28))
 
-                            If Val(pxHitterStats.Attributes.Item("IP").InnerText.Trim) > 0 Then
+                            If Val(pxHitterStats.Attributes("IP").InnerText.Trim) > 0 Then
                                 ' ERA is earned runs per nine innings. Each out digit is scaled by
                                 ' 3.33 to turn it into a third of an inning. Example: 10 runs over
                                 ' 0 stored plus 20.1 gives 10 / (20 + 0.333) * 9 = 4.43. The

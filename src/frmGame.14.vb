@@ -581,7 +581,7 @@ Partial Public Class frmGame
             MakeTransparentPicture(picFielder8, 400, 150, True, True)
             MakeTransparentPicture(picFielder9, 450, 50, True, True)
             ' Throws if the file is missing under the startup folder.
-            picFielderOverlay.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Uniforms\playerOverlay3.png")
+            picFielderOverlay.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Uniforms\playerOverlay3.png".Replace("\", IO.Path.DirectorySeparatorChar))
 
             MakeTransparentPicture(picBall, Me.picStadium.Width \ 2, Me.picStadium.Height * 0.8, True, True)  ' did pic1 to show that it wasn't saved medium center
 

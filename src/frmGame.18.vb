@@ -244,7 +244,7 @@ Partial Public Class frmGame
         origBalls = Balls
         origStrikes = Strikes
 
-        frmGame.PBPAnnounceQuick(Outs.ToString & " out" & vbNewLine & Balls.ToString & "-" & Strikes.ToString & " count" & vbNewLine)
+        Me.PBPAnnounceQuick(Outs.ToString & " out" & vbNewLine & Balls.ToString & "-" & Strikes.ToString & " count" & vbNewLine)
     End Sub
     ''' <summary>
     ''' Places fielders 1-10 for the current hitter. With auto-position on, it also applies the
@@ -362,121 +362,121 @@ Partial Public Class frmGame
             ' still shows the new value. The same applies to each die below.
             Select Case d10a
                 Case 0
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 1
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-1.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-2.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-3.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-4.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-5.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-6.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-6.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 7
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-7.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-7.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 8
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-8.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-8.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 9
-                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png")
+                    picD10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
             ToolTip1.SetToolTip(picD10b, d10b.ToString)
             Select Case d10b
                 Case 0
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 1
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-1.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-2.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-3.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-4.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-5.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-6.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-6.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 7
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-7.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-7.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 8
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-8.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-8.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 9
-                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png")
+                    picD10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
             ToolTip1.SetToolTip(picD20, d20.ToString)
             Select Case d20
                 Case 1
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-02.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-02.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-03.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-03.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-04.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-04.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-05.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-05.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-06.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-06.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 7
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-07.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-07.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 8
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-08.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-08.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 9
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-09.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-09.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 10
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-10.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-10.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 11
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-11.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-11.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 12
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-12.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-12.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 13
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-13.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-13.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 14
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-14.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-14.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 15
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-15.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-15.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 16
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-16.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-16.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 17
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-17.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-17.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 18
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-18.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-18.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 19
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-19.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-19.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 20
-                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png")
+                    picD20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
             ToolTip1.SetToolTip(picD6a, d6a.ToString)
             Select Case d6a
                 Case 1
-                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png")
+                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png")
+                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png")
+                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png")
+                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png")
+                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png")
+                    picD6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
             ToolTip1.SetToolTip(picD6b, d6b.ToString)
             Select Case d6b
                 Case 1
-                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png")
+                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png")
+                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png")
+                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png")
+                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png")
+                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png")
+                    picD6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
 
             ' Each clone box is given the same Image object as its primary box.

@@ -71,129 +71,129 @@ Partial Public Class frmGame
 
             Select Case d10aZ
                 Case 0
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 1
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-1.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-2.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-3.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-4.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-5.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-6.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-6.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 7
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-7.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-7.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 8
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-8.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-8.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 9
-                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png")
+                    picD10aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
 
             ToolTip1.SetToolTip(picD10bZ, d10bZ.ToString)
 
             Select Case d10bZ
                 Case 0
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 1
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-1.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-2.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-3.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-4.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-5.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-6.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-6.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 7
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-7.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-7.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 8
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-8.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-8.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 9
-                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png")
+                    picD10bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
 
             ToolTip1.SetToolTip(picD20Z, d20Z.ToString)
 
             Select Case d20Z
                 Case 1
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-02.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-02.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-03.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-03.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-04.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-04.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-05.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-05.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-06.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-06.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 7
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-07.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-07.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 8
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-08.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-08.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 9
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-09.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-09.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 10
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-10.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-10.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 11
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-11.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-11.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 12
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-12.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-12.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 13
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-13.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-13.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 14
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-14.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-14.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 15
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-15.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-15.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 16
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-16.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-16.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 17
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-17.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-17.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 18
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-18.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-18.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 19
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-19.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-19.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 20
-                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png")
+                    picD20Z.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
 
             ToolTip1.SetToolTip(picD6aZ, d6aZ.ToString)
 
             Select Case d6aZ
                 Case 1
-                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png")
+                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png")
+                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png")
+                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png")
+                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png")
+                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png")
+                    picD6aZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
 
             ToolTip1.SetToolTip(picD6bZ, d6bZ.ToString)
 
             Select Case d6bZ
                 Case 1
-                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png")
+                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 2
-                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png")
+                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 3
-                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png")
+                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 4
-                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png")
+                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 5
-                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png")
+                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png".Replace("\", IO.Path.DirectorySeparatorChar))
                 Case 6
-                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png")
+                    picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
 
         End If

@@ -169,7 +169,7 @@ Partial Public Class frmGame
         LogoName = FilePath & "Logos\" & xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/LOGO").InnerText.Trim
 
         If System.IO.File.Exists(LogoName) Then
-            picLogoV.Image = Image.FromFile(LogoName)
+            picLogoV.Image = Image.FromFile(LogoName.Replace("\", IO.Path.DirectorySeparatorChar))
         Else
             picLogoV.Image = Nothing
         End If
@@ -177,7 +177,7 @@ Partial Public Class frmGame
         LogoName = FilePath & "Logos\" & xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/LOGO").InnerText.Trim
 
         If System.IO.File.Exists(LogoName) Then
-            picLogoH.Image = Image.FromFile(LogoName)
+            picLogoH.Image = Image.FromFile(LogoName.Replace("\", IO.Path.DirectorySeparatorChar))
         Else
             picLogoH.Image = Nothing
         End If
@@ -237,7 +237,7 @@ Partial Public Class frmGame
         lblScoreBoardV.ForeColor = ColorTranslator.FromWin32(a)
 
         'BorderLabel Stuff
-        c = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/FGKOLOR").Attributes.Item("alt").InnerText.Trim)
+        c = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/FGKOLOR").Attributes("alt").InnerText.Trim)
 
         BorderLabelV.Tag = c.ToString
         BorderLabelVName.Tag = c.ToString
@@ -259,7 +259,7 @@ Partial Public Class frmGame
         lblScoreBoardH.ForeColor = ColorTranslator.FromWin32(a)
 
         'BorderLabel Stuff
-        c = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/FGKOLOR").Attributes.Item("alt").InnerText.Trim)
+        c = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/FGKOLOR").Attributes("alt").InnerText.Trim)
         BorderLabelH.Tag = c.ToString
         BorderLabelHName.Tag = c.ToString
 
@@ -346,15 +346,15 @@ Partial Public Class frmGame
             End If
             Try
                 ' Image.FromFile keeps the file open for as long as each image is alive.
-                picFielder1.Image = Image.FromFile(fields)
-                picFielder2.Image = Image.FromFile(fields)
-                picFielder3.Image = Image.FromFile(fields)
-                picFielder4.Image = Image.FromFile(fields)
-                picFielder5.Image = Image.FromFile(fields)
-                picFielder6.Image = Image.FromFile(fields)
-                picFielder7.Image = Image.FromFile(fields)
-                picFielder8.Image = Image.FromFile(fields)
-                picFielder9.Image = Image.FromFile(fields)
+                picFielder1.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder2.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder3.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder4.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder5.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder6.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder7.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder8.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
+                picFielder9.Image = Image.FromFile(fields.Replace("\", IO.Path.DirectorySeparatorChar))
             Catch ex As Exception
                 picFielder1.BackColor = Color.Red
                 picFielder2.BackColor = Color.Red

@@ -211,15 +211,15 @@ Partial Public Class frmGame
                         End If
 
                         Try
-                            picFielder1.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder2.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder3.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder4.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder5.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder6.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder7.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder8.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder9.Image = System.Drawing.Image.FromFile(sOyear)
+                            picFielder1.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder2.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder3.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder4.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder5.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder6.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder7.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder8.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder9.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
 
                         Catch ex As Exception
                             picFielder1.BackColor = Color.Blue
@@ -364,15 +364,15 @@ Partial Public Class frmGame
                         End If
 
                         Try
-                            picFielder1.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder2.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder3.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder4.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder5.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder6.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder7.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder8.Image = System.Drawing.Image.FromFile(sOyear)
-                            picFielder9.Image = System.Drawing.Image.FromFile(sOyear)
+                            picFielder1.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder2.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder3.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder4.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder5.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder6.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder7.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder8.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
+                            picFielder9.Image = System.Drawing.Image.FromFile(sOyear.Replace("\", IO.Path.DirectorySeparatorChar))
 
                         Catch ex As Exception
                             picFielder1.BackColor = Color.Red
@@ -584,7 +584,7 @@ Partial Public Class frmGame
         End If
 
         If System.IO.File.Exists(strFileXY) Then
-            picLogoV.Image = System.Drawing.Image.FromFile(strFileXY)
+            picLogoV.Image = System.Drawing.Image.FromFile(strFileXY.Replace("\", IO.Path.DirectorySeparatorChar))
         Else
             picLogoV.Image = Nothing
         End If

@@ -85,8 +85,8 @@ Partial Public Class frmGame
             End Select
             ' A missing image file blanks the picture instead of throwing from Image.FromFile.
             If File.Exists(FImage) = True Then
-                picPitchGuessD.Image = Drawing.Image.FromFile(FImage)
-                picPitch.Image = Drawing.Image.FromFile(FImage)
+                picPitchGuessD.Image = Drawing.Image.FromFile(FImage.Replace("\", IO.Path.DirectorySeparatorChar))
+                picPitch.Image = Drawing.Image.FromFile(FImage.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 picPitchGuessD.Image = Nothing
                 picPitch.Image = Nothing
@@ -109,7 +109,7 @@ Partial Public Class frmGame
 
             End Select
             If File.Exists(FImage) = True Then
-                picPitchGuessO.Image = Drawing.Image.FromFile(FImage)
+                picPitchGuessO.Image = Drawing.Image.FromFile(FImage.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 picPitchGuessO.Image = Nothing
             End If

@@ -117,22 +117,22 @@ Partial Public Class frmGame
             End Select
         End If
 
-        picWeatherWind.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\WindNone.png")
-        If WeatherWind = "IN" Then picWeatherWind.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\WindIn.png")
-        If WeatherWind = "OUT" Then picWeatherWind.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\WindOut.png")
+        picWeatherWind.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\WindNone.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        If WeatherWind = "IN" Then picWeatherWind.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\WindIn.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        If WeatherWind = "OUT" Then picWeatherWind.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\WindOut.png".Replace("\", IO.Path.DirectorySeparatorChar))
 
-        picWeatherTemp.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\mild.png")
-        If WeatherTemp = "COLD" Then picWeatherTemp.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\freezing.png")
-        If WeatherTemp = "HOT" Then picWeatherTemp.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\hot01.png")
+        picWeatherTemp.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\mild.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        If WeatherTemp = "COLD" Then picWeatherTemp.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\freezing.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        If WeatherTemp = "HOT" Then picWeatherTemp.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\hot01.png".Replace("\", IO.Path.DirectorySeparatorChar))
 
         If DayNight = 1 Then
-            picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\32.png")
+            picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\32.png".Replace("\", IO.Path.DirectorySeparatorChar))
         Else
-            picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\31.png")
+            picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\31.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
         ' Rain or snow images replace the DayNight image.
-        If WeatherPrecip = "SNOW" Then picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\16.png")
-        If WeatherPrecip = "RAIN" Then picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\11.png")
+        If WeatherPrecip = "SNOW" Then picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\16.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        If WeatherPrecip = "RAIN" Then picWeatherRain.Image = Image.FromFile(Application.StartupPath & "\Pics\Weather\11.png".Replace("\", IO.Path.DirectorySeparatorChar))
 
         ToolTip1.SetToolTip(Me.picWeatherWind, "Wind: " & WeatherWind)
         ToolTip1.SetToolTip(Me.picWeatherTemp, "Temp: " & GameTimeTemp & KarW("D"))

@@ -304,15 +304,15 @@ Partial Public Class frmGame
         ' If any image fails to load, every fielder gets a red background instead.
         Try
             'We know home team color right NOW. 
-            picFielder1.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder2.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder3.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder4.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder5.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder6.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder7.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder8.Image = System.Drawing.Image.FromFile(uniform)
-            picFielder9.Image = System.Drawing.Image.FromFile(uniform)
+            picFielder1.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder2.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder3.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder4.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder5.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder6.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder7.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder8.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
+            picFielder9.Image = System.Drawing.Image.FromFile(uniform.Replace("\", IO.Path.DirectorySeparatorChar))
         Catch ex As Exception
             picFielder1.BackColor = System.Drawing.Color.Red
             picFielder2.BackColor = System.Drawing.Color.Red
@@ -549,28 +549,28 @@ Partial Public Class frmGame
         'Replay Code must occur before we call the CheckWeather() function, since
         'function adds current weather values to the temp file. Essentially reading, writing file
         'at the same time. This caused a crash. 
-        picWeatherWind.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\WindNone.png")
+        picWeatherWind.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\WindNone.png".Replace("\", IO.Path.DirectorySeparatorChar))
         If WeatherWind = "IN" Then
-            picWeatherWind.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\WindIn.png")
+            picWeatherWind.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\WindIn.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
         If WeatherWind = "OUT" Then
-            picWeatherWind.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\WindOut.png")
+            picWeatherWind.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\WindOut.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
-        picWeatherTemp.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\mild.png")
+        picWeatherTemp.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\mild.png".Replace("\", IO.Path.DirectorySeparatorChar))
         If WeatherTemp = "COLD" Then
-            picWeatherTemp.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\freezing.png")
+            picWeatherTemp.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\freezing.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
         If WeatherTemp = "HOT" Then
-            picWeatherTemp.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\hot01.png")
+            picWeatherTemp.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\hot01.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
-        picWeatherRain.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\32.png")
+        picWeatherRain.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\32.png".Replace("\", IO.Path.DirectorySeparatorChar))
         If WeatherPrecip = "SNOW" Then
-            picWeatherRain.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\16.png")
+            picWeatherRain.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\16.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
         If WeatherPrecip = "RAIN" Then
-            picWeatherRain.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\11.png")
+            picWeatherRain.Image = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Weather\11.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
         ToolTip1.SetToolTip(picWeatherWind, "Wind: " & WeatherWind)

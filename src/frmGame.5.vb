@@ -76,47 +76,47 @@ Partial Public Class frmGame
                 ToolTip1.SetToolTip(lblPosInfo1, lblPosInfo1.Text)
                 ' FielderButton returns a path that starts with a backslash, so it is joined
                 ' directly to the startup folder.
-                btnPos1.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos1.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 2
                 lblPosInfo2.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo2.Text = lblPosInfo2.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo2, lblPosInfo2.Text)
-                btnPos2.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos2.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 3
                 lblPosInfo3.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo3.Text = lblPosInfo3.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo3, lblPosInfo3.Text)
-                btnPos3.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos3.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 4
                 lblPosInfo4.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo4.Text = lblPosInfo4.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo4, lblPosInfo4.Text)
-                btnPos4.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos4.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 5
                 lblPosInfo5.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo5.Text = lblPosInfo5.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo5, lblPosInfo5.Text)
-                btnPos5.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos5.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 6
                 lblPosInfo6.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo6.Text = lblPosInfo6.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo6, lblPosInfo6.Text)
-                btnPos6.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos6.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 7
                 lblPosInfo7.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo7.Text = lblPosInfo7.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo7, lblPosInfo7.Text)
-                btnPos7.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos7.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 8
                 lblPosInfo8.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo8.Text = lblPosInfo8.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo8, lblPosInfo8.Text)
-                btnPos8.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos8.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
             Case 9
                 lblPosInfo9.Text = laneToPrint
                 If laneToPrint <> "X" Then lblPosInfo9.Text = lblPosInfo9.Text & FielderDepth(x).ToString()
                 ToolTip1.SetToolTip(lblPosInfo9, lblPosInfo9.Text)
-                btnPos9.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x))
+                btnPos9.BackgroundImage = Image.FromFile(Application.StartupPath & FielderButton(x).Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
 
         'update tooltip w/ fielder last name

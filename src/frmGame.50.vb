@@ -24,7 +24,7 @@ Partial Public Class frmGame
                 ' last park's image does not stay up.
                 If File.Exists(picFile) = True Then
                     picStadium.WaitOnLoad = True
-                    picStadium.BackgroundImage = Image.FromFile(picFile)
+                    picStadium.BackgroundImage = Image.FromFile(picFile.Replace("\", IO.Path.DirectorySeparatorChar))
                 Else
                     picStadium.BackgroundImage = Nothing
                 End If

@@ -178,10 +178,10 @@ Partial Public Class frmGame
 
     Private Sub btnPause_Click(sender As Object, e As EventArgs) Handles btnPause.Click
         If PauseFlag = False Then
-            btnPause.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Help\Next.png")
+            btnPause.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Help\Next.png".Replace("\", IO.Path.DirectorySeparatorChar))
             PauseFlag = True
         Else
-            btnPause.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Help\Pause.png")
+            btnPause.BackgroundImage = System.Drawing.Image.FromFile(Application.StartupPath & "\Pics\Help\Pause.png".Replace("\", IO.Path.DirectorySeparatorChar))
             PauseFlag = False
         End If
         ' The second click runs inside this loop, clears PauseFlag and lets both handler calls

@@ -281,8 +281,8 @@ Handles grpProgrammer.MouseUp
             tbBtnDisplayPlayerF.BackColor = Color.Transparent
             tbBtnDisplayPlayerH.BackColor = Color.Transparent
 
-            tbBtnDisplayPlayerH.BackgroundImage = Image.FromFile(GreenName)
-            tbBtnDisplayPlayerF.BackgroundImage = Image.FromFile(BlueName)
+            tbBtnDisplayPlayerH.BackgroundImage = Image.FromFile(GreenName.Replace("\", IO.Path.DirectorySeparatorChar))
+            tbBtnDisplayPlayerF.BackgroundImage = Image.FromFile(BlueName.Replace("\", IO.Path.DirectorySeparatorChar))
         End If
 
         ' The three browsers overlap in the panel, so bringing one to the front selects which card
@@ -303,8 +303,8 @@ Handles grpProgrammer.MouseUp
             tbBtnDisplayPlayerP.BackColor = Color.Transparent
             tbBtnDisplayPlayerF.BackColor = Color.Transparent
 
-            tbBtnDisplayPlayerP.BackgroundImage = Image.FromFile(RedName)
-            tbBtnDisplayPlayerF.BackgroundImage = Image.FromFile(BlueName)
+            tbBtnDisplayPlayerP.BackgroundImage = Image.FromFile(RedName.Replace("\", IO.Path.DirectorySeparatorChar))
+            tbBtnDisplayPlayerF.BackgroundImage = Image.FromFile(BlueName.Replace("\", IO.Path.DirectorySeparatorChar))
         End If
         wbHitter.BringToFront()
         GroupBox1.Text = "Player View: Hitter"
@@ -320,8 +320,8 @@ Handles grpProgrammer.MouseUp
             tbBtnDisplayPlayerP.BackColor = Color.Transparent
             tbBtnDisplayPlayerH.BackColor = Color.Transparent
 
-            tbBtnDisplayPlayerP.BackgroundImage = Image.FromFile(RedName)
-            tbBtnDisplayPlayerH.BackgroundImage = Image.FromFile(GreenName)
+            tbBtnDisplayPlayerP.BackgroundImage = Image.FromFile(RedName.Replace("\", IO.Path.DirectorySeparatorChar))
+            tbBtnDisplayPlayerH.BackgroundImage = Image.FromFile(GreenName.Replace("\", IO.Path.DirectorySeparatorChar))
         End If
         wbFielder.BringToFront()
         GroupBox1.Text = "Player View: Fielder"

@@ -371,11 +371,11 @@ Partial Public Class frmGame
                 ' arrow3 marks the batting team's lineup and arrow5 the other team's.
                 ' Image.FromFile throws if the file is missing from the Pics folder under the
                 ' startup path.
-                picLineupV.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow3.png")
-                picLineupH.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow5.png")
+                picLineupV.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow3.png".Replace("\", IO.Path.DirectorySeparatorChar))
+                picLineupH.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow5.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Else
-                picLineupV.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow5.png")
-                picLineupH.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow3.png")
+                picLineupV.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow5.png".Replace("\", IO.Path.DirectorySeparatorChar))
+                picLineupH.Image = Image.FromFile(Application.StartupPath & "\Pics\arrow3.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End If
 
             MoveBattingIndicator("V", BatterV)

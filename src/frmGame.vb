@@ -109,7 +109,6 @@ Partial Public Class frmGame
     ''' then throws NullReferenceException. Its rank of two is fixed; only its bounds can change,
     ''' and ReDim without Preserve clears every element.
     ''' </summary>
-    Dim Score(,) As Short
     Dim ScoreOldV As Short
     Dim ScoreOldH As Short
     Dim AllowChanges As Boolean
@@ -158,99 +157,41 @@ Partial Public Class frmGame
     Dim RunnerBonus As Short
     Dim ErrorInInning As Boolean
     Dim RunnerThirdOutOfInning As Boolean
-    Dim DPitch As String
-    Dim OPitch As String
-    Dim FbBrkBonus As Short
-    Dim DeadBall As Short
     ''' <summary>
     ''' Like Score, this is two-dimensional. ReDim Preserve on it may change only the last
     ''' dimension; changing the first throws.
     ''' </summary>
-    Dim Fielding(,) As Short
     ''' <summary>
     ''' Assigning Fielding to this field copies only the reference, so both names would then share
     ''' one array. A separate snapshot needs Clone or an element-by-element copy.
     ''' </summary>
-    Dim FieldingOld(,) As Short
     Dim Hitter As Short
-    Dim Batting As String
-    Dim Throwing As String
     Dim Pitcher As Short
     Dim PitcherOther As Short
-    Dim PitcherChanged As Boolean
-    Dim BatterChanged As Boolean
     Dim Catcher As Short
     Dim TheGuyWhoWonMatch As Short
-    Dim PlayByPlay As String
-    Dim Chat As String
-    Dim WeatherTemp As String
-    Dim GameTimeTemp As String
-    Dim WeatherWind As String
-    Dim GameTimeWind As String
-    Dim WeatherPrecip As String
-    Dim WeatherTurf As String
-    Dim GameEnd As String
     Dim StealChance As Short
     Dim StealChance2 As Short
     Dim StealChance3 As Short
     Dim SacFly As Boolean
-    Dim CancelFlag As Boolean
-    Dim PauseFlag As Boolean
     Dim WinningPitcher As Short
     Dim LosingPitcher As Short
     Dim ErrorCalls As Short
-    Dim UseDH As Boolean
-    Dim UseInj As Boolean
     Dim DHSlotV As Short
     Dim DHSlotH As Short
     Dim DPoints As Short
     Dim OPoints As Short
     Dim PSlotV As Short
     Dim PSlotH As Short
-    Dim VPitches() As Short
-    Dim HPitches() As Short
     Dim AddFoulBalls As Boolean
-    Dim FoulBalls As Short
-    Dim PitchesThisPA() As Short
-    Dim FatigueSystem As String
-    Dim FatigueV As Short
-    Dim FatigueH As Short
-    Dim VCloserQualify As Boolean
-    Dim HCloserQualify As Boolean
-    Dim NumberInnings As Short
 
-    Dim Kolor As Integer
     Dim LastClicked As String
     Dim ThrownOutOnStretch As Short
-    Dim StretchHit As Boolean
-    Dim StretchHitCan As Boolean
-    Dim RainPenalty() As Short
 
-    Dim RainPitchers() As Short
-    Dim InjuredV As Short
-    Dim InjuredH As Short
-    Dim StatsCompiled As Boolean
-    Dim PitchersWarned As Boolean
-    Dim WarmupPenalty() As Short
-    Dim HitsWalksErrorsHBP(,) As Short
-    Dim CancelOchoice As Boolean
     Dim statClick As Short
 
     'PBP string creations
-    Dim PBP As String ' The stuff the goes up, then gets split out
-    Dim PBPScoring As String ' scoring of runners, at 1st and at home, needs to be revised to include more info
-    Dim PBPRunning As String ' Whether runners stretched, or non stretched and outs at 1st
-    Dim PBPInjury As String ' Runner injuries
-    Dim PBPStatsBatterSeason As String ' Seasonal stats, inluding self (updated each at bat)
-    Dim PBPStatsBatterGame As String ' Game stats, on hitter and just previous batter (updated each at bat)
-    Dim PBP2 As String ' Obsolete?
-    Dim PBPSpecialFC As String 'Special fielder's choice string
-    Dim PBPSpecialSBSac As String ' Special stolen base in sacrifice bunt
-    Dim PBPRunner1Sit As String ' Used for special situations where runners trail in PBP
-    Dim PBPRunner2Sit As String
-    Dim PBPRunner3Sit As String
 
-    Dim PBPTypKey As String ' New String to create R,P,I Key
     ''' <summary>
     ''' The total lives in a Short, and VB checks integer overflow by default, so it throws
     ''' OverflowException once it passes 32767 instead of wrapping. For example, adding 500 at a
@@ -263,10 +204,8 @@ Partial Public Class frmGame
     ''' that throws NullReferenceException. Dequeue on an empty queue throws
     ''' InvalidOperationException, so Count has to be tested first.
     ''' </summary>
-    Dim PBPQ As Queue ' new queue structure
     Dim StealCall As Boolean ' Set if steal running, stop PBP from pausing after pitch
     Dim GameProcessed As Boolean ' used to display box score after last PBP
-    Dim ListRosters(,) As Short ' 27 player rosters
 
     ''' <summary>
     ''' These are Singles. Converting them back to an Integer position with CInt rounds half to

@@ -197,6 +197,8 @@ Partial Public Class frmGameOptions
         End If
         lblFont.Font = New System.Drawing.Font("Microsoft Sans Serif", Val(xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText.Trim))
         numPBPDelayNormal.Value = Val(xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelay").InnerText)
+        numPBPDelayAutoPlay.Value = Val(xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelayAutoPlay").InnerText)
+        numPBPDelaySchedule.Value = Val(xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelaySchedule").InnerText)
 
         ' Only 1 selects Yes; every other value, including empty text, selects No.
         If Val(xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPHighlight").InnerText) = 1 Then

@@ -74,11 +74,11 @@ Public Class frmManualDice
         picManual6b.Enabled = showd6b
         ' Image.FromFile throws if a file is missing, so every die image under Pics\Dice must be
         ' present.
-        picManual10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\grn-blank.png")
-        picManual10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\wht-blank.png")
-        picManual20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\blk-blank.png")
-        picManual6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6.png")
-        picManual6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6.png")
+        picManual10a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\grn-blank.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        picManual10b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\wht-blank.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        picManual20.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\blk-blank.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        picManual6a.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6.png".Replace("\", IO.Path.DirectorySeparatorChar))
+        picManual6b.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6.png".Replace("\", IO.Path.DirectorySeparatorChar))
         ' Setting the text of a drop-down list selects the "-" item, and its SelectedIndexChanged
         ' handler copies "-" into the text box.
         cboManual10a.Text = "-"
@@ -103,25 +103,25 @@ Public Class frmManualDice
         Dim dx As Int16 = stuff.GenRandomInt(0, 9)
         Select Case dx
             Case 0
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 1
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-1.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-1.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 2
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-2.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-2.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 3
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-3.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-3.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 4
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-4.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-4.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 5
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-5.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-5.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 6
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-6.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 7
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-7.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-7.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 8
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-8.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-8.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 9
-                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png")
+                picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
         ' Selecting the item fires cboManual10a_SelectedIndexChanged, which puts the value into
         ' txtD10a, where Note reads it.
@@ -132,25 +132,25 @@ Public Class frmManualDice
         Dim dx As Int16 = stuff.GenRandomInt(0, 9)
         Select Case dx
             Case 0
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 1
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-1.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-1.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 2
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-2.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-2.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 3
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-3.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-3.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 4
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-4.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-4.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 5
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-5.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-5.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 6
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-6.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 7
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-7.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-7.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 8
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-8.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-8.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 9
-                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png")
+                picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
         cboManual10b.Text = dx.ToString
     End Sub
@@ -161,45 +161,45 @@ Public Class frmManualDice
         Dim dx As Int16 = stuff.GenRandomInt(1, 20)
         Select Case dx
             Case 1
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 2
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-02.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-02.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 3
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-03.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-03.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 4
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-04.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-04.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 5
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-05.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-05.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 6
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-06.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-06.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 7
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-07.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-07.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 8
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-08.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-08.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 9
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-09.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-09.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 10
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-10.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-10.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 11
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-11.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-11.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 12
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-12.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-12.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 13
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-13.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-13.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 14
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-14.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-14.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 15
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-15.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-15.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 16
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-16.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-16.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 17
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-17.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-17.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 18
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-18.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-18.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 19
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-19.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-19.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 20
-                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png")
+                picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
         cboManual20.Text = dx.ToString
     End Sub
@@ -211,17 +211,17 @@ Public Class frmManualDice
         Dim dx As Int16 = stuff.GenRandomInt(1, 6)
         Select Case dx
             Case 1
-                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png")
+                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 2
-                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png")
+                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 3
-                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png")
+                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 4
-                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png")
+                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 5
-                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png")
+                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 6
-                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png")
+                picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
         cboManual6a.Text = dx.ToString
     End Sub
@@ -230,17 +230,17 @@ Public Class frmManualDice
         Dim dx As Int16 = stuff.GenRandomInt(1, 6)
         Select Case dx
             Case 1
-                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png")
+                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 2
-                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png")
+                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w2.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 3
-                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png")
+                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w3.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 4
-                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png")
+                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w4.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 5
-                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png")
+                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w5.png".Replace("\", IO.Path.DirectorySeparatorChar))
             Case 6
-                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png")
+                picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
         cboManual6b.Text = dx.ToString
     End Sub

@@ -36,6 +36,7 @@ Public Class frmMedical
         Dim iPlayerIndex As Short
         Dim xelePlayer As Xml.XmlElement
         Dim iSmallPlayerCode As Short
+        Dim iRow As Short = -1
 
         For iPlayerIndex = 1 To 100
             'Get player at position iPlayerIndex on team
@@ -44,9 +45,10 @@ Public Class frmMedical
             iSmallPlayerCode = Val(xelePlayer.InnerText.Trim)
             If iSmallPlayerCode = 0 Then Continue For 'Skip to end of loop and get next player
 
-            ' List entries were added in slot order, so entry iPlayerIndex - 1 is taken as this
-            ' slot's player.
-            If CheckedListBox1.GetItemChecked(iPlayerIndex - 1) = True Then 'Yes! Rest this player
+            ' ShowPlayers lists only the filled slots, in slot order, so the filled slots are
+            ' counted to find this slot's row.
+            iRow += 1
+            If CheckedListBox1.GetItemChecked(iRow) = True Then 'Yes! Rest this player
                 ' Fatigue is kept on the team's slot element, while status is kept on the
                 ' league-wide player record, once per league number.
                 xelePlayer.SetAttribute("fatigue", "0") 'Set tired to zero

@@ -460,7 +460,7 @@ Partial Public Class frmMeld
     ''' instead of CreateNewMeldFile.
     ''' </summary>
     Private Sub CreateNewMeldFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateNewMeldFileToolStripMenuItem.Click, tbBtnCreateNewFile.Click
-        stuff.CreateNewPlayerFile(SaveFileDialog1, tbTxtInfo)
+        CreateNewMeldFile() : tbTxtInfo.Text = xmlBBnew
         ' The new file's path is read back from tbTxtInfo.Text after the call, so everything below
         ' depends on that text box holding the path.
         xmlBBnew = tbTxtInfo.Text

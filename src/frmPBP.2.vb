@@ -5,7 +5,7 @@ Partial Public Class frmPBP
     ''' The loaded pbp.xml; every change is made on this in-memory copy and only reaches disk when
     ''' one of the save loops calls xmlPBP.Save.
     ''' </summary>
-    Dim xmlPBP As Xml.XmlDocument
+    Dim xmlPBP As New Xml.XmlDocument
 
     ''' <summary>
     ''' KeyCurrent is a one-based XPath position (KEYWORD[n]), not a stored id, so deleting a
@@ -317,7 +317,7 @@ Partial Public Class frmPBP
     ''' <summary>
     ''' Loads pbp.xml and counts records by probing positions 1, 2, 3... until one is missing.
     ''' </summary>
-    Private Sub frmPBP_Load(sender As Object, e As EventArgs)
+    Private Sub frmPBP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim Count As Short = 0, temp As String = ""
 
         KeyCurrent = 1

@@ -308,7 +308,7 @@ Partial Public Class frmPBP
         currentNod = xmlPBP.SelectSingleNode("/PBP/DESCRIPTIONS/DESCRIPTION[" & ctr & "]")
         firstParentNod = xmlPBP.SelectSingleNode("/PBP/DESCRIPTIONS")
         lastNod = xmlPBP.CreateElement("DESCRIPTION")
-        ' Attributes returns Nothing for a missing name, so the source record must carry all 18
+        ' Attributes returns Nothing for a missing name, so the source record must carry all 20
         ' attributes or the clone fails here.
         lastNod.SetAttribute("typ", currentNod.Attributes("typ").InnerText.Trim)
         lastNod.SetAttribute("sit", currentNod.Attributes("sit").InnerText.Trim)
@@ -320,6 +320,8 @@ Partial Public Class frmPBP
         lastNod.SetAttribute("dif", currentNod.Attributes("dif").InnerText.Trim)
         lastNod.SetAttribute("inf", currentNod.Attributes("inf").InnerText.Trim)
         lastNod.SetAttribute("con", currentNod.Attributes("con").InnerText.Trim)
+        lastNod.SetAttribute("def", currentNod.Attributes("def").InnerText.Trim)
+        lastNod.SetAttribute("thr", currentNod.Attributes("thr").InnerText.Trim)
         lastNod.SetAttribute("win", currentNod.Attributes("win").InnerText.Trim)
         lastNod.SetAttribute("spc", currentNod.Attributes("spc").InnerText.Trim)
         lastNod.SetAttribute("run3", currentNod.Attributes("run3").InnerText.Trim)

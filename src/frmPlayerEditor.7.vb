@@ -270,7 +270,7 @@ Partial Public Class frmPlayerEditor
         If Val(TildaParser(xTangoHitRHP.InnerText.Trim(), 0, 50)) = 1 Then txtPosRFGrade.BackColor = Color.Wheat
     End Sub
 
-    Private Sub frmPlayerEditor_Load(sender As Object, e As EventArgs)
+    Private Sub frmPlayerEditor_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lblPath.Text = BBFile
         Dim xStats As Xml.XmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA")
         ' A missing notes attribute is created with a single space in the loaded document, while

@@ -21,12 +21,12 @@ Partial Public Class frmSchedule
         End If
     End Sub
     Private Sub chkLeague2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLeague2.CheckedChanged
-        If chkLeague2.Checked = True Then
+        If chkLeague1.Checked = True Then
             txtProposedGames.Text = (numGmsDiv.Value * (CDTtotal(1, 1) - 1) +
                                      numGmsConf.Value * (CDTtotal(1, 2) + CDTtotal(1, 3) + CDTtotal(1, 4)) +
                                      numGmsNonConf.Value * (CDTtotal(2, 1) + CDTtotal(2, 2) + CDTtotal(2, 3) + CDTtotal(2, 4))
                                      ).ToString()
-        ElseIf chkLeague1.Checked = True Then
+        ElseIf chkLeague2.Checked = True Then
             txtProposedGames.Text = (numGmsDiv.Value * (CDTtotal(2, 1) - 1) +
                                      numGmsConf.Value * (CDTtotal(2, 2) + CDTtotal(2, 3) + CDTtotal(2, 4)) +
                                      numGmsNonConf.Value * (CDTtotal(1, 1) + CDTtotal(1, 2) + CDTtotal(1, 3) + CDTtotal(1, 4))

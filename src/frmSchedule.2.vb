@@ -189,6 +189,7 @@ Partial Public Class frmSchedule
         HAdd = ""
         ReDim score2(1)
 
+        SchedLoading = True
         lstSched2.Items.Clear()
         lstSched2.BeginUpdate()
 
@@ -276,6 +277,7 @@ Partial Public Class frmSchedule
         End If
 
         lstSched2.EndUpdate()
+        SchedLoading = False
         ' This runs after the list is rebuilt, so the PLAY attributes always mirror the checkboxes
         ' just shown.
         SaveSchedGameStatus()
@@ -294,7 +296,7 @@ Partial Public Class frmSchedule
             If File.Exists(s) Then
                 ' The check image is shown only if the file exists. Without it the button simply
                 ' has no background.
-                sender.BackgroundImage() = Image.FromFile(s)
+                sender.BackgroundImage() = Image.FromFile(s.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 sender.BackgroundImage() = Nothing
             End If

@@ -264,7 +264,7 @@ Partial Public Class frmSchedule
         If numGmsDiv.Value Mod numSeriesLengthDiv.Value <> 0 Then
             MsgBox("The number of divisional games is not divisible by the series length.  In this version, they must be divisible.")
             Exit Sub
-        ElseIf numGmsConf.Value Mod numSeriesLengthCnf.Value <> 0 Then
+        ElseIf numSeriesLengthCnf.Value > 0 AndAlso numGmsConf.Value Mod numSeriesLengthCnf.Value <> 0 Then
             MsgBox("The number of conference games is not divisible by the series length.  In this version, they must be divisible.")
             Exit Sub
         End If
@@ -301,6 +301,7 @@ Partial Public Class frmSchedule
         ' When keeping games, each day that has games is packed into the next row of tmpCalendar,
         ' so days without games are dropped. For example, games on days 3 and 7 land in rows 1 and
         ' 2. Slot 0 holds the visitor and slot 1 the home team.
+        Array.Clear(tmpCalendar, 0, tmpCalendar.Length)
         For i = 1 To 365
             For j = 1 To 50
                 For k = 0 To 1
@@ -342,15 +343,15 @@ Partial Public Class frmSchedule
         If chkLeague2.Checked = True Then iDivMax = 2 Else iDivMax = 1
 
         For j = iDivMin To iDivMax
-            ' Only the team count of division 1 in league j decides between the even and odd
-            ' division builders.
+            ' Each pass runs both division builders; each one skips the division sizes it does
+            ' not handle, so even and odd divisions both get their games.
             If CDTtotal(j, 1) Mod 2 = 0 Then
                 Do
                     tNumDay += 1
                     q = 0
                     ShouldBreak = -1
 
-                    If tNumDay <= DivReps Then BuildDivPolygonEven(0, tNumDay, DivReps)
+                    If tNumDay <= DivReps Then BuildDivPolygonEven(0, tNumDay, DivReps) : BuildDivPolygonOdd(0, tNumDay, DivReps)
 
                     ' Division rounds come first. After them, conference and non-conference rounds
                     ' run side by side, and the loop ends only when both are used up. With DivReps
@@ -376,7 +377,7 @@ Partial Public Class frmSchedule
                     tNumDay += 1
                     q = 0
                     ShouldBreak = -1
-                    If tNumDay <= DivReps Then BuildDivPolygonOdd(0, tNumDay, DivReps)
+                    If tNumDay <= DivReps Then BuildDivPolygonOdd(0, tNumDay, DivReps) : BuildDivPolygonEven(0, tNumDay, DivReps)
                     If tNumDay > DivReps Then
                         If tNumDay - DivReps <= CnfReps Then
                             BuildCnfPolygon(0, tNumDay - DivReps, CnfReps)

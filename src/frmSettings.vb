@@ -159,7 +159,7 @@ Partial Public Class frmSettings
         x.SetAttribute("wildCardLg2", numWildCardLg2.Value.ToString)
         SaveBBFile(xmlBB, BBFile)
     End Sub
-    Private Sub btnSelectAll_Click(sender As Object, e As EventArgs)
+    Private Sub btnSelectAll_Click(sender As Object, e As EventArgs) Handles btnSelectAll.Click
         Dim i As Integer
 
         ' TeamNames is indexed from 1 and the list from 0. For example, TeamNames(1) maps to item
@@ -171,7 +171,7 @@ Partial Public Class frmSettings
             End If
         Next
     End Sub
-    Private Sub btnSelectNone_Click(sender As Object, e As EventArgs)
+    Private Sub btnSelectNone_Click(sender As Object, e As EventArgs) Handles btnSelectNone.Click
         Dim i As Integer
         For i = 1 To 80
             If TeamNames(i) <> "" Then

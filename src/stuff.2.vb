@@ -4,7 +4,7 @@ Partial Module stuff
     ''' A span of 0 leaves that attribute out. tt and s are inserted as given, so the caller must
     ''' supply HTML-ready text, and a double quote in tt ends the title attribute.
     ''' </summary>
-    Public Function ThTT(s As String, tt As String, Cspan As Short, Rspan As Short) As String
+    Public Function ThTT(s As String, tt As String, Optional Cspan As Short = 0, Optional Rspan As Short = 0) As String
         If Cspan = 0 And Rspan = 0 Then
             ThTT = "<th title=""" & tt & """>" & s & "</th>"
         ElseIf Cspan <> 0 And Rspan = 0 Then
@@ -55,7 +55,7 @@ Partial Module stuff
             ThA = "<th colspan='" & Cspan.ToString & "' rowspan='" & Rspan.ToString & "'>" & s & "</th>"
         End If
     End Function
-    Public Function TdCHighlightB(s As String, highlight As String, span As Short) As String
+    Public Function TdCHighlightB(s As String, highlight As String, Optional span As Short = 0) As String
         Dim td As String = ""
         Dim Out As String
         ' Matching is case-sensitive, and any unlisted name falls back to highlightgray.
@@ -84,7 +84,7 @@ Partial Module stuff
         Out = "<td style=""background-color:" & colorBG & ";color:" & colorFG & """ colspan=""" & Cspan.ToString & """ rowspan=""" & Rspan.ToString & """>" & s & "</td>"
         TDCHighlightC = Out
     End Function
-    Public Function TdLeft(s As String, Cspan As Short, Rspan As Short, Clss As String) As String
+    Public Function TdLeft(s As String, Cspan As Short, Optional Rspan As Short = 0, Optional Clss As String = "left") As String
         Dim cl As String = ""
         ' The match is on the trimmed value and is case-sensitive; anything unlisted gives no
         ' class attribute.

@@ -382,6 +382,7 @@ Partial Module stuff
 
         parentNode = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA")
         childNode = xmlBB.CreateElement("STATS")
+        childNode.SetAttribute("num", PlayerLast.ToString)
         childNode.SetAttribute("first", "")
         childNode.SetAttribute("last", "")
         childNode.SetAttribute("retro", "")
@@ -400,6 +401,7 @@ Partial Module stuff
         parentNode = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & PlayerLast & "]")
         childNode = xmlBB.CreateElement("TOTAL")
         childNode.InnerText = tempS
+        parentNode.AppendChild(childNode)
 
         'SAVE FILE
 

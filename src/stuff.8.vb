@@ -14,7 +14,7 @@ Partial Module stuff
         'THR = L or R
 
         'Spit into an Array
-        Dim x, b, c As Short
+        Dim x, b, cPos As Short
         ' Starts at -1 so the first tilde gives field index 0.
         Dim y As Short = -1
         Dim t As Short
@@ -31,47 +31,47 @@ Partial Module stuff
             t = 0
         End If
 
-        c = 0
+        cPos = 0
         Do
             b += 1
             ' The field is the text between the previous tilde and this one. For "12~3~" the first
             ' tilde is at b=3, giving "12"; then c=3 and the next field is "3". Val of an empty
             ' field is 0.
-            If Mid(CC, c + b, 1) = "~" Then
+            If Mid(CC, cPos + b, 1) = "~" Then
                 y += 1
                 Select Case odp
                     Case "T"
                         ' Errors count once per record with a nonzero value, not by their amount.
                         If y = 10 Then 'For E
-                            If Val(Mid(CC, c + 1, b - 1)) <> 0 Then C(y + t) += 1
+                            If Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then C(y + t) += 1
                         Else
 
-                            C(y + t) += Val(Mid(CC, c + 1, b - 1)) 'Stat Total
+                            C(y + t) += Val(Mid(CC, cPos + 1, b - 1)) 'Stat Total
                         End If
                     Case "O" 'For Other
                         If y > 10 And y <> 32 And y <> 34 And y <> 26 And y <> 41 And y <> 42 And y <> 46 Then 'Keep for OPp.
-                            C(y + t) += Val(Mid(CC, c + 1, b - 1)) 'For Team, PB, Coach
+                            C(y + t) += Val(Mid(CC, cPos + 1, b - 1)) 'For Team, PB, Coach
                         End If
                     Case "S" 'For SAC & SF
                         ' These fields hold player numbers, so they count only when they equal p.
-                        If y = 32 And p = Val(Mid(CC, c + 1, b - 1)) Then 'SAC
+                        If y = 32 And p = Val(Mid(CC, cPos + 1, b - 1)) Then 'SAC
                             C(y) += 1
                         End If
                         ' SF shares slot 32 with SAC.
-                        If y = 26 And p = Val(Mid(CC, c + 1, b - 1)) Then 'SF
+                        If y = 26 And p = Val(Mid(CC, cPos + 1, b - 1)) Then 'SF
                             C(32) += 1
                         End If
-                        If y = 34 And p = Val(Mid(CC, c + 1, b - 1)) Then 'Long Hit
+                        If y = 34 And p = Val(Mid(CC, cPos + 1, b - 1)) Then 'Long Hit
                             C(y) += 1
                         End If
-                        If y = 24 And p = Val(Mid(CC, c + 1, b - 1)) Then 'Hit by Pitch
+                        If y = 24 And p = Val(Mid(CC, cPos + 1, b - 1)) Then 'Hit by Pitch
                             C(24) += 1
                         End If
                     Case "D" 'For H & HR & 2B & 3B & PA
                         If y <= 10 Then '1st Part
                             ' PA for s rises whenever field 0 is nonzero, even when it is not s.
-                            If y = 0 And Val(Mid(CC, c + 1, b - 1)) <> 0 Then C(90 + s) += 1 'For PA
-                            If s = Val(Mid(CC, c + 1, b - 1)) Then 'Sort the H or 2B or 3B or PA or SO
+                            If y = 0 And Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then C(90 + s) += 1 'For PA
+                            If s = Val(Mid(CC, cPos + 1, b - 1)) Then 'Sort the H or 2B or 3B or PA or SO
                                 C(y) += 1
                                 ' C(1) gains one for each nonzero slot from C(2) to C(9),
                                 ' including the slot just raised. With C(2)=1 and C(4)=3, C(1)
@@ -90,14 +90,14 @@ Partial Module stuff
                         Else
                             ' Counts only when s is 2 and the field is 1.
                             If y = 24 And (s = 1 Or s = 2) Then '2B-3B-HR-AB0
-                                If Val(Mid(CC, c + 1, b - 1)) = 1 And s = 2 Then
+                                If Val(Mid(CC, cPos + 1, b - 1)) = 1 And s = 2 Then
                                     C(y) += 1
                                 End If
                             End If
                             'PO Totals
                             'SACHKERROR
                             If y = 42 And (s = 1 Or s = 2) Then
-                                If Val(Mid(CC, c + 1, b - 1)) = 1 And s = 2 Then
+                                If Val(Mid(CC, cPos + 1, b - 1)) = 1 And s = 2 Then
                                     C(y) += 1
                                 End If
                             End If
@@ -106,23 +106,23 @@ Partial Module stuff
                     ' + 32. All other fields are summed.
                     Case "P" 'Pitching
                         If y = 0 Then
-                            If Val(Mid(CC, c + 1, b - 1)) <> 0 Then C(t + y) += 1 'If y = 0 Then IP Outs are coming in.
-                        ElseIf y = 32 And Val(Mid(CC, c + 1, b - 1)) <> 0 Then
+                            If Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then C(t + y) += 1 'If y = 0 Then IP Outs are coming in.
+                        ElseIf y = 32 And Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then
                             C(t + y) += 1
-                        ElseIf y = 26 And Val(Mid(CC, c + 1, b - 1)) <> 0 Then
+                        ElseIf y = 26 And Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then
                             C(t + 32) += 1
-                        ElseIf y = 34 And Val(Mid(CC, c + 1, b - 1)) <> 0 Then
+                        ElseIf y = 34 And Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then
                             C(t + y) += 1
-                        ElseIf y = 24 And Val(Mid(CC, c + 1, b - 1)) <> 0 Then
+                        ElseIf y = 24 And Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then
                             C(t + y) += 1
                         Else
-                            C(t + y) += Val(Mid(CC, c + 1, b - 1))
+                            C(t + y) += Val(Mid(CC, cPos + 1, b - 1))
                         End If
 
 
                 End Select
                 ' c moves to the tilde just read, and b restarts the next field.
-                c = c + b
+                cPos = cPos + b
                 b = 0
             End If
         Loop Until y = 70
@@ -138,7 +138,7 @@ Partial Module stuff
         'THR = L or R
 
         'Spit into an Array
-        Dim x, b, c As Short
+        Dim x, b, cPos As Short
         Dim y As Short = -1
         Dim t As Short
 
@@ -152,28 +152,28 @@ Partial Module stuff
             t = 0
         End If
 
-        c = 0
+        cPos = 0
         Do
             b += 1
-            If Mid(CC, c + b, 1) = "~" Then
+            If Mid(CC, cPos + b, 1) = "~" Then
                 y += 1
                 Select Case odp
                     Case "T"
                         If y = 10 Then 'For E
-                            If Val(Mid(CC, c + 1, b - 1)) <> 0 Then C(p, y + t) += 1
+                            If Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then C(p, y + t) += 1
                         Else
 
-                            C(p, y + t) += Val(Mid(CC, c + 1, b - 1)) 'Stat Total
+                            C(p, y + t) += Val(Mid(CC, cPos + 1, b - 1)) 'Stat Total
                         End If
                     Case "O" 'For Other
                         ' Unlike Extractor, 31 is also excluded here.
                         If y > 10 And y <> 31 And y <> 32 And y <> 34 And y <> 26 And y <> 41 And y <> 42 And y <> 46 Then 'Keep for OPp.
-                            C(p, y + t) += Val(Mid(CC, c + 1, b - 1)) 'For Team, PB, Coach
+                            C(p, y + t) += Val(Mid(CC, cPos + 1, b - 1)) 'For Team, PB, Coach
                         End If
                     Case "S" 'For SAC & SF
                         ' Each S field names a player, so the row is switched to that number. The
                         ' reassignment does not reach the caller because p is ByVal.
-                        p = Val(Mid(CC, c + 1, b - 1))
+                        p = Val(Mid(CC, cPos + 1, b - 1))
                         If y = 32 Then 'SAC
                             C(p, y) += 1
                         End If
@@ -185,8 +185,8 @@ Partial Module stuff
                         End If
                     Case "D" 'For H & HR & 2B & 3B & PA
                         If y <= 10 Then '1st Part
-                            If y = 0 And Val(Mid(CC, c + 1, b - 1)) <> 0 Then C(p, 90 + s) += 1 'For PA
-                            If s = Val(Mid(CC, c + 1, b - 1)) Then 'Sort the H or 2B or 3B or PA or SO
+                            If y = 0 And Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then C(p, 90 + s) += 1 'For PA
+                            If s = Val(Mid(CC, cPos + 1, b - 1)) Then 'Sort the H or 2B or 3B or PA or SO
                                 C(p, y) += 1
                                 If y > 1 Then '2B - HR
                                     For x = 1 To 9
@@ -208,7 +208,7 @@ Partial Module stuff
                             'PO Totals
                             'SACHKERROR
                             If y = 42 And (s = 1 Or s = 2) Then
-                                If Val(Mid(CC, c + 1, b - 1)) = 1 And s = 2 Then
+                                If Val(Mid(CC, cPos + 1, b - 1)) = 1 And s = 2 Then
                                     C(p, y) += 1
                                 End If
                             End If
@@ -216,14 +216,14 @@ Partial Module stuff
                     Case "P" 'Pitching
                         ' Only field 0 counts once; every other pitching field is summed.
                         If y = 0 Then
-                            If Val(Mid(CC, c + 1, b - 1)) <> 0 Then C(p, t + y) += 1 'If y = 0 Then IP Outs are coming in.
+                            If Val(Mid(CC, cPos + 1, b - 1)) <> 0 Then C(p, t + y) += 1 'If y = 0 Then IP Outs are coming in.
                         Else
-                            C(p, t + y) += Val(Mid(CC, c + 1, b - 1))
+                            C(p, t + y) += Val(Mid(CC, cPos + 1, b - 1))
                         End If
 
 
                 End Select
-                c = c + b
+                cPos = cPos + b
                 b = 0
             End If
         Loop Until y = 70
@@ -241,7 +241,7 @@ Partial Module stuff
     End Function
 
 
-    Function TildaParser(ByVal CC As String, ByVal cMax As Short, ByVal exTract As Short) As String 'You need max too.
+    Function TildaParser(ByVal CC As String, ByVal cMax As Short, Optional ByVal exTract As Short = 0) As String 'You need max too.
         Dim stringSplit As String() = {"~"}
         Dim MyArray() As String
         ' None keeps empty entries, so "1~~3" has "" as field 1 and indexes line up with tilde

@@ -341,7 +341,7 @@ Partial Module stuff
     Function CSV(ByVal s As String) As String
         Return """" & s & ""","
     End Function
-    Function Td(ByVal s As String, ByVal span As Int16) As String
+    Function Td(ByVal s As String, Optional ByVal span As Int16 = 0) As String
         ' An empty cell gets a non-breaking space so the cell still renders.
         If s = "" Then s = "&nbsp;"
         If span = 0 Then
@@ -467,7 +467,7 @@ Partial Module stuff
     ''' <summary>
     ''' Unlike Td, an empty s is left empty.
     ''' </summary>
-    Function Th(ByVal s As String, ByVal Cspan As Int16, ByVal Rspan As Int16) As String
+    Function Th(ByVal s As String, Optional ByVal Cspan As Int16 = 0, Optional ByVal Rspan As Int16 = 0) As String
         If Cspan = 0 And Rspan = 0 Then
             Return "<th>" & s & "</th>"
         ElseIf Cspan <> 0 And Rspan = 0 Then
@@ -511,7 +511,7 @@ Partial Module stuff
 
         End If
     End Function
-    Function ThLeft(ByVal s As String, ByVal Cspan As Int16, ByVal Rspan As Int16, ByVal Clss As String) As String
+    Function ThLeft(ByVal s As String, Optional ByVal Cspan As Int16 = 2, Optional ByVal Rspan As Int16 = 0, Optional ByVal Clss As String = "left") As String
         Dim cl As String = ""
         Select Case Clss.Trim
             Case "left"

@@ -129,7 +129,7 @@ Partial Module stuff
     ''' Despite being a read, this can change the document: it adds a zeroed TOTAL or team element
     ''' when one is missing, and it switches the player's team attribute to ThisTeam.
     ''' </summary>
-    Public Sub GetStat(ByVal teamStats As Boolean, ByVal p As Short, ByVal Statz() As Integer, ByVal Statz2() As Integer, ByVal ThisTeam As String)
+    Public Sub GetStat(ByVal teamStats As Boolean, ByVal p As Short, ByVal Statz() As Integer, ByVal Statz2() As Integer, Optional ByVal ThisTeam As String = "")
         Dim i As Short
         Dim tempi As Integer
         Dim Finished As Short

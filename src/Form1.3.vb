@@ -74,7 +74,7 @@ Partial Public Class Form1
                         If InStr(GameToLoad, "STATS.XGC") = 0 Then
                             GameToLoad = FilePath & LeagueName & "\Games\" & GameToLoad.Trim & "STATS.XGC"
                         Else
-                            GameToLoad = FilePath & LeagueName & "Games\" & GameToLoad.Trim
+                            GameToLoad = FilePath & LeagueName & "\Games\" & GameToLoad.Trim
                         End If
 
                         ' A stats file means the game has been played, so the row shows its score.
@@ -147,7 +147,7 @@ Partial Public Class Form1
 
         tbTxtInfo.Clear()
 
-        Visitor = CShort(lstTeams.SelectedIndex + 1)
+        Visitor = CShort(lstTeams.SelectedIndex + 1 + ((DivisionCurrentRecord - 1) * 10))
 
         EditLineup = True
 

@@ -212,7 +212,7 @@ Partial Public Class Form1
             SaveBBFile(xmlBB, BBFile)
             ' Shows the first team after the colours change.
             TeamCurrentRecord = 1
-            TeamCurrentIndex = 1
+            TeamCurrentIndex = -1
             ShowTeam()
 
             tbTxtInfo.Text = "Import Complete"

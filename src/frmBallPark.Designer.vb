@@ -146,9 +146,8 @@ Partial Class frmBallPark
         '
         'btnFenceColor
         '
-        Me.btnFenceColor.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnFenceColor.Dock = System.Windows.Forms.DockStyle.Fill
         Me.btnFenceColor.Name = "btnFenceColor"
-        Me.btnFenceColor.Size = New System.Drawing.Size(120, 22)
         Me.btnFenceColor.TabIndex = 6
         Me.btnFenceColor.Text = "Color..."
         Me.btnFenceColor.UseVisualStyleBackColor = False
@@ -177,10 +176,9 @@ Partial Class frmBallPark
         '
         'numStType
         '
-        Me.numStType.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.numStType.Dock = System.Windows.Forms.DockStyle.Fill
         Me.numStType.Maximum = New Decimal(New Integer() {2, 0, 0, 0})
         Me.numStType.Name = "numStType"
-        Me.numStType.Size = New System.Drawing.Size(80, 20)
         Me.numStType.TabIndex = 10
         Me.numStType.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '

@@ -562,7 +562,7 @@ Partial Public Class frmGame
             Me.tblDefense.Parent = Me.tblHomeNew
             Me.tblHomeNew.SetColumn(Me.tblDefense, 6)
             Me.tblHomeNew.SetRow(Me.tblDefense, 0)
-            Me.tblDefense.SetRowSpan(Me.tblDefense, 15)
+            Me.tblHomeNew.SetRowSpan(Me.tblDefense, 15)
             Me.tblDefense.BringToFront()
 
             strFileXY = strFileXY & xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/LOGO").InnerText.Trim()
@@ -576,7 +576,7 @@ Partial Public Class frmGame
             Me.tblDefense.Parent = Me.tblVisitorNew
             Me.tblVisitorNew.SetColumn(Me.tblDefense, 6)
             Me.tblVisitorNew.SetRow(Me.tblDefense, 0)
-            Me.tblDefense.SetRowSpan(Me.tblDefense, 15)
+            Me.tblVisitorNew.SetRowSpan(Me.tblDefense, 15)
             Me.tblDefense.BringToFront()
 
             strFileXY = strFileXY & xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/LOGO").InnerText.Trim()

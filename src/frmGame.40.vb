@@ -354,7 +354,7 @@ Partial Public Class frmGame
             Else
                 DPlay2 = "Cut Throw"
             End If
-            If Val(lblScoreBoardH.Text) = Val(lblScoreBoardV.Text) And SendRunner123 = 3 And Inning >= 7 Then DPlay2 = "Throw Through"
+            If Val(lblScoreHT.Text) = Val(lblScoreVT.Text) And SendRunner123 = 3 And Inning >= 7 Then DPlay2 = "Throw Through"
         Else 'Hold Throw
             Op = StealOdds(SendRunner123)
             Op = Op + SituationScore2(ThrowTo, Score1, Score2)

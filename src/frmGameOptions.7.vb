@@ -357,25 +357,25 @@ Partial Public Class frmGameOptions
         ' Flags are stored as "1" or "0"; every SETTINGS element must already exist in the user
         ' file or this throws.
         If chkCompileImmediately.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/CompileStats").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/CompileStats").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/CompileStats").InnerText = 0
 
         If chkDeleteAfterCompile.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/DeleteStats").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/DeleteStats").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/DeleteStats").InnerText = 0
 
         If chkAutPlace.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/AutoPlace").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/AutoPlace").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/AutoPlace").InnerText = 0
 
         If chkHold.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/AutoHold").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/AutoHold").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/AutoHold").InnerText = 0
 
         If chkFirstNames.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/DisplayFirst").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/DisplayFirst").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/DisplayFirst").InnerText = 0
 
         If chkManualDiceRoll.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/ManualDiceRoll").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/ManualDiceRoll").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/ManualDiceRoll").InnerText = 0
 
         If chkBallStrike.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/UseBallStrikeInfluence").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/UseBallStrikeInfluence").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/UseBallStrikeInfluence").InnerText = 0
 
         ' ======================================================================
         If chkDisplayPitcher.Checked = True Then
@@ -393,22 +393,22 @@ Partial Public Class frmGameOptions
         ' =======================================================================================
 
         If chkInjuries.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/UseInjuries").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/UseInjuries").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/UseInjuries").InnerText = 0
 
         If chkDisplayFielder.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/DisplayFielder").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/DisplayFielder").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/DisplayFielder").InnerText = 0
 
         If chkUseScheduleLineups.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/UseScheduleLineups").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/UseScheduleLineups").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/UseScheduleLineups").InnerText = 0
 
         If chkUseAsPlayedSchedule.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/UseAsPlayedSchedule").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/UseAsPlayedSchedule").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/UseAsPlayedSchedule").InnerText = 0
 
         If chkUseWeatherOuts.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/UseWeatherOuts").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/UseWeatherOuts").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/UseWeatherOuts").InnerText = 0
 
         If chkUseAutoPlayGraphics.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = 1 _
-        Else : xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = 0
+        Else xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = 0
 
         xmlUser.SelectSingleNode("/USER/SETTINGS/FbBrkBonus").InnerText = numFbBrkBonus.Value
 

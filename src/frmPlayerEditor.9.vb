@@ -388,7 +388,7 @@ Partial Public Class frmPlayerEditor
                 ProgressBar1.Value = P1
                 ImportPlayerCodeList(ImportFileCurrent, P1) = xmlBBImport.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & P1 & "]").Attributes("retro").InnerText.Trim
             Next P1
-            lblImportSeason.Text = xmlBB.SelectSingleNode("/LEAGUEDATA/SEASON").InnerText.Trim
+            lblImportSeason.Text = xmlBBImport.SelectSingleNode("/LEAGUEDATA/SEASON").InnerText.Trim
             ClearWebBrowser()
             If tbList.Items.Count > 0 Then
                 WebCompare(PlayerCurrentRecord)

@@ -269,7 +269,7 @@ Partial Public Class frmSchedule
                 lstSched2.Items.Item(Count).BackColor = Color.White
                 ' ListViewItem.ToString includes the item text. A row is highlighted when the team
                 ' initials appear anywhere in it, as visitor or home.
-                If InStr(lstSched2.Items.Item(Count).ToString, tbTxtTeamInitials.Text) > 0 Then
+                If tbTxtTeamInitials.Text <> "" AndAlso InStr(lstSched2.Items.Item(Count).ToString, tbTxtTeamInitials.Text) > 0 Then
                     lstSched2.Items.Item(Count).ForeColor = Color.White
                     lstSched2.Items.Item(Count).BackColor = Color.Red
                 End If

@@ -254,6 +254,9 @@ Partial Public Class frmSchedule
         ElseIf chkLeague1.Checked = False And chkLeague2.Checked = False Then
             MsgBox("At least one of the ""Generate For:"" check boxes must be checked.")
             Exit Sub
+        ElseIf SchedString = "SCHEDDATAB" Then
+            MsgBox("This option is only availabe for the ""Original"" schedule.")
+            Exit Sub
         End If
 
         ' Yes clears the schedule now, and No keeps the existing games to be copied. Cancel exits

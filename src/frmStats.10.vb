@@ -371,10 +371,8 @@ Partial Public Class frmStats
             End If
             If Filehdr = "HTM" Then
                 Try
-                    ' WriteAllText is called with append set to True, so saving over an existing
-                    ' file adds this report to the end of it instead of replacing it. Tab 0 saves
-                    ' the HTML the browser currently holds.
-                    My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, WebBrowser1.DocumentText, True)
+                    ' Tab 0 saves the HTML the browser currently holds.
+                    My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, WebBrowser1.DocumentText, False)
                 Catch ex As Exception
                     MsgBox(ex.ToString)
                 End Try
@@ -382,10 +380,9 @@ Partial Public Class frmStats
 
             Else
                 Try
-                    ' This also appends to an existing file. On tab 4 it writes the raw text of
-                    ' TextBox1, which for the mini box score is the same HTML that went into
-                    ' tmpp.htm.
-                    My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text, True)
+                    ' On tab 4 it writes the raw text of TextBox1, which for the mini box score is
+                    ' the same HTML that went into tmpp.htm.
+                    My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text, False)
                 Catch ex2 As Exception
                     MsgBox(ex2.ToString)
                 End Try

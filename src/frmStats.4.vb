@@ -226,6 +226,7 @@ Partial Public Class frmStats
         ' gives 0 for empty or non-numeric text, and 0 stops the save.
         PlayerCurrentRecord = CShort(Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & x & "]").InnerText.Trim()))
         If PlayerCurrentRecord = 0 Then Exit Sub
+        stuff.GetStat(False, PlayerCurrentRecord, tmpPitchArray, tmpHitArray, TeamInitials(CInt(TeamCurrentRecord)))
 
         'get hand data
         tmpHitArray(71) = CInt(Val(txtStatGtot.Text))
@@ -273,7 +274,8 @@ Partial Public Class frmStats
             Exit Sub
         End If
         'post it
-        stuff.PutStat(False, PlayerCurrentRecord, tmpHitArray, tmpPitchArray, TeamInitials(CInt(TeamCurrentRecord)))
+        For Each i As Short In {71, 72, 31, 32, 34, 36, 60, 45, 61, 80, 29, 39, 49, 50, 44, 43, 19, 180, 129, 139, 149, 150, 144, 143, 119} : tmpPitchArray(i) = tmpHitArray(i) : Next
+        stuff.PutStat(False, PlayerCurrentRecord, tmpPitchArray, tmpHitArray, TeamInitials(CInt(TeamCurrentRecord)))
         'write bb file
         stuff.SaveBBFile(xmlBB, BBFile)
         ShowIndBatter(CShort(PlayerCurrentRecord), TeamInitials(CInt(TeamCurrentRecord)))

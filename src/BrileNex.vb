@@ -44,6 +44,7 @@ Partial Public Class frmStats
                 StatsFile = SchedStorage(SchedCurrentGame)
                 ' Only games whose stats file exists can be shown.
                 If IO.File.Exists(StatsFile) Then
+                    xmlStats.Load(StatsFile)
                     awayTeam = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & SchedCurrentGame & "]").Attributes("VIS").InnerText.Trim)
                     homeTeam = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & SchedCurrentGame & "]").Attributes("HOM").InnerText.Trim)
                     ' A game stops the search only if the current team played in it.

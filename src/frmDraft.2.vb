@@ -37,7 +37,7 @@ Partial Public Class frmDraft
             cboSwitch.Items.Add(TeamNames(x))
             cboTrade.Items.Add(TeamNames(x))
             lstDraftTeams.Items.Add(TeamNames(x))
-            If Trim2(M) <> "" Then 'Skip delimiters
+            If Trim2(TeamNames(x)) <> "" Then 'Skip delimiters
                 NumberOfTeams += 1
             End If
         Next

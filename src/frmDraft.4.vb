@@ -218,7 +218,7 @@ Partial Public Class frmDraft
 
         For Line = 1 To 10
             For Slot = 1 To 9
-                If x = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/LINEUPS/LINEUP[" & Line & "]/SLOT[" & Slot & "]").InnerText.Trim()) Then
+                If ExtractRetro(x) = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/LINEUPS/LINEUP[" & Line & "]/SLOT[" & Slot & "]").InnerText.Trim() Then
                     manslot = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/LINEUPS/LINEUP[" & Line & "]/SLOT[" & Slot & "]")
                     manslot.InnerText = 0
                     manslot.SetAttribute("pos", 0)
@@ -331,7 +331,7 @@ Partial Public Class frmDraft
                     For CheckVal = 1 To 10
                         For CheckVal2 = 1 To 9
                             If ActiveRoster(j) = "N" Then
-                                If PlayerID = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Tm & "]/LINEUPS/LINEUP[" & CheckVal & "]/SLOT[" & CheckVal2 & "]").InnerText.Trim) Then
+                                If ExtractRetro(PlayerID) = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Tm & "]/LINEUPS/LINEUP[" & CheckVal & "]/SLOT[" & CheckVal2 & "]").InnerText.Trim Then
                                     List2.SetItemChecked(j - 1, True)
                                     ActiveRoster(j) = "Y"
                                     ActiveTotal = ActiveTotal + 1
@@ -345,7 +345,7 @@ Partial Public Class frmDraft
                     ' checked.
                     For CheckVal = 1 To 20
                         If CheckVal <= 5 Or CheckVal >= 10 Then
-                            If PlayerID = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Tm & "]/ROTATION/PITCHER[" & CheckVal & "]").InnerText.Trim) Then
+                            If ExtractRetro(PlayerID) = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Tm & "]/ROTATION/PITCHER[" & CheckVal & "]").InnerText.Trim Then
                                 List2.SetItemChecked(j - 1, True)
                                 ActiveRoster(j) = "Y"
                                 ActiveTotal = ActiveTotal + 1

@@ -245,7 +245,7 @@ Partial Public Class frmDraft
                 nc = xmlExport.CreateAttribute("num")
                 nc.Value = j1.ToString
                 NewNode.Attributes.Append(nc)
-                NewNode.ChildNodes(0).Attributes.Append(nc)
+                NewNode.ChildNodes(0).Attributes.Append(nc.Clone())
 
                 NewNode.AppendChild(xmlExport.CreateElement("TEAMINITIALS"))
                 NewNode.ChildNodes.Item(1).InnerText = Trim2(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & j1 & "]/TEAMINITIALS").InnerText.Trim)

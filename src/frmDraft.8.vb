@@ -147,17 +147,17 @@ Partial Public Class frmDraft
                 EXPOINTER1.SetAttribute("proficiency", xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT").Attributes("proficiency").InnerText.Trim)
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT000")
                 EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT000").InnerText.Trim
-                EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT000")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT100").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT100")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT010").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT100").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT010")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT001").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT010").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT001")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT110").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT001").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT110")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT101").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT110").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT101")
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT101").InnerText.Trim
+                EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT011")
                 EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT011").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT111")
                 EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT111").InnerText.Trim
@@ -168,17 +168,17 @@ Partial Public Class frmDraft
                 EXPOINTER1.SetAttribute("proficiency", xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL").Attributes("proficiency").InnerText.Trim)
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT000")
                 EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT000").InnerText.Trim
-                EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT000")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT100").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT100")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT010").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT100").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT010")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT001").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT010").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT001")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT110").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT001").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT110")
-                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT101").InnerText.Trim
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT110").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT101")
+                EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT101").InnerText.Trim
+                EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT011")
                 EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT011").InnerText.Trim
                 EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT111")
                 EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT111").InnerText.Trim
@@ -345,17 +345,17 @@ Partial Public Class frmDraft
             EXPOINTER1.SetAttribute("proficiency", xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT").Attributes("proficiency").InnerText.Trim)
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT000")
             EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT000").InnerText.Trim
-            EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT000")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT100").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT100")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT010").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT100").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT010")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT001").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT010").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT001")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT110").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT001").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT110")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT101").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT110").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT101")
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT101").InnerText.Trim
+            EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT011")
             EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT011").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/BUNT/SIT111")
             EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/BUNT/SIT111").InnerText.Trim
@@ -366,17 +366,17 @@ Partial Public Class frmDraft
             EXPOINTER1.SetAttribute("proficiency", xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL").Attributes("proficiency").InnerText.Trim)
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT000")
             EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT000").InnerText.Trim
-            EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT000")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT100").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT100")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT010").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT100").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT010")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT001").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT010").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT001")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT110").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT001").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT110")
-            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT101").InnerText.Trim
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT110").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT101")
+            EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT101").InnerText.Trim
+            EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT011")
             EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT011").InnerText.Trim
             EXPOINTER1 = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t1 & "]/COACH/STEAL/SIT111")
             EXPOINTER1.InnerText = xmlEXPORT.SelectSingleNode("/EXPORTDATA/TEAMDATA[1]/COACH/STEAL/SIT111").InnerText.Trim
@@ -533,11 +533,9 @@ Partial Public Class frmDraft
                 For count1 = 1 To 50
                     PlayDate = ""
                     Try
-                        ' Val keeps only the leading number, and the result is stored as text: " 7
-                        ' " becomes "7", "12x" becomes "12", and empty text becomes "0". A missing
-                        ' GAME node throws here, which the Catch treats as the end of the day's
-                        ' list.
-                        PlayDate = Val(xmlEXPORT.SelectSingleNode("/EXPORTDATA/LEAGUEDATA/SCHEDDATA/TODAY[" & t1 & "]/GAME[" & count1 & "]").InnerText.Trim)
+                        ' The game code is copied as it is. A missing GAME node throws here, which
+                        ' the Catch treats as the end of the day's list.
+                        PlayDate = xmlEXPORT.SelectSingleNode("/EXPORTDATA/LEAGUEDATA/SCHEDDATA/TODAY[" & t1 & "]/GAME[" & count1 & "]").InnerText.Trim
                         NextAction = count1
                     Catch ex As Exception
                         ' NextAction = 0 marks that no further game exists for this day. A value

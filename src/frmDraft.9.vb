@@ -523,7 +523,7 @@ Partial Public Class frmDraft
         ElseIf List2.SelectedIndex > -1 Then
             ' List2 rows follow the team's PLAYER elements, whose text is the player record
             ' number.
-            PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & List2.SelectedIndex + 1 & "]").InnerText.Trim)
+            PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & List2.SelectedIndex + 1 & "]").InnerText.Trim)
         End If
 
         If PlayerCurrentRecord <= 0 Then

@@ -39,7 +39,7 @@ Partial Public Class frmGame
         picStadium.Dispose()
         ' Disposing the form closes the screen; nothing after this point should touch its
         ' controls.
-        Me.Dispose()
+        Me.Close() : Me.Dispose()
 
     End Sub
 

@@ -460,7 +460,7 @@ Partial Public Class frmGame
         ChangeFontSizeToFitLabel2(sender)
     End Sub
 
-    Private Sub lblBatterRAdjustments_RightToLeftChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lblBatterRAdjustments.RightToLeftChanged
+    Private Sub lblBatterRAdjustments_RightToLeftChanged(ByVal sender As Object, ByVal e As EventArgs) Handles lblBatterRAdjustments.TextChanged
         ChangeFontSizeToFitLabel2(sender)
     End Sub
 

@@ -255,8 +255,8 @@ Handles grpProgrammer.MouseDown
 ByVal e As System.Windows.Forms.MouseEventArgs) _
 Handles grpProgrammer.MouseMove
         If Dragging Then
-            GroupBox1.Left += e.X - OffsetX
-            GroupBox1.Top += e.Y - OffsetY
+            grpProgrammer.Left += e.X - OffsetX
+            grpProgrammer.Top += e.Y - OffsetY
             Me.Refresh()
         End If
     End Sub

@@ -58,8 +58,8 @@ Partial Public Class frmSchedule
         ' Any TODAY lacking a date gets FirstDate plus i-1 days, so TODAY[32] is February 1.
         For i = 1 To 365
             xmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATAB/TODAY[" & CStr(i) & "]")
-            If (xmlElement.GetAttribute("thisdate") = "") Then
-                xmlElement.SetAttribute("thisdate", FirstDate.AddDays(i - 1).ToString())
+            If (xmlElement.GetAttribute("THISDATE") = "") Then
+                xmlElement.SetAttribute("THISDATE", FirstDate.AddDays(i - 1).ToString())
             End If
         Next i
 

@@ -379,7 +379,7 @@ Partial Public Class frmStats
                         ' result shows an empty click-through text and a height of 0.
                         RetVal &= "'" & NeedDate.Month.ToString & "/" & NeedDate.Day.ToString & "/" & NeedDate.Year.ToString & " " & ClickThrough(CntrG, 0).ToString & "',"
                     Else
-                        RetVal &= "'" & NeedDate.Month.ToString & "/" & NeedDate.Day.ToString & "/" & NeedDate.Year.ToString & " " & ClickThrough(CntrG, 0).ToString & "'']," & vbCrLf
+                        RetVal &= "'" & NeedDate.Month.ToString & "/" & NeedDate.Day.ToString & "/" & NeedDate.Year.ToString & " " & ClickThrough(CntrG, 0).ToString & "']," & vbCrLf
                     End If
                 Next CntrG
                 RetVal &= "      datasets:[{" & vbCrLf

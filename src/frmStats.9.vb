@@ -266,6 +266,7 @@ Partial Public Class frmStats
                                 xmlStats.Load(StatsFile)
                             Catch ex As Exception
                                 MsgBox(ex.ToString)
+                                Continue For
                             End Try
                             Compile(ToolStripProgressBar1, tbTxtInfo, False, DateNumber)
 

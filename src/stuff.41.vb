@@ -59,9 +59,10 @@ Partial Module stuff
 
     ''' <summary>
     ''' Sets the active roster of team Tm automatically (as frmDraft's UpdateActiveRosterAuto):
-    ''' healthy players in the team's lineups or rotation first, then the best of the rest by games at each position group until the
-    ''' shares of the team's optionDress (pitchers 48%, catchers 8%, infielders 24%, outfielders 20%) are met.
-    ''' Injury and roster-limit notes are added to txt. Saves the league file.
+    ''' healthy players in the team's lineups or rotation first, then the best of the rest by
+    ''' games at each position group until the shares of the team's optionDress (pitchers 48%,
+    ''' catchers 8%, infielders 24%, outfielders 20%) are met. Injury and roster-limit notes are
+    ''' added to txt. Saves the league file.
     ''' </summary>
     Public Sub UpdateActiveRosterAutoGlobal(ByVal Tm As Short, ByVal pb As ToolStripProgressBar, ByRef txt As String)
         Dim ActiveRoster(100) As String

@@ -7,6 +7,7 @@ Imports System.Windows.Forms
 ' Their file dialogs are not opened: the tests do what the Open handlers do once a file is chosen
 ' and then press the form's own buttons.
 Public Class ImporterTests
+    Implements IDisposable
 
     Private Const BF As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
     Private ReadOnly Dir As String
@@ -14,6 +15,13 @@ Public Class ImporterTests
     Public Sub New()
         Dir = Path.Combine(Path.GetTempPath(), "brilenex-importer-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dir)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Directory.Delete(Dir, True)
+        Catch ex As IOException
+        End Try
     End Sub
 
 #Region "Helpers"
@@ -44,7 +52,7 @@ Public Class ImporterTests
     End Function
 
     ' A league file in the program's layout, holding only the parts these jobs read.
-    Private Function MakeLeague(name As String, season As String, divisions As String(), teams As Tuple(Of String, String, Integer())(), players As P()) As String
+    Private Function MakeLeague(name As String, season As String, divisions As String(), teams As Tuple(Of String, String, Integer(), String)(), players As P()) As String
         Dim sb As New StringBuilder
         sb.AppendLine("<?xml version='1.0' encoding='ISO-8859-1'?>")
         sb.AppendLine("<LEAGUEDATA version=""3.1""><SEASON>" & season & "</SEASON>")
@@ -54,8 +62,8 @@ Public Class ImporterTests
         Next
         sb.AppendLine("</DIVISIONS>")
         For t = 1 To 80
-            Dim tm = If(t <= teams.Length, teams(t - 1), Tuple.Create("", "", New Integer() {}))
-            sb.Append("<TEAMDATA num=""" & t & """><TEAMNAME>" & tm.Item1 & "</TEAMNAME><TEAMINITIALS retro="""">" & tm.Item2 & "</TEAMINITIALS><PLAYERS>")
+            Dim tm = If(t <= teams.Length, teams(t - 1), Tuple.Create("", "", New Integer() {}, ""))
+            sb.Append("<TEAMDATA num=""" & t & """><TEAMNAME>" & tm.Item1 & "</TEAMNAME><TEAMINITIALS retro=""" & tm.Item4 & """>" & tm.Item2 & "</TEAMINITIALS><PLAYERS>")
             For s = 1 To 100
                 Dim p = If(s <= tm.Item3.Length, tm.Item3(s - 1), 0)
                 sb.Append("<PLAYER num=""" & s & """ retro=""" & If(p = 0, "0", players(p - 1).Retro) & """ active=""N"" fatigue=""0"" sfatigue=""0"" lastplayed=""0"">" & p & "</PLAYER>")
@@ -72,7 +80,10 @@ Public Class ImporterTests
             For r = 1 To 20
                 sb.Append("<PITCHER num=""" & r & """>0</PITCHER>")
             Next
-            sb.AppendLine("</ROTATION></TEAMDATA>")
+            sb.AppendLine("</ROTATION><STATS><PITCH>" & Zeros(81) & "</PITCH><PITCH>" & Zeros(81) & "</PITCH><PITCH>" & Zeros(81) & "</PITCH></STATS></TEAMDATA>")
+        Next
+        For l = 1 To 3
+            sb.AppendLine("<STATS><PITCH>" & Zeros(81) & "</PITCH><PITCH>" & Zeros(81) & "</PITCH><PITCH>" & Zeros(81) & "</PITCH></STATS>")
         Next
         sb.AppendLine("</LEAGUE><SCHEDDATA jump=""1""><PLAYTHROUGH>365</PLAYTHROUGH></SCHEDDATA><PLAYERDATA>")
         For i = 1 To players.Length
@@ -106,7 +117,7 @@ Public Class ImporterTests
     ' The open league: three players of the New York team.
     Private Function OpenLeague() As String
         Dim file = MakeLeague("league.X4BB", "1960", {"East"},
-            {Tuple.Create("New York", "NYY", New Integer() {1, 2, 3})},
+            {Tuple.Create("New York", "NYY", New Integer() {1, 2, 3}, "NYA")},
             {New P("Rick", "Roe", "roer001", "NYY", 1, 5),
              New P("John", "Doe", "doej001", "NYY", 6, 6),
              New P("Sam", "Poe", "poes001", "NYY", 2, 5)})
@@ -122,7 +133,7 @@ Public Class ImporterTests
     ' A source league: Boston (Zed, Yan) and Detroit (Xu, Doe) in division "American".
     Private Function SourceLeague() As String
         Return MakeLeague("source.X4BB", "1961", {"American"},
-            {Tuple.Create("Boston", "BOS", New Integer() {1, 2}), Tuple.Create("Detroit", "DET", New Integer() {3, 4})},
+            {Tuple.Create("Boston", "BOS", New Integer() {1, 2}, "BOS"), Tuple.Create("Detroit", "DET", New Integer() {3, 4}, "DET")},
             {New P("Al", "Zed", "zeda001", "BOS", 1, 6, "G=""33"" GS=""33"" IP=""250"" ERA=""2.90"" W=""18"" L=""9"" SV=""0"""),
              New P("Bo", "Yan", "yanb001", "BOS", 8, 7, "G=""155"" AVG="".301"" HR=""20"""),
              New P("Cy", "Xu", "xuc0001", "DET", 5, 5),
@@ -161,7 +172,8 @@ Public Class ImporterTests
     End Function
 
     ' What OpenCSVUniversal does once its dialog returns a file: the headings of line 1 mapped by
-    ' the form's FindStatsNumberValue, the number of columns and of records.
+    ' the form's FindStatsNumberValue, the number of columns and of records,
+    ' and the players' retro ids.
     Private Function OpenCsv(f As frmDataImporter, name As String, ParamArray lines As String()) As String
         Dim file = Path.Combine(Dir, name)
         IO.File.WriteAllText(file, String.Join(vbCrLf, lines) & vbCrLf)
@@ -175,6 +187,10 @@ Public Class ImporterTests
         SetF(f, "StatsCount", CShort(heads.Length))
         SetF(f, "Records", CSng(lines.Length))
         SetF(f, "SSFile", file)
+        Dim players As String() = GetF(f, "PlayerList")
+        For n = 1 To [Global].PlayerLast
+            players(n) = stuff.ExtractRetro(CShort(n))
+        Next
         Return file
     End Function
 
@@ -397,12 +413,34 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub WlsImportCountsWinsLossesAndSaves()
+        Dim f = ShowImporter()
+        Try
+            OpenCsv(f, "wls.csv",
+                "RETRO GAME ID,RETRO VIS,RETRO HOM,RETRO VIS SCORE,RETRO HOME SCORE,RETRO WINNING PITCHER,RETRO LOSING PITCHER,RETRO SAVING PITCHER,RETRO VIS STARTING PITCHER,RETRO HOM STARTING PITCHER",
+                "NYA196004120,BOS,NYA,2,5,roer001,zedb001,doej001,zedb001,roer001",
+                "NYA196004130,BOS,NYA,3,1,zedb001,roer001,,zedb001,roer001",
+                "NYA196004140,BOS,NYA,0,4,roer001,zedb001,,zedb001,roer001")
+            f.tbBtnWLS.PerformClick()
+
+            Dim st = "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/STATS"
+            Assert.Equal({"2", "1", "0"}, {Saved([Global].BBFile, st, "W"), Saved([Global].BBFile, st, "L"), Saved([Global].BBFile, st, "SV")})
+            Assert.Equal("1", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/STATS", "SV"))
+            ' the home team (retro NYA) won twice, once by a shutout, and lost once
+            Dim team = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/PITCH[3]")
+            Assert.Equal({"2", "1", "1", "1"}, {Field(team, 21), Field(team, 22), Field(team, 23), Field(team, 29)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TeamInitialsImportSetsRetroCodeOfMatchingTeam()
         Dim f = ShowImporter()
         Try
-            OpenCsv(f, "initials.csv", "RETRO TEAM INITIALS,COMMON TEAM INITIALS", "NYA,NYY", "BOS,XXX")
+            OpenCsv(f, "initials.csv", "RETRO TEAM INITIALS,COMMON TEAM INITIALS", "NY1,NYY", "BOS,XXX")
             f.tbBtnTeamInitials.PerformClick()
-            Assert.Equal("NYA", Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/TEAMINITIALS", "retro"))
+            Assert.Equal("NY1", Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/TEAMINITIALS", "retro"))
             Assert.Equal("", Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[2]/TEAMINITIALS", "retro"))
         Finally
             f.Dispose()
@@ -459,6 +497,35 @@ Public Class ImporterTests
             ' fields 14-19 are FSR, RPP, ARM, UZR, DPR and TZL (as the player editor shows them)
             Assert.Equal({"1", "2", "3", "4", "5", "7"}, Enumerable.Range(14, 6).Select(Function(n) Field(ss, n)).ToArray())
             Assert.Equal("0", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/STATS[5]"), 14))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FxImportWritesPitchMix()
+        Dim f = ShowImporter()
+        Try
+            OpenCsv(f, "fx.csv", "LAST,FIRST,FX FB SP,FX FB PCT,FX SL SP,FX PITCHOUT", "Roe,Rick,93,55,84,1")
+            f.tbBtnFX.PerformClick()
+            Dim lhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB")
+            Assert.Equal({"93", "55", "84", "0", "1"}, {Field(lhb, 32), Field(lhb, 33), Field(lhb, 34), Field(lhb, 35), Field(lhb, 47)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BRefHitImportAddsTotalsOfTheTickedColumns()
+        Dim f = ShowImporter()
+        Try
+            ' line 2 ticks the columns to use; the ID links the player for later imports
+            OpenCsv(f, "bref.csv", "LAST,FIRST,BREF ID,BREF H-G,BREF H-H,BREF H-AB", "x,x,FALSE,TRUE,FALSE,TRUE", "Doe,John,doejo01,150,115,400", "Nobody,Known,nob01,1,1,1")
+            f.tbBtnLahmanHit.PerformClick()
+            Dim lhp = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP")
+            Assert.Equal({"150", "400", "0"}, {Field(lhp, 15), Field(lhp, 5), Field(lhp, 1)})
+            Assert.Equal("doejo01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]", "bref"))
+            Assert.Contains("Nobody, Known", f.txtNameless.Text)
         Finally
             f.Dispose()
         End Try

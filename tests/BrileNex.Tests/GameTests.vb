@@ -1,0 +1,563 @@
+Imports System.Windows.Forms
+
+' The game board (frmGame): whole games played by the computer and by hand, resume, AutoPlay through
+' an inning, quitting, and rules of the AI coach and the board layout. Each test makes its own
+' small league and user file under the temp folder, sets the globals Form1 and frmGameOptions set,
+' opens the board and works it through its own buttons; no dialog is on any path.
+Public Class GameTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Folders As New List(Of String)
+
+    ' The leagues made for the test are removed with it.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each d In Folders
+            Try
+                Directory.Delete(d, True)
+            Catch ex As IOException
+            End Try
+        Next
+        Folders.Clear()
+    End Sub
+
+    Private Shared ReadOnly Settings As String() = {
+        "UpdateCheck=v1", "FbBrkBonus=2", "DeadBallEra=0", "UseAsPlayedSchedule=0", "IDDate=na", "SizePBPFont=10",
+        "SizePBPHighlight=10", "PBPDelay=0", "PBPDelayAutoPlay=0", "PBPDelaySchedule=0", "CompileStats=0", "DeleteStats=0",
+        "AutoPlace=1", "AutoHold=1", "DisplayFirst=1", "DisplayFielder=1", "DisplayPitcher=1", "DisplayPitcherPos=2",
+        "UseScheduleLineups=1", "ManualDiceRoll=0", "UseWeatherOuts=0", "UseInjuries=0", "UseBallStrikeInfluence=1",
+        "UseAutoPlayGraphics=0"}
+
+    ' The board reads pbp.xml, BallparkLocationGrid.XML and Pics\ from the program folder
+    ' (Application.StartupPath, the test host's folder here): the shipped ones are put there for the
+    ' test and removed afterwards (only what was not there before).
+    Private Shared Function PutProgramFiles() As List(Of String)
+        Dim made As New List(Of String)
+        Dim src As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim names As New List(Of String) From {"pbp.xml", "BallparkLocationGrid.XML"}
+        For Each p In Directory.GetFiles(Path.Combine(src, "Pics"), "*", SearchOption.AllDirectories)
+            names.Add(p.Substring(src.Length).TrimStart(Path.DirectorySeparatorChar))
+        Next
+        For Each n In names
+            Dim target As String = Path.Combine(Application.StartupPath, n)
+            Dim folder As String = Path.GetDirectoryName(target)
+            Do While Not Directory.Exists(folder)
+                Dim missing As String = folder
+                Do While Not Directory.Exists(Path.GetDirectoryName(missing))
+                    missing = Path.GetDirectoryName(missing)
+                Loop
+                Directory.CreateDirectory(missing)
+                made.Insert(0, missing)
+            Loop
+            If Not File.Exists(target) Then
+                File.Copy(Path.Combine(src, n), target)
+                made.Insert(0, target)
+            End If
+        Next
+        Return made
+    End Function
+
+    Private Shared Sub RemoveProgramFiles(made As List(Of String))
+        For Each p In made
+            If File.Exists(p) Then File.Delete(p) Else If Directory.Exists(p) Then Directory.Delete(p)
+        Next
+    End Sub
+
+    ' A league of 4 teams and a DEMO10 user file in a new folder; the globals of an opened league.
+    Private Shared Function NewLeague() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "brilenex-game-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Folders.Add(dir)
+        Dim bb As String = MakeLeague(dir, 4)
+        Dim u As New Text.StringBuilder("<USER><REGISTRATION><Registered></Registered><IDCode>DEMO10</IDCode><KeyCode></KeyCode><Version>1.0.0</Version></REGISTRATION><SETTINGS>")
+        For Each s In Settings
+            Dim kv = s.Split("="c)
+            u.Append("<" & kv(0) & If(kv(0) = "ManualDiceRoll", " displayRNonWinningPlayer=""0""", "") & ">" & kv(1) & "</" & kv(0) & ">")
+        Next
+        u.Append("</SETTINGS></USER>")
+        [Global].UserFile = Path.Combine(dir, "UserFile.xml")
+        File.WriteAllText([Global].UserFile, u.ToString)
+        [Global].xmlUser.Load([Global].UserFile)
+        [Global].BBFile = bb
+        [Global].xmlBB.Load(bb)
+        [Global].xmlBallparkGrid.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BallparkLocationGrid.XML"))
+        [Global].SchedString = "SCHEDDATA"
+        [Global].FilePath = dir & "\"
+        [Global].LeagueName = "Game League"
+        [Global].LeagueInitials = "GL"
+        [Global].LeagueCurrentRecord = 1
+        [Global].PlayerLast = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA").ChildNodes.Count
+        [Global].TeamCurrentRecord = 0
+        [Global].xmlStats.RemoveAll()
+        Return dir
+    End Function
+
+    ' Team 1 at team 2 with the lineups frmGameOptions hands over: fielders 11-18 bat 1-8 at positions
+    ' 2-9, the starter bats 9th, no DH; the 25 dressed players of each team.
+    Private Shared Sub PickGame(typeOfGame As String, programType As String, coach As String)
+        [Global].Visitor = 1
+        [Global].Home = 2
+        [Global].Dressed = 25
+        For k = 1 To 25
+            [Global].Rosters(1, k) = k
+            [Global].Rosters(2, k) = 25 + k
+        Next
+        For s = 1 To 8
+            [Global].VLineup(s) = 10 + s : [Global].VLineup(s + 10) = s + 1
+            [Global].HLineup(s) = 35 + s : [Global].HLineup(s + 10) = s + 1
+        Next
+        [Global].VLineup(9) = 1 : [Global].VLineup(19) = 1 : [Global].VLineup(10) = 1 : [Global].VLineup(20) = 1
+        [Global].HLineup(9) = 26 : [Global].HLineup(19) = 1 : [Global].HLineup(10) = 26 : [Global].HLineup(20) = 1
+        [Global].TypeOfGame = typeOfGame
+        [Global].StatsFile = If(typeOfGame = "SCHEDULE", "GL101", "")
+        [Global].SchedCurrentRecord = 1
+        [Global].SchedCurrentGame = 1
+        [Global].GameDate = #4/1/2026#
+        [Global].DayNight = 1
+        [Global].ProgramType = programType
+        [Global].VCoachFile = coach
+        [Global].HCoachFile = coach
+        [Global].BC = ""
+    End Sub
+
+    ' Shows the board and lets its start timer run (it acts on its fourth tick).
+    Private Shared Made As New List(Of String)
+
+    Private Shared Function OpenBoard() As frmGame
+        Made.AddRange(PutProgramFiles())
+        Dim f As New frmGame
+        f.Show()
+        Pump(1.5)
+        Return f
+    End Function
+
+    ' Closes the board and takes the program files away again.
+    Private Shared Sub CloseBoard(f As frmGame)
+        f.Dispose()
+        RemoveProgramFiles(Made)
+        Made.Clear()
+    End Sub
+
+    Private Shared Sub Pump(seconds As Double)
+        Dim t As Date = Now.AddSeconds(seconds)
+        Do While Now < t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ' Plays by hand: double-clicks the first choice of a shown play list, or clicks the shown
+    ' command button, until done() or the step limit.
+    Private Shared Sub PlayByHand(f As frmGame, done As Func(Of Boolean), maxSteps As Integer)
+        Dim dbl = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        For i = 1 To maxSteps
+            If done() Then Exit Sub
+            Application.DoEvents()
+            Dim acted As Boolean = False
+            For Each lb In {f.lstOStrategySteal, f.lstDStrategySteal, f.lstOStrategy3, f.lstOStrategy2, f.lstDStrategy2, f.lstOStrategy, f.lstDStrategy, f.lstResultNumber}
+                If lb.Visible AndAlso lb.Items.Count > 0 Then
+                    lb.SelectedIndex = 0
+                    dbl.Invoke(lb, {EventArgs.Empty})
+                    acted = True
+                    Exit For
+                End If
+            Next
+            If Not acted Then
+                For Each b In {f.btnBegin, f.btnGetCount, f.btnRollDice, f.btnRoll1, f.btnRunPlay, f.btnContinue, f.btnReset}
+                    If b.Visible Then b.PerformClick() : Exit For
+                Next
+            End If
+        Next
+    End Sub
+
+    Private Shared Function GamesFolder(dir As String) As String
+        Return Path.Combine(dir, "Game League", "Games")
+    End Function
+
+    Private Shared Function Field(f As frmGame, name As String) As Object
+        Return GetType(frmGame).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).GetValue(f)
+    End Function
+
+    Private Shared Sub SetField(f As frmGame, name As String, value As Object)
+        GetType(frmGame).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).SetValue(f, value)
+    End Sub
+
+    ' J1: a scheduled game played by the computer for both teams.
+    <Fact>
+    Public Sub AutoPlayGameWritesStatsFileAndMarksGamePlayed()
+        Dim dir As String = NewLeague()
+        PickGame("SCHEDULE", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            Assert.True(f.btnBegin.Visible)
+            f.btnBegin.PerformClick()
+            Assert.Equal("True", f.GameEnd)
+            Dim statsFile As String = Path.Combine(GamesFolder(dir), "T11-T22-GL101STATS.XGS")
+            Assert.True(File.Exists(statsFile), "no " & statsFile)
+            Dim x As New XmlDocument
+            x.Load(statsFile)
+            Assert.Equal("True", x.SelectSingleNode("/STATSDATA/SETTINGSDATA/WEATHER").Attributes("gameEnd").Value)
+            Assert.True(Val(x.SelectSingleNode("/STATSDATA/SETTINGSDATA/INNING").InnerText) >= 9)
+            Assert.True(x.SelectNodes("/STATSDATA/PLAYDATA").Count >= 51)
+            Dim league As New XmlDocument
+            league.Load([Global].BBFile)
+            Assert.Equal("0", league.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[1]/GAME[1]").Attributes("PLAY").Value)
+            Assert.Equal("1", league.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[1]/GAME[2]").Attributes("PLAY").Value)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J4: plate appearances played by hand for both teams (pitch choices, dice, next batter); each
+    ' play is added to the game's stats file.
+    <Fact>
+    Public Sub GamePlayedByHandRecordsEachPlay()
+        Dim dir As String = NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Try
+            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 12, 2000)
+            Dim saved As String = Directory.GetFiles(GamesFolder(dir), "*.XGM").Single()
+            Dim x As New XmlDocument
+            x.Load(saved)
+            Assert.True(x.SelectNodes("/STATSDATA/PLAYDATA").Count >= 12)
+            Assert.Equal("False", x.SelectSingleNode("/STATSDATA/SETTINGSDATA/WEATHER").Attributes("gameEnd").Value)
+            Assert.Equal("NORMAL", x.SelectSingleNode("/STATSDATA/TYPEOFGAME").Attributes("ProgramType").Value)
+            Assert.Equal("Human", x.SelectSingleNode("/STATSDATA/GAMEOPTIONS/VCOACH").InnerText)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J3: a game left unfinished is resumed from its .XGM file where it stopped and goes on in the
+    ' same file.
+    <Fact>
+    Public Sub ResumedGameGoesOnWhereItStopped()
+        Dim dir As String = NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        Dim saved As String
+        Dim plays As Integer
+        Dim inning As String
+        Try
+            PlayByHand(f, Function() Val(f.lblInning.Text) >= 2 And xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 10, 2000)
+            saved = [Global].StatsFile
+            plays = xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count
+            inning = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/INNING").InnerText.Trim
+        Finally
+            CloseBoard(f)
+        End Try
+
+        [Global].Visitor = 0
+        [Global].Home = 0
+        [Global].StatsFile = saved
+        [Global].BC = "RESUME"
+        xmlStats.Load(saved)
+        Dim g As frmGame = OpenBoard()
+        Try
+            Assert.Equal(1, CInt([Global].Visitor))
+            Assert.Equal(2, CInt([Global].Home))
+            Assert.Equal(inning, g.lblInning.Text)
+            Assert.Equal("Team1", g.lblScoreBoardV.Text.Trim)
+            PlayByHand(g, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= plays + 3, 500)
+            Dim x As New XmlDocument
+            x.Load(saved)
+            Assert.True(x.SelectNodes("/STATSDATA/PLAYDATA").Count >= plays + 3)
+        Finally
+            CloseBoard(g)
+        End Try
+    End Sub
+
+    ' J8: AutoPlay through inning 3 hands the game back to play by hand (the mode asked for) after
+    ' the third inning.
+    <Fact>
+    Public Sub AutoPlayThroughInningRevertsAfterThatInning()
+        Dim dir As String = NewLeague()
+        PickGame("EXHIBITION", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.AutoPlayThroughInning = 3
+            f.AutoPlayRevertTo = "NORMAL"
+            f.btnBegin.PerformClick()
+            Assert.Equal("NORMAL", [Global].ProgramType)
+            Assert.Equal("False", f.GameEnd)
+            Assert.Equal(4S, CShort(Field(f, "Inning")))
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J16: quitting a finished game clears the teams and closes the board.
+    <Fact>
+    Public Sub QuitAfterGameClosesBoard()
+        Dim dir As String = NewLeague()
+        PickGame("EXHIBITION", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.btnBegin.PerformClick()
+            Assert.Equal("True", f.GameEnd)
+            f.tbBtnExit.PerformClick()
+            Assert.True(f.IsDisposed)
+            Assert.Equal(0, CInt([Global].Visitor))
+            Assert.Single(Directory.GetFiles(GamesFolder(dir), "*.XGS"))
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' The AI fielding coach throws home on a runner from third late in the game only when the
+    ' score is tied; with a 5-0 lead it keeps its own choice.
+    <Fact>
+    Public Sub CoachThrowsThroughLateOnlyInTiedGame()
+        NewLeague()
+        PickGame("EXHIBITION", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.Runners(3) = 11
+            SetField(f, "RunnerBonus", CShort(10))
+            SetField(f, "SendRunner123", CShort(3))
+            SetField(f, "CBS", CShort(7))
+            f.Score(1, 1) = 5
+            f.lblScoreVT.Text = "5"
+            f.lblScoreHT.Text = "0"
+            Dim coachDThrow = GetType(frmGame).GetMethod("CoachDThrow", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            SetField(f, "Inning", CShort(6))
+            coachDThrow.Invoke(f, Nothing)
+            Dim early As String = Field(f, "DPlay2")
+            SetField(f, "Inning", CShort(8))
+            coachDThrow.Invoke(f, Nothing)
+            Assert.Equal("Cut Throw", early)
+            Assert.Equal(early, Field(f, "DPlay2"))
+            f.Score(1, 1) = 0
+            f.lblScoreVT.Text = "0"
+            coachDThrow.Invoke(f, Nothing)
+            Assert.Equal("Throw Through", Field(f, "DPlay2"))
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' The defense panel goes to the fielding team's lineup table and spans its rows there.
+    <Fact>
+    Public Sub DefensePanelMovesToFieldingTeam()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            Assert.Same(f.tblHomeNew, f.tblDefense.Parent)
+            PlayByHand(f, Function() f.tblDefense.Parent Is f.tblVisitorNew, 2000)
+            Assert.Same(f.tblVisitorNew, f.tblDefense.Parent)
+            Assert.Equal(15, f.tblVisitorNew.GetRowSpan(f.tblDefense))
+            Assert.Equal(6, f.tblVisitorNew.GetColumn(f.tblDefense))
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' The play-by-play milestones name ordinals in words.
+    <Fact>
+    Public Sub OrdinalsInWords()
+        Assert.Equal("first", NumToWord(1))
+        Assert.Equal("twelfth", NumToWord(12))
+        Assert.Equal("twentieth", NumToWord(20))
+        Assert.Equal("twenty-first", NumToWord(21))
+        Assert.Equal("one hundred third", NumToWord(103))
+    End Sub
+
+    Private Shared Function Zeros(n As Integer) As String
+        Dim sb As New System.Text.StringBuilder
+        For i = 0 To n - 1
+            sb.Append("0~")
+        Next
+        Return sb.ToString
+    End Function
+
+    Private Shared Function MakeLeague(folder As String, nTeams As Integer) As String
+        Dim base401 = Zeros(401), b11 = Zeros(11), b13 = Zeros(13), b41 = Zeros(41)
+        Dim w As New System.Text.StringBuilder
+        Dim L = Sub(s As String) w.AppendLine(s)
+        Dim sits() As String = {"000", "100", "010", "001", "110", "101", "011", "111"}
+        Dim perTeam As Integer = 25
+        Dim nPlayers As Integer = nTeams * perTeam
+        L("<?xml version='1.0' encoding='ISO-8859-1'?>")
+        L("<LEAGUEDATA version=""3.1"">")
+        L("  <SEASON>2026</SEASON>")
+        L("  <COPYRIGHT>2026</COPYRIGHT>")
+        L("  <LEAGUE num=""1"" name=""Game League"" locked=""NO"" initials=""GL"" wildCardLg1=""0"" wildCardLg2=""0"">")
+        L("    <DIVISIONS>")
+        For i = 1 To 8 : L("      <DIVISION num=""" & i & """>" & If(i = 1, "East", "") & "</DIVISION>") : Next
+        L("    </DIVISIONS>")
+        L("    <BASELINES>")
+        L("      <LGBASELINE>" & base401 & "</LGBASELINE>")
+        Dim coachBlock = Sub(indent As String, ibb As String)
+                             L(indent & "<BUNT inning=""1"" out1=""0"" proficiency=""0"">")
+                             For Each s In sits : L(indent & "  <SIT" & s & ">" & b11 & "</SIT" & s & ">") : Next
+                             L(indent & "</BUNT>")
+                             L(indent & "<HITRUN out1=""0"" proficiency=""0"" runnerProficiency=""0"" out2=""0"">")
+                             For Each s In sits : L(indent & "  <SIT" & s & ">" & b11 & "</SIT" & s & ">") : Next
+                             L(indent & "  <COUNT>" & b13 & "</COUNT>")
+                             L(indent & "</HITRUN>")
+                             L(indent & "<STEAL out0=""0"" out1=""0"" out2=""0"" proficiency=""0"">")
+                             For Each s In sits : L(indent & "  <SIT" & s & ">" & b11 & "</SIT" & s & ">") : Next
+                             L(indent & "  <COUNT>" & b13 & "</COUNT>")
+                             L(indent & "</STEAL>")
+                             L(indent & "<RUN out0=""0"" out1=""0"" out2=""0"" proficiency=""0"" tot=""0"">")
+                             L(indent & "  <PROFICIENCY>" & b11 & "</PROFICIENCY>")
+                             L(indent & "</RUN>")
+                             L(indent & "<DEFENSE>")
+                             For Each s In {"IN001", "IN101", "IN011", "IN111", "POSITIONFIELDERS", "HOLD1", "HOLD2", "HOLD3"}
+                                 L(indent & "  <" & s & ">" & b11 & "</" & s & ">")
+                             Next
+                             L(indent & "</DEFENSE>")
+                             L(indent & "<PITCHING>")
+                             L(indent & "  <STARTER>" & b11 & "</STARTER>")
+                             L(indent & "  <CLOSER>" & b11 & "</CLOSER>")
+                             L(indent & "  <IBB>" & ibb & "</IBB>")
+                             L(indent & "</PITCHING>")
+                         End Sub
+        coachBlock("      ", b11)
+        L("    </BASELINES>")
+        For t = 1 To 80
+            Dim named As Boolean = t <= nTeams
+            L("    <TEAMDATA num=""" & t & """ optionInn=""9"" optionDH=""N"" optionFat=""pitches"" optionDress=""25"" optionInj=""Y"" optionInningsDoubleHeader=""9"">")
+            L("      <TEAMNAME>" & If(named, "Team" & t, "") & "</TEAMNAME>")
+            L("      <TEAMINITIALS retro="""">" & If(named, "T" & t, "") & "</TEAMINITIALS>")
+            L("      <CITY>" & If(named, "City" & t, "") & "</CITY>")
+            L("      <NICKNAME>" & If(named, "Nick" & t, "") & "</NICKNAME>")
+            L("      <LEAGUE>1</LEAGUE>")
+            L("      <NUMBER>" & t & "</NUMBER>")
+            L("      <BGKOLOR>16777215</BGKOLOR>")
+            L("      <FGKOLOR alt=""0"">255</FGKOLOR>")
+            L("      <HELMET></HELMET>")
+            L("      <LOGO></LOGO>")
+            L("      <STADIUM picFile="""">")
+            L("        <NAME>Park" & t & "</NAME>")
+            L("        <FENCECOLOR>0</FENCECOLOR>")
+            L("        <HOT>90</HOT><COLD>40</COLD><WIND>0</WIND><PRECIPITATION>0</PRECIPITATION><TURF>0</TURF>")
+            For Each ln In "ABCDEFGHIJKLMNO"
+                L("        <DIMENSIONS lane=""" & ln & """ height=""1"" shade=""0"" distance=""0"">15</DIMENSIONS>")
+            Next
+            L("        <WEATHER StType=""0"">")
+            For m = 1 To 12
+                L("          <MONTH num=""" & m & """ THi=""80"" TLo=""60"" TAvg=""70"" Rain=""0"" Wind=""0""></MONTH>")
+            Next
+            L("        </WEATHER>")
+            L("      </STADIUM>")
+            L("      <PLAYERS>")
+            For k = 1 To 100
+                Dim p As Integer = If(named And k <= perTeam, (t - 1) * perTeam + k, 0)
+                L("        <PLAYER num=""" & k & """ retro=""" & If(p > 0, "p" & p, "0") & """ active=""" & If(p > 0, "Y", "N") & """ fatigue=""0"" sfatigue=""0"" lastplayed=""0"">" & p & "</PLAYER>")
+            Next
+            L("      </PLAYERS>")
+            L("      <LINEUPS>")
+            For n = 1 To 10
+                L("        <LINEUP num=""" & n & """ name=""" & If(named And n = 1, "Main", "") & """ freqL=""0"" freqR=""0"" frqL=""0"" frqR=""0"">")
+                For s = 1 To 9
+                    ' fielders 11..19 of the team play positions 2..9 and DH-less slot 9 is the pitcher
+                    Dim p As Integer = 0, pos As Integer = 0
+                    If named And n = 1 Then
+                        If s <= 8 Then p = (t - 1) * perTeam + 10 + s : pos = s + 1 Else p = (t - 1) * perTeam + 1 : pos = 1
+                    End If
+                    L("          <SLOT num=""" & s & """ pos=""" & pos & """>" & If(p > 0, "p" & p, "0") & "</SLOT>")
+                Next
+                L("        </LINEUP>")
+            Next
+            L("      </LINEUPS>")
+            L("      <ROTATION days=""5"">")
+            For n = 1 To 20
+                L("        <PITCHER num=""" & n & """>" & If(named And n <= 5, "p" & ((t - 1) * perTeam + n), "0") & "</PITCHER>")
+            Next
+            L("      </ROTATION>")
+            L("      <COACH name="""">")
+            L("        <TMBASELINE>" & base401 & "</TMBASELINE>")
+            coachBlock("        ", b13)
+            L("      </COACH>")
+            L("    </TEAMDATA>")
+        Next
+        L("  </LEAGUE>")
+        For Each sd In {"SCHEDDATA", "SCHEDDATAB"}
+            L("  <" & sd & " jump=""1"">")
+            L("    <SEASON>2026</SEASON>")
+            L("    <BEGINDATE>4/1/2026 12:00:00 AM</BEGINDATE>")
+            L("    <ENDDATE>4/1/2027 12:00:00 AM</ENDDATE>")
+            L("    <FIRSTGAME>1</FIRSTGAME>")
+            L("    <PLAYTHROUGH>1</PLAYTHROUGH>")
+            For d = 1 To 365
+                Dim dt As Date = #4/1/2026#.AddDays(d - 1)
+                L("    <TODAY NUM=""" & d & """ THISDATE=""" & dt.ToString("M/d/yyyy") & " 12:00:00 AM"">")
+                If d = 1 Then
+                    For g = 1 To nTeams \ 2
+                        L("      <GAME NUM=""" & g & """ VIS=""" & (2 * g - 1) & """ HOM=""" & (2 * g) & """ PLAY=""1"" DAYNIGHT=""1"" vLineup="""" hLineup="""">GL" & g & "01</GAME>")
+                    Next
+                End If
+                L("    </TODAY>")
+            Next
+            L("  </" & sd & ">")
+        Next
+        L("  <PLAYERDATA hit=""1"" pit=""1"" fld1=""1"" fld2=""1"" fld3=""1"" fld4=""1"" fld5=""1"" fld6=""1"" fld7=""1"" fld8=""1"" fld9=""1"">")
+        Dim batCard As String = "10~0~47~23~13~17~58~43~18~64~19~44~48~"
+        Dim pitCard As String = "10~0~43~53~63~58~11~21~22~57~64~44~13~"
+        Dim fldCard As String = "8~0~53~63~64~17~56~59~18~66~65~54~55~"
+        Dim cnt As String = "c0-0=""30"" c0-1=""45"" c0-2=""55"" c1-0=""65"" c1-1=""75"" c1-2=""82"" c2-0=""87"" c2-1=""92"" c2-2=""95"" c3-0=""97"" c3-1=""98"" c3-2=""99"" cpit=""4"""
+        For p = 1 To nPlayers
+            Dim k As Integer = (p - 1) Mod perTeam + 1
+            Dim isP As Boolean = k <= 10
+            Dim fpos As Integer = If(isP, 1, If(k <= 18, k - 9, (k - 19) Mod 8 + 2))
+            L("    <PLAYER num=""" & p & """ first=""F" & p & """ last=""Player" & p & """ MLB=""T" & ((p - 1) \ perTeam + 1) & """ MLB2="""" MLB3="""" pos1=""" & If(isP, 1, 0) & """ pos2=""0"" pos3=""0"" pos4=""0"" pos5=""0"" pos6=""0"" pos7=""0"" pos8=""0"" pos9=""0"" retro=""p" & p & """ bats=""" & If(p Mod 3 = 0, "L", "R") & """ throws=""" & If(p Mod 4 = 0, "L", "R") & """ arm=""0"" status1=""N"" status2=""A"" status3=""A"" status4=""A"" status5=""A"" inj=""+0"" league=""GL"" season=""2026"" age=""27"" armC=""+5"">")
+            L("      <COUNT " & cnt & "></COUNT>")
+            L("      <COUNTB " & cnt & "></COUNTB>")
+            L("      <MATCH LPw=""3"" LP=""8"" LC=""12"" L1B=""20"" L2B=""30"" L3B=""38"" LSS=""48"" LLF=""58"" LCF=""68"" LRF=""78"" LvsP=""96"" LPrk=""99"" RPw=""3"" RP=""8"" RC=""12"" R1B=""20"" R2B=""30"" R3B=""38"" RSS=""48"" RLF=""58"" RCF=""68"" RRF=""78"" RvsP=""96"" RPrk=""99""></MATCH>")
+            L("      <PITCH hold=""+0"" clutch=""+0"" enduranceRelief=""3"" enduranceStart=""7"" pitchCountRelief=""35"" pitchCountStart=""100"" closer=""+0"" bb1="""" bb2="""">")
+            For Each r In {"vsLHBFast", "vsLHBBrk", "vsRHBFast", "vsRHBBrk"}
+                L("        <" & r & ">" & If(isP, pitCard, b13) & "</" & r & ">")
+            Next
+            L("        <STATSvsLHB>" & b13 & "</STATSvsLHB>")
+            L("        <STATSvsRHB>" & b13 & "</STATSvsRHB>")
+            L("      </PITCH>")
+            L("      <HIT run=""10"" jump=""5"" steal=""5"" clutch=""+0"" LPull=""+0"" RPull=""+0"">")
+            For Each r In {"vsLHP", "vsLIF", "vsLOF", "vsLPwr", "vsRHP", "vsRIF", "vsROF", "vsRPwr", "Bunt", "HnR"}
+                L("        <" & r & ">" & batCard & "</" & r & ">")
+            Next
+            L("        <STATSvsLHP>" & base401 & "</STATSvsLHP>")
+            L("        <STATSvsRHP>" & base401 & "</STATSvsRHP>")
+            L("        <STATSLg>" & base401 & "</STATSLg>")
+            L("      </HIT>")
+            L("      <FIELD>")
+            For n = 1 To 9
+                Dim extra As String = If(n = 2, " callGame=""+0"" armByPos=""+5""", If(n >= 7, " armByPos=""+5""", ""))
+                L("       <POS pos=""" & n & """" & extra & ">" & If(n = fpos, fldCard, b13) & "</POS>")
+            Next
+            For n = 1 To 9
+                L("       <STATS pos=""" & n & """" & If(n = 2, " cERA=""0""", "") & ">" & b41 & "</STATS>")
+            Next
+            L("      </FIELD>")
+            L("      <STATS ERA=""NaN"" G=""" & If(isP, 10, 0) & """ IP=""0"" GS=""" & If(isP And k <= 5, 6, 0) & """ W=""0"" L=""0"" SV=""0"" HA=""0"" BBA=""0"" SOA=""0"" HRA=""0"" AVG=""0"" OBP=""0"" SLG=""0"" OPS=""0"" AB=""0"" DO=""0"" TR=""0"" HR=""0"" RBI=""0"" SB=""0"" CS=""0"" BB=""0"" SO=""0""></STATS>")
+            L("      <NOTES></NOTES>")
+            L("    </PLAYER>")
+        Next
+        L("  </PLAYERDATA>")
+        L("  <STATSDATA notes="""">")
+        L("    <TEAMDATA>")
+        For t = 1 To 80
+            L("      <TEAM num=""" & t & """ name="""" teaminitials="""" streak=""" & b11 & """ lastcompiled=""1"">")
+            L("        <STATS>" & base401 & "</STATS>")
+            L("      </TEAM>")
+        Next
+        L("    </TEAMDATA>")
+        L("    <PLAYERDATA>")
+        For p = 1 To nPlayers
+            L("      <STATS num=""" & p & """ first=""F" & p & """ last=""Player" & p & """ retro=""p" & p & """ team=""0"">")
+            L("        <TOTAL>" & base401 & "</TOTAL>")
+            L("      </STATS>")
+        Next
+        L("    </PLAYERDATA>")
+        L("    <LGDATA>")
+        L("      <STATS>" & base401 & "</STATS>")
+        L("    </LGDATA>")
+        L("  </STATSDATA>")
+        L("</LEAGUEDATA>")
+        Directory.CreateDirectory(Path.Combine(folder, "Game League", "Games"))
+        Dim bbPath As String = Path.Combine(folder, "GameLeague.X4BB")
+        File.WriteAllText(bbPath, w.ToString, System.Text.Encoding.GetEncoding("ISO-8859-1"))
+        Return bbPath
+    End Function
+End Class

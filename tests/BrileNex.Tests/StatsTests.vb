@@ -1,0 +1,463 @@
+Imports System.Windows.Forms
+
+' The statistics jobs (frmStats and module stuff), run on a small league built here: teams 1 and 2
+' ("AA", "BB") with 25 players each (11 pitchers, 14 fielders), a lineup and a rotation held as
+' retro codes, and two games on day 1.
+Public Class StatsTests
+
+    Private Shared ReadOnly Zeros As String = String.Concat(Enumerable.Repeat("0~", 401))
+
+    Private Shared Function Folder() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "brilenex-stats-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ' Builds the league in xmlBB, saves it as BBFile in folder d and sets the globals the
+    ' program sets when it opens a league.
+    Private Shared Sub NewLeague(d As String)
+        Dim x As New XmlDocument
+        Dim root As XmlElement = x.AppendChild(x.CreateElement("LEAGUEDATA"))
+        Dim lg As XmlElement = Add(root, "LEAGUE")
+        lg.SetAttribute("name", "Test League") : lg.SetAttribute("initials", "TL")
+        Add(root, "SEASON").InnerText = "2026"
+        Dim divs As XmlElement = Add(lg, "DIVISIONS")
+        For i As Integer = 1 To 8
+            Add(divs, "DIVISION").InnerText = If(i = 1, "East", "")
+        Next
+        Dim pdata As XmlElement = Add(root, "PLAYERDATA")
+        Dim p As Integer = 0
+        For t As Integer = 1 To 80
+            Dim team As XmlElement = Add(lg, "TEAMDATA")
+            team.SetAttribute("optionDress", "25")
+            Dim ini As String = If(t = 1, "AA", If(t = 2, "BB", ""))
+            Add(team, "TEAMNAME").InnerText = If(ini = "", "", "Team " & ini)
+            Add(team, "TEAMINITIALS").InnerText = ini
+            Add(team, "FGKOLOR").InnerText = "0"
+            Add(team, "BGKOLOR").InnerText = "16777215"
+            Add(team, "LOGO").InnerText = ""
+            Dim players As XmlElement = Add(team, "PLAYERS")
+            Dim lineups As XmlElement = Add(team, "LINEUPS")
+            Dim rotation As XmlElement = Add(team, "ROTATION")
+            For s As Integer = 1 To 100
+                Dim slot As XmlElement = Add(players, "PLAYER")
+                slot.SetAttribute("active", "N") : slot.SetAttribute("fatigue", "0")
+                slot.InnerText = "0"
+                If ini <> "" And s <= 25 Then
+                    p += 1
+                    slot.InnerText = p.ToString
+                    Dim pl As XmlElement = Add(pdata, "PLAYER")
+                    pl.SetAttribute("first", "F" & p) : pl.SetAttribute("last", "L" & p)
+                    pl.SetAttribute("retro", "r" & p) : pl.SetAttribute("MLB", ini)
+                    pl.SetAttribute("status1", "N")
+                    Dim pitch As XmlElement = Add(pl, "PITCH")
+                    pitch.SetAttribute("pitchCountStart", "100") : pitch.SetAttribute("pitchCountRelief", "30")
+                    pitch.SetAttribute("enduranceStart", "7") : pitch.SetAttribute("enduranceRelief", "2")
+                    Dim field As XmlElement = Add(pl, "FIELD")
+                    ' Slots 1-11 pitch, 12-13 catch, 14-19 play the infield, 20-25 the outfield.
+                    Dim pos As Integer = If(s <= 11, 1, If(s <= 13, 2, If(s <= 19, 3 + (s - 14) Mod 4, 7 + (s - 20) Mod 3)))
+                    For f As Integer = 1 To 9
+                        Add(field, "POS").InnerText = If(f = pos, "5~" & (100 - s) & "~", "0~0~")
+                    Next
+                End If
+            Next
+            For l As Integer = 1 To 10
+                Dim lu As XmlElement = Add(lineups, "LINEUP")
+                For s As Integer = 1 To 9
+                    ' Lineup 1: the starter (slot 1) and players 12 to 19 of the team.
+                    Add(lu, "SLOT").InnerText = If(ini <> "" And l = 1, "r" & (p - 25 + If(s = 1, 1, s + 10)), "0")
+                Next
+            Next
+            For r As Integer = 1 To 20
+                ' Rotation: the first five pitchers.
+                Add(rotation, "PITCHER").InnerText = If(ini <> "" And r <= 5, "r" & (p - 25 + r), "")
+            Next
+        Next
+        For Each sched As String In {"SCHEDDATA", "SCHEDDATAB"}
+            Dim sd As XmlElement = Add(root, sched)
+            Add(sd, "PLAYTHROUGH").InnerText = "365"
+            For dday As Integer = 1 To 365
+                Dim today As XmlElement = Add(sd, "TODAY")
+                today.SetAttribute("THISDATE", New Date(2026, 1, 1).AddDays(dday - 1).ToString("M/d/yyyy"))
+                If dday = 1 Then
+                    For g As Integer = 1 To 2
+                        Dim game As XmlElement = Add(today, "GAME")
+                        game.SetAttribute("VIS", If(g = 1, "1", "2")) : game.SetAttribute("HOM", If(g = 1, "2", "1"))
+                        game.SetAttribute("PLAY", "0")
+                        game.InnerText = "TL-2026010" & g
+                    Next
+                End If
+            Next
+        Next
+        xmlBB = x
+        BBFile = Path.Combine(d, "Test.X4BB")
+        FilePath = d & "\"
+        LeagueName = "Test League"
+        PlayerLast = CShort(p)
+        LeagueCurrentRecord = 1
+        SchedString = "SCHEDDATA"
+        For t As Integer = 1 To 80
+            TeamInitials(t) = x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t & "]/TEAMINITIALS").InnerText
+            TeamNames(t) = x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t & "]/TEAMNAME").InnerText
+        Next
+        stuff.ResetStats(New ToolStripTextBox, New ToolStripProgressBar, True)
+    End Sub
+
+    Private Shared Function Add(parent As XmlNode, name As String) As XmlElement
+        Return CType(parent.AppendChild(parent.OwnerDocument.CreateElement(name)), XmlElement)
+    End Function
+
+    Private Shared Function Stats(ParamArray pairs() As Integer) As Integer()
+        Dim a(400) As Integer
+        For i As Integer = 0 To pairs.Length - 1 Step 2
+            a(pairs(i)) = pairs(i + 1)
+        Next
+        Return a
+    End Function
+
+    ' The league report the statistics window last wrote (tmp.htm in the start folder).
+    Private Shared Function Report() As String
+        Return File.ReadAllText(Path.Combine(Application.StartupPath, "tmp.htm"))
+    End Function
+
+    Private Shared Sub Invoke(f As Form, handler As String)
+        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ' Standings: wins, losses, percentage, games behind, last ten, streak, runs, home/road.
+    <Fact>
+    Public Sub StandingsShowRecordsGamesBehindAndStreaks()
+        NewLeague(Folder())
+        ' G 71, W 81, L 82, runs 31 + 131, runs allowed 62, home W/L 381/382, road W/L 281/282.
+        stuff.PutStat(True, 1, Stats(71, 10, 81, 7, 82, 3, 31, 20, 131, 5, 62, 18, 381, 4, 382, 1, 281, 3, 282, 2), Stats(), "")
+        stuff.PutStat(True, 2, Stats(71, 10, 81, 3, 82, 7, 31, 18, 62, 25, 381, 2, 382, 3, 281, 1, 282, 4), Stats(), "")
+        CType(xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/TEAMDATA/TEAM[1]"), XmlElement).SetAttribute("streak", "1~1~2~1~1~1~2~1~1~1~3~")
+
+        Using f As New frmStats
+            Invoke(f, "tbBtnStandings_Click")
+            Dim html As String = f.TextBox1.Text
+            Assert.Contains("<h4>Test League Standings 2026</h4>", html)
+            Assert.Contains("<tr><td colspan='2'>Team AA</td><td>7</td><td>3</td><td>.700</td><td>---</td><td>8-2</td><td>W3</td><td>25</td><td>18</td><td>4</td><td>1</td><td>3</td><td>2</td></tr>", html)
+            Assert.Contains("<tr><td colspan='2'>Team BB</td><td>3</td><td>7</td><td>.300</td><td>4</td>", html)
+            Assert.True(html.IndexOf("Team AA") < html.IndexOf("Team BB"))
+            Assert.Equal(html.TrimEnd(), File.ReadAllText(Path.Combine(Application.StartupPath, "tmp.htm")).TrimEnd())
+        End Using
+    End Sub
+
+    ' Team season stats: a fielder's batting line from his season total.
+    <Fact>
+    Public Sub SeasonStatsShowBattingLine()
+        NewLeague(Folder())
+        TeamCurrentRecord = 1
+        ' Player 14 (first base): G 3, PA 12 (40), BB 2 (44), R 2 (31), singles 3 (19), double 1 (29).
+        stuff.PutStat(False, 14, Stats(71, 3, 40, 12, 44, 2, 31, 2, 19, 3, 29, 1), Stats(71, 3, 40, 12, 44, 2, 31, 2, 19, 3, 29, 1), "AA")
+
+        Using f As New frmStats
+            f.mnuShowStats.PerformClick()
+            Assert.Contains("<td class='left' colspan='3'>L14, F14</td><TD>3</TD><TD>0</TD><TD>10</TD><TD>2</TD><TD>4</TD><TD>5</TD><TD>1</TD><TD>0</TD><TD>0</TD>", f.TextBox1.Text)
+            Assert.DoesNotContain("L15, F15", f.TextBox1.Text)
+        End Using
+    End Sub
+
+    ' Hitting editor, Save: the typed figures are stored for the team and in the season total,
+    ' shown again, and the player's other figures are kept.
+    <Fact>
+    Public Sub HandEditedBattingIsSavedAndShown()
+        NewLeague(Folder())
+        TeamCurrentRecord = 1
+        ' Player 14 has 30 outs pitched (index 70) from before.
+        stuff.PutStat(False, 14, Stats(70, 30), Stats(70, 30), "AA")
+
+        Using f As New frmStats
+            For i As Integer = 1 To 25
+                f.cboPlayer.Items.Add("F" & i & " L" & i)
+            Next
+            f.cboPlayer.SelectedIndex = 13
+            f.txtStatGtot.Text = "5"
+            f.txtStatABL.Text = "10"
+            f.txtStatHitsL.Text = "4"
+            f.txtStatDOL.Text = "1"
+            Invoke(f, "btnSaveHandStats_Click")
+            Assert.Equal("5", f.txtStatGtot.Text)
+            Assert.Equal("10", f.txtStatABtot.Text)
+            Assert.Equal("4", f.txtStatHitstot.Text)
+            Assert.Equal("1", f.txtStatDOL.Text)
+        End Using
+
+        Dim saved As New XmlDocument
+        saved.Load(BBFile)
+        For Each el As String In {"TOTAL", "AA"}
+            Dim v() As String = saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[14]/" & el).InnerText.Split("~"c)
+            Assert.Equal({"5", "10", "3", "1", "30"}, {v(71), v(80), v(19), v(29), v(70)})
+        Next
+    End Sub
+
+    ' League batting stats: one row per team from the team totals.
+    <Fact>
+    Public Sub LeagueBattingShowsTeamTotals()
+        NewLeague(Folder())
+        ' G 71, AB 80 + 180, R 31, singles 19 + 119, doubles 29, home run 49, walks 44 + 144.
+        stuff.PutStat(True, 1, Stats(71, 10, 80, 30, 180, 8, 31, 5, 19, 6, 119, 2, 29, 2, 49, 1, 44, 3, 144, 1), Stats(), "")
+
+        Using f As New frmStats
+            Invoke(f, "HittingToolStripMenuItem_Click")
+            Assert.Contains("<td class='left' colspan='3'>Team AA</td><td>10</td><td>38</td><td>5</td><td>11</td><td>16</td><td>2</td><td>0</td><td>1</td><td>0</td><td>4</td>", Report())
+        End Using
+    End Sub
+
+    ' League leaders (hitting): the player with the most hits heads the hits column.
+    <Fact>
+    Public Sub LeadersPutMostHitsFirst()
+        NewLeague(Folder())
+        ' Both teams have played 5 games (team G, 71). Player 14: 9 hits in 20 at bats; player
+        ' 30 (team BB): 5 in 20.
+        stuff.PutStat(True, 1, Stats(71, 5), Stats(), "")
+        stuff.PutStat(True, 2, Stats(71, 5), Stats(), "")
+        stuff.PutStat(False, 14, Stats(71, 5, 40, 20, 80, 20, 19, 9), Stats(71, 5, 40, 20, 80, 20, 19, 9), "AA")
+        stuff.PutStat(False, 30, Stats(71, 5, 40, 20, 80, 20, 19, 5), Stats(71, 5, 40, 20, 80, 20, 19, 5), "BB")
+
+        Using f As New frmStats
+            f.chkQualifiers.Checked = False
+            Invoke(f, "HittingToolStripMenuItem1_Click")
+            Dim html As String = Report()
+            Dim first As Integer = html.IndexOf("L14, F")
+            Assert.True(first > 0)
+            Assert.True(first < html.IndexOf("L30, F"))
+            Assert.Contains(".450", html)
+        End Using
+    End Sub
+
+    ' Special report, hitting, for the checked team only.
+    <Fact>
+    Public Sub SpecialHittingReportListsCheckedTeamOnly()
+        NewLeague(Folder())
+        stuff.PutStat(False, 14, Stats(71, 5, 40, 22, 44, 2, 19, 9), Stats(71, 5, 40, 22, 44, 2, 19, 9), "AA")
+        stuff.PutStat(False, 30, Stats(71, 5, 40, 20, 19, 5), Stats(71, 5, 40, 20, 19, 5), "BB")
+        Dim teams(80) As Boolean
+        teams(1) = True
+        Dim tb As New TextBox
+
+        stuff.SpecStatsHTMLHit(New ToolStripProgressBar, tb, New WebBrowser, New CheckBox, New CheckBox, New CheckBox, teams)
+
+        Assert.Contains("<td class='left' colspan='3'>L14, F</td><TD>AA</TD><TD>5</TD><TD>0</TD><TD>20</TD>", tb.Text)
+        Assert.DoesNotContain("L30", tb.Text)
+    End Sub
+
+    ' Extracted reports, "Game Results": a bar per day from the compiled game files, the score
+    ' difference as its height and the result as its label.
+    <Fact>
+    Public Sub GameResultsChartShowsScoreDifferences()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        ' Day 1, game 1: AA (1) at BB (2) wins 5-2; game 2: BB at AA, AA loses 1-4. The line
+        ' scores start at field 1.
+        File.WriteAllText(Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGC"), "<STATSDATA><SCORE><VIS>0~2~0~3~</VIS><HOM>0~0~2~0~</HOM></SCORE></STATSDATA>")
+        File.WriteAllText(Path.Combine(games, "BB2-AA1-TL-20260102STATS.XGC"), "<STATSDATA><SCORE><VIS>0~4~0~0~</VIS><HOM>0~0~0~1~</HOM></SCORE></STATSDATA>")
+        Dim teams(80) As Boolean
+        teams(1) = True
+
+        Using f As New frmStats
+            f.GetType().GetMethod("ExtractedGameResults", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {teams})
+            Dim html As String = f.TextBox1.Text
+            Assert.Contains("<H4>Team AA 2026 (0-0)</H4>", html)
+            Assert.Contains("data:[3,", html)
+            Assert.Contains("labels:['1/1/2026 Win @ BB 5-2',", html)
+            Assert.Contains("backgroundColor:['limegreen',", html)
+            ' The label list ends the last label with one quote, so the page's script runs.
+            Assert.Contains("'12/31/2026 '],", html)
+        End Using
+    End Sub
+
+    ' A compiled game file with the parts the mini box score reads (no plays).
+    Private Shared Sub GameFile(games As String, name As String, vis As Integer, hom As Integer, visLine As String, homLine As String)
+        Dim ini() As String = {"", "AA", "BB"}
+        Dim x As String = "<STATSDATA version=""1.4""><LEAGUENUMBER>1</LEAGUENUMBER><LEAGUENAME>Test League</LEAGUENAME>" &
+            "<VISITTEAMS>Team " & ini(vis) & "</VISITTEAMS><VISITTEAM>" & vis & "</VISITTEAM><VISITINITIALS>" & ini(vis) & "</VISITINITIALS>" &
+            "<HOMETEAMS>Team " & ini(hom) & "</HOMETEAMS><HOMETEAM>" & hom & "</HOMETEAM><HOMEINITIALS>" & ini(hom) & "</HOMEINITIALS>" &
+            "<GAMEDATE num=""1"" daynight=""D"">1/1/2026</GAMEDATE><GAMEOPTIONS><DRESSED>25</DRESSED><FATIGUE>pitches</FATIGUE></GAMEOPTIONS>" &
+            "<SETTINGSDATA><CBS>0</CBS></SETTINGSDATA>"
+        For t As Integer = 1 To 2
+            x &= "<TEAMDATA stats="""">"
+            For n As Integer = 1 To 10
+                x &= "<STARTINGLINEUPNUMBER POS=""0"">0</STARTINGLINEUPNUMBER>"
+            Next
+            x &= "</TEAMDATA>"
+        Next
+        x &= "<SCORE><VIS>" & visLine & "</VIS><HOM>" & homLine & "</HOM></SCORE></STATSDATA>"
+        File.WriteAllText(Path.Combine(games, name), x)
+    End Sub
+
+    ' Mini box score, next and previous game of the team: "previous" shows that game.
+    <Fact>
+    Public Sub MiniBoxScorePreviousShowsPreviousGame()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        GameFile(games, "AA1-BB2-TL-20260101STATS.XGC", 1, 2, "0~2~0~3~", "0~0~2~0~")
+        GameFile(games, "BB2-AA1-TL-20260102STATS.XGC", 2, 1, "0~4~0~0~", "0~0~0~1~")
+        TeamCurrentRecord = 1
+        SchedCurrentRecord = 1
+        SchedCurrentGame = 0
+
+        Using f As New frmStats
+            Dim nextClick = f.GetType().GetMethod("tbBtnBoxNext_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim prevClick = f.GetType().GetMethod("tbBtnBoxPrev_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            nextClick.Invoke(f, {f.tbBtnBoxMiniNext, EventArgs.Empty})
+            Assert.Contains("<TITLE>AA 5 at BB 2</TITLE>", f.TextBox1.Text)
+            nextClick.Invoke(f, {f.tbBtnBoxMiniNext, EventArgs.Empty})
+            Assert.Contains("<TITLE>BB 4 at AA 1</TITLE>", f.TextBox1.Text)
+            prevClick.Invoke(f, {f.tbBtnBoxMiniPrev, EventArgs.Empty})
+            Assert.Contains("<TITLE>AA 5 at BB 2</TITLE>", f.TextBox1.Text)
+        End Using
+    End Sub
+
+    ' Pitching editor, Save: innings are kept as outs, and the figures are shown again.
+    <Fact>
+    Public Sub HandEditedPitchingIsSavedAndShown()
+        NewLeague(Folder())
+        TeamCurrentRecord = 1
+
+        Using f As New frmStats
+            f.GetType().GetMethod("PopulatePitcherList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+            Assert.Equal(11, f.cboPitcher.Items.Count)
+            f.cboPitcher.SelectedIndex = 1
+            f.txtStatPGtot.Text = "4"
+            f.txtStatIPBigTot.Text = "12"
+            f.txtStatIPSmallTot.Text = "1"
+            f.txtStatWins.Text = "2"
+            Invoke(f, "btnSaveHandStatsP_Click")
+            Assert.Equal("4", f.txtStatPGtot.Text)
+            Assert.Equal("12", f.txtStatIPBigTot.Text)
+        End Using
+
+        Dim saved As New XmlDocument
+        saved.Load(BBFile)
+        For Each el As String In {"TOTAL", "AA"}
+            Dim v() As String = saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[2]/" & el).InnerText.Split("~"c)
+            Assert.Equal({"37", "4", "2"}, {v(70), v(71), v(81)})
+        Next
+    End Sub
+
+    ' Compile one game (a game without plays): the teams' games and the file's new name.
+    <Fact>
+    Public Sub CompileAddsGameToTeamRecords()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        GameFile(games, "AA1-BB2-TL-20260101STATS.XGS", 1, 2, "0~2~0~3~", "0~0~2~0~")
+        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGS")
+        xmlStats.Load(StatsFile)
+
+        stuff.Compile(New ToolStripProgressBar, New ToolStripTextBox, False, 1)
+
+        ' Both teams have one game (71) and one start (72) more; the file is now a compiled one.
+        For t As Short = 1 To 2
+            Dim a(400), b(400) As Integer
+            stuff.GetStat(True, t, a, b)
+            Assert.Equal({1, 1}, {a(71), a(72)})
+        Next
+        Assert.Equal({"AA1-BB2-TL-20260101STATS.XGC"}, Directory.GetFiles(games).Select(Function(n) Path.GetFileName(n)).ToArray())
+    End Sub
+
+    ' Full box score of an opened game file: the line score and the runs of each team.
+    <Fact>
+    Public Sub BoxScoreShowsLineScore()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        GameFile(games, "AA1-BB2-TL-20260101STATS.XGC", 1, 2, "0~2~0~3~", "0~0~2~0~")
+        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGC")
+        xmlStats.Load(StatsFile)
+
+        Using f As New frmStats
+            f.mnuDisplayStats.PerformClick()
+            Dim html As String = f.TextBox1.Text
+            Assert.Contains("<TITLE>AA 5 at BB 2</TITLE>", html)
+            Assert.Contains("<th class='left' colspan='2'>Team AA</th><td>2</td><td>0</td><td>3</td>", html)
+            Assert.Contains("<th class='left' colspan='2'>Team BB</th><td>0</td><td>2</td><td>0</td>", html)
+        End Using
+    End Sub
+
+    ' The "Reset Stats" job below its confirmations: the steps of mnuResetStats_Click except
+    ' ResetOriginalRosters (which asks two questions).
+    <Fact>
+    Public Sub ResetSeasonClearsStatsRestsPlayersAndSetsRosters()
+        Dim d As String = Folder()
+        NewLeague(d)
+        ' A season in progress: team and player totals, a per-team element, tired and hurt
+        ' players, a played game.
+        xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/TEAMDATA/TEAM[1]/STATS").InnerText = String.Concat(Enumerable.Repeat("4~", 401))
+        xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[3]/TOTAL").InnerText = String.Concat(Enumerable.Repeat("2~", 401))
+        Add(xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[3]"), "AA").InnerText = String.Concat(Enumerable.Repeat("2~", 401))
+        CType(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[3]"), XmlElement).SetAttribute("fatigue", "5")
+        CType(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[3]"), XmlElement).SetAttribute("status1", "6")
+        Dim pb As New ToolStripProgressBar
+
+        stuff.ResetStats(New ToolStripTextBox, pb, True)
+        stuff.ResetSchedule(True, pb, True)
+        stuff.RestAllPlayers(pb)
+        stuff.ResetRosters(pb)
+
+        Dim saved As New XmlDocument
+        saved.Load(BBFile)
+        Assert.Equal(80, saved.SelectNodes("/LEAGUEDATA/STATSDATA/TEAMDATA/TEAM").Count)
+        Assert.Equal(Zeros, saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/TEAMDATA/TEAM[1]/STATS").InnerText)
+        Assert.Equal(String.Concat(Enumerable.Repeat("0~", 11)), CType(saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/TEAMDATA/TEAM[1]"), XmlElement).GetAttribute("streak"))
+        Assert.Equal(50, saved.SelectNodes("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS").Count)
+        Dim st3 As XmlElement = saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[3]")
+        Assert.Equal("r3", st3.GetAttribute("retro"))
+        Assert.Equal(Zeros, st3.SelectSingleNode("TOTAL").InnerText)
+        Assert.Null(st3.SelectSingleNode("AA"))
+        Assert.Equal(Zeros, saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/LGDATA/STATS").InnerText)
+        Assert.Equal("1", CType(saved.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[1]/GAME[1]"), XmlElement).GetAttribute("PLAY"))
+        Assert.Equal("0", CType(saved.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[3]"), XmlElement).GetAttribute("fatigue"))
+        Assert.Equal("N", CType(saved.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[3]"), XmlElement).GetAttribute("status1"))
+        ' Dressed 25: 12 pitchers, 2 catchers, 6 infielders, 5 outfielders wanted; the team has 11
+        ' pitchers, so 24 of its 25 players are active, and no empty slot is.
+        Dim active As Integer = saved.SelectNodes("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[@active='Y']").Count
+        Assert.Equal(24, active)
+        Assert.Equal("Y", CType(saved.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[1]"), XmlElement).GetAttribute("active"))
+        Assert.Equal(0, saved.SelectNodes("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[.='0' and @active='Y']").Count)
+        Assert.Equal(0, saved.SelectNodes("/LEAGUEDATA/LEAGUE/TEAMDATA[3]/PLAYERS/PLAYER[@active='Y']").Count)
+    End Sub
+
+    ' The automatic roster notes an injured player and fills the catchers from the lineup.
+    <Fact>
+    Public Sub AutoRosterNotesInjuredPlayer()
+        Dim d As String = Folder()
+        NewLeague(d)
+        CType(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[12]"), XmlElement).SetAttribute("status1", "9")
+        Dim txt As String = ""
+
+        stuff.UpdateActiveRosterAutoGlobal(1, New ToolStripProgressBar, txt)
+
+        Assert.Equal("Y", CType(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[13]"), XmlElement).GetAttribute("active"))
+        Assert.Contains("L12 is injured for 9 games.", txt)
+    End Sub
+
+    ' "Delete Game Stat Files": the game stat files and compiled files of the league go, a game
+    ' in progress stays.
+    <Fact>
+    Public Sub DeleteGameStatFilesKeepsGameInProgress()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        File.WriteAllText(Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGS"), "<STATSDATA/>")
+        File.WriteAllText(Path.Combine(games, "BB2-AA1-TL-20260102STATS.XGC"), "<STATSDATA/>")
+        File.WriteAllText(Path.Combine(games, "AA1-BB2-TL-20260103STATS.XGM"), "<STATSDATA/>")
+
+        Using f As New frmStats
+            f.mnuDeleteFiles.PerformClick()
+            Assert.Equal("2 files deleted", f.tbTxtInfo.Text)
+        End Using
+
+        Assert.Equal({"AA1-BB2-TL-20260103STATS.XGM"}, Directory.GetFiles(games).Select(Function(n) Path.GetFileName(n)).ToArray())
+    End Sub
+
+End Class

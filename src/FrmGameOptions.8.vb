@@ -18,7 +18,7 @@ Partial Public Class frmGameOptions
 
         If sender.checked = True Then
             If IO.File.Exists(Mysource) Then
-                sender.BackgroundImage = Image.FromFile(Mysource)
+                sender.BackgroundImage = Image.FromFile(Mysource.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 sender.BackgroundImage = Nothing
             End If
@@ -52,7 +52,7 @@ Partial Public Class frmGameOptions
         Mysource = Application.StartupPath & "\Pics\Help\Check.png"
         If sender.checked = True Then
             If IO.File.Exists(Mysource) Then
-                sender.BackgroundImage = Image.FromFile(Mysource)
+                sender.BackgroundImage = Image.FromFile(Mysource.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 sender.BackgroundImage = Nothing
             End If
@@ -76,7 +76,7 @@ Partial Public Class frmGameOptions
         Mysource = Application.StartupPath & "\Pics\Help\Check.png"
         If sender.checked = True Then
             If IO.File.Exists(Mysource) Then
-                sender.BackgroundImage = Image.FromFile(Mysource)
+                sender.BackgroundImage = Image.FromFile(Mysource.Replace("\", IO.Path.DirectorySeparatorChar))
             Else
                 sender.BackgroundImage = Nothing
             End If

@@ -99,7 +99,7 @@ Partial Public Class frmGame
                                 GTotal = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" + SchedString + "/TODAY[" + CStr(CurrentRecord) + "]").Attributes("NUM").InnerText.Trim)
                                 DateOfGame = xmlBB.SelectSingleNode("/LEAGUEDATA/" + SchedString + "/TODAY[" + CStr(CurrentRecord) + "]").Attributes("THISDATE").InnerText.Trim
                                 lblDate.Text = FormatDateTime(DateOfGame, DateFormat.ShortDate) + " Gm " + CStr(CurrentGame)
-                                StatsFile = ele.InnerText.Trim() : TypeOfGame = "SCHEDULE"
+                                StatsFile = ele.InnerText.Trim() : TypeOfGame = "SCHEDULE" : WeatherRolled = False
 
                                 ' This demo range check is repeated after the file check, so a
                                 ' cleared, already-played game does not count as found. Other

@@ -101,7 +101,7 @@ Partial Module stuff
         ' When GAMEDATE has no num attribute, reading it throws. The day passed in by the
         ' caller is used instead and written back into the game file.
         Try
-            GameDay = Val(xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").Attributes.Item("num").InnerText.Trim)
+            GameDay = Val(xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").Attributes("num").InnerText.Trim)
         Catch ex As Exception
             GameDay = GameDayRecord
             UpdateGameFile(GameDay)
@@ -710,8 +710,8 @@ Partial Module stuff
                         If xmlStats.SelectSingleNode("/STATSDATA/GAMEOPTIONS/FATIGUE").InnerText.Trim = "pitches" Then
                             FatigueVal = Val(UpdateFatigue(CurrentTeam, PlayerNum, GameDay, "pitches"))
                             ' The roster node must carry an sfatigue attribute. If it is
-                            ' absent, Attributes.Item returns Nothing and this read throws.
-                            If Val(xmlNode.Attributes.Item("sfatigue").InnerText.Trim) + FatigueVal >= 100 Then
+                            ' absent, Attributes returns Nothing and this read throws.
+                            If Val(xmlNode.Attributes("sfatigue").InnerText.Trim) + FatigueVal >= 100 Then
                                 xmlNode.SetAttribute("sfatigue", "0")
                                 If Val(xmlUser.SelectSingleNode("/USER/SETTINGS/UseInjuries").InnerText.Trim) = 1 Then
                                     ' xmlNode is repointed at the PLAYERDATA node here, which
@@ -726,7 +726,7 @@ Partial Module stuff
                             End If
                         Else
                             FatigueVal = Val(UpdateFatigue(CurrentTeam, PlayerNum, GameDay, "endurance"))
-                            If Val(xmlNode.Attributes.Item("sfatigue").InnerText.Trim) + FatigueVal >= 27 Then
+                            If Val(xmlNode.Attributes("sfatigue").InnerText.Trim) + FatigueVal >= 27 Then
                                 xmlNode.SetAttribute("sfatigue", "0")
                                 If Val(xmlUser.SelectSingleNode("/USER/SETTINGS/UseInjuries").InnerText.Trim) = 1 Then
                                     xmlNode = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & PlayerNum & "]")

@@ -207,6 +207,29 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' With CompileStats set, the finished game is compiled into the season stats: the game file
+    ' becomes .XGC and the teams' season totals count the game.
+    <Fact>
+    Public Sub AutoPlayGameIsCompiledWhenCompileStatsIsSet()
+        Dim dir As String = NewLeague()
+        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/CompileStats").InnerText = "1"
+        [Global].xmlUser.Save([Global].UserFile)
+        Dim before As String = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA").OuterXml
+        PickGame("SCHEDULE", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.btnBegin.PerformClick()
+            Assert.Equal("True", f.GameEnd)
+            Assert.True(File.Exists(Path.Combine(GamesFolder(dir), "T11-T22-GL101STATS.XGC")))
+            Assert.False(File.Exists(Path.Combine(GamesFolder(dir), "T11-T22-GL101STATS.XGS")))
+            Dim league As New XmlDocument
+            league.Load([Global].BBFile)
+            Assert.NotEqual(before, league.SelectSingleNode("/LEAGUEDATA/STATSDATA").OuterXml)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
     ' J4: plate appearances played by hand for both teams (pitch choices, dice, next batter); each
     ' play is added to the game's stats file.
     <Fact>

@@ -33,6 +33,12 @@ Partial Public Class Form1
         xdoc.InnerText = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/TEAMNAME").InnerText.Trim
         xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & TeamCurrentRecord & "]/TEAMINITIALS")
         xdoc.InnerText = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/TEAMINITIALS").InnerText.Trim
+        xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & TeamCurrentRecord & "]/CITY")
+        xdoc.InnerText = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/CITY").InnerText.Trim
+        xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & TeamCurrentRecord & "]/NICKNAME")
+        xdoc.InnerText = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/NICKNAME").InnerText.Trim
+        xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & TeamCurrentRecord & "]/LOGO")
+        xdoc.InnerText = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/LOGO").InnerText.Trim
         xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & TeamCurrentRecord & "]/FGKOLOR")
         xdoc.InnerText = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/FGKOLOR").InnerText.Trim
         xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & TeamCurrentRecord & "]/BGKOLOR")
@@ -87,6 +93,12 @@ Partial Public Class Form1
         ' loop above, because those loops read from this slot.
         xdoc.InnerText = ""
         xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/TEAMINITIALS")
+        xdoc.InnerText = ""
+        xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/CITY")
+        xdoc.InnerText = ""
+        xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/NICKNAME")
+        xdoc.InnerText = ""
+        xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/LOGO")
         xdoc.InnerText = ""
         xdoc = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/" & "TEAMDATA[" & CopyTeamCurrent & "]/FGKOLOR")
         ' FGKOLOR and BGKOLOR are reset to "255" and "0" rather than blank, unlike the text

@@ -423,6 +423,11 @@ Partial Public Class frmPlayerEditor
             ' Close flushes buffered output and releases the file. Until it runs, the file on disk
             ' may be incomplete.
             writer.Close()
+            ' Adds the team and league STATS nodes (actual figures) that the compare views and
+            ' the importer read, as the meld file's create path does.
+            Dim doc As New Xml.XmlDocument
+            doc.Load(outPath)
+            UpdateBBFile(doc, outPath, tbTxtInfo, ProgressBar1)
             ' The file is only written here, never loaded, so the user has to open it from the
             ' home screen.
             MsgBox("The new file, " & outPath & ", has been created.  In order to use the file, return to the home screen and open it.")

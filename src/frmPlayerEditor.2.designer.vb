@@ -2021,7 +2021,7 @@ Partial Class frmPlayerEditor
         'HScrollBar1
         '
         Me.HScrollBar1.LargeChange = 1
-        Me.HScrollBar1.Minimum = 1
+        Me.HScrollBar1.Minimum = 0
         Me.HScrollBar1.Location = New System.Drawing.Point(456, 20)
         Me.HScrollBar1.Name = "HScrollBar1"
         Me.HScrollBar1.Size = New System.Drawing.Size(300, 20)

@@ -312,6 +312,7 @@ Public Class MainTests
     <Fact>
     Public Sub CopyAndPasteMovesTeamToEmptySlot()
         Dim f As Form1 = Opened()
+        xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[2]/CITY").InnerText = "Bearville"
         PickTeamRow(f, 1)
         Click(f, "mnuCopyTeam_Click", f.mnuCopyTeam)
         Assert.True(f.mnuPasteTeam.Enabled)
@@ -322,6 +323,8 @@ Public Class MainTests
         Dim x As XmlDocument = Saved()
         Assert.Equal("Bears", x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[16]/TEAMNAME").InnerText)
         Assert.Equal("", x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[2]/TEAMNAME").InnerText)
+        Assert.Equal("Bearville", x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[16]/CITY").InnerText)
+        Assert.Equal("", x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[2]/CITY").InnerText)
         Assert.Equal("Bears", TeamNames(16))
         Assert.Equal("2 ", f.lstTeams.Items(1))
         Assert.False(f.mnuPasteTeam.Enabled)

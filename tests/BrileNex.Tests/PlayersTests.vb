@@ -253,6 +253,26 @@ Public Class PlayersTests
     End Sub
 
     <Fact>
+    Public Sub NewLeagueComparesLeagueStatsWithActual()
+        ' Compare > Hitting > League reads each team's actual figures (TEAMDATA/STATS/HIT[3])
+        League()
+        Using f As New frmStats
+            f.GetType().GetMethod("mnuCompareHittingLeague_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+            Assert.Contains(">Actual<", File.ReadAllText(Path.Combine(Application.StartupPath, "tmp.htm")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub EditorOpensWithNoPlayerChosen()
+        ' the main window leaves PlayerCurrentRecord at 0 when it opens the editor
+        League()
+        PlayerCurrentRecord = 0
+        Dim f = Editor()
+        Assert.True(f.GroupBox1.Visible)
+        Assert.DoesNotContain(f.TabPage15, f.TabControl2.TabPages.Cast(Of TabPage)())
+    End Sub
+
+    <Fact>
     Public Sub EditorOpensOnCurrentPlayer()
         League()
         PlayerCurrentRecord = 2

@@ -1284,7 +1284,6 @@ Partial Class frmGame
         Me.pnlRunner1.Name = "pnlRunner1"
         Me.pnlRunner1.BackColor = System.Drawing.Color.Transparent
         Me.pnlRunner1.Size = New System.Drawing.Size(124, 72)
-        Me.pnlRunner1.Visible = False
         '
         'lblRunner1
         '
@@ -1352,7 +1351,6 @@ Partial Class frmGame
         Me.pnlRunner2.Name = "pnlRunner2"
         Me.pnlRunner2.BackColor = System.Drawing.Color.Transparent
         Me.pnlRunner2.Size = New System.Drawing.Size(124, 72)
-        Me.pnlRunner2.Visible = False
         '
         'lblRunner2
         '
@@ -1420,7 +1418,6 @@ Partial Class frmGame
         Me.pnlRunner3.Name = "pnlRunner3"
         Me.pnlRunner3.BackColor = System.Drawing.Color.Transparent
         Me.pnlRunner3.Size = New System.Drawing.Size(124, 72)
-        Me.pnlRunner3.Visible = False
         '
         'lblRunner3
         '
@@ -1482,7 +1479,6 @@ Partial Class frmGame
         Me.pnlBatterL.Name = "pnlBatterL"
         Me.pnlBatterL.BackColor = System.Drawing.Color.Transparent
         Me.pnlBatterL.Size = New System.Drawing.Size(140, 48)
-        Me.pnlBatterL.Visible = False
         '
         'lblBatterL
         '
@@ -1514,7 +1510,6 @@ Partial Class frmGame
         Me.pnlBatterR.Name = "pnlBatterR"
         Me.pnlBatterR.BackColor = System.Drawing.Color.Transparent
         Me.pnlBatterR.Size = New System.Drawing.Size(140, 48)
-        Me.pnlBatterR.Visible = False
         '
         'lblBatterR
         '
@@ -1546,7 +1541,6 @@ Partial Class frmGame
         Me.pnlPitcher.Name = "pnlPitcher"
         Me.pnlPitcher.BackColor = System.Drawing.Color.Transparent
         Me.pnlPitcher.Size = New System.Drawing.Size(140, 48)
-        Me.pnlPitcher.Visible = False
         '
         'lblPitcher
         '
@@ -1578,7 +1572,6 @@ Partial Class frmGame
         Me.pnlFielder.Name = "pnlFielder"
         Me.pnlFielder.BackColor = System.Drawing.Color.Transparent
         Me.pnlFielder.Size = New System.Drawing.Size(140, 48)
-        Me.pnlFielder.Visible = False
         '
         'lblFielder
         '

@@ -230,6 +230,27 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' J1 with the user file's default UseAutoPlayGraphics=1: the panels over the field get their
+    ' windows with the board, so their labels' windows (made early when the code fits a label's
+    ' font) sit inside them; otherwise Mono raised X BadMatch errors mid-game.
+    <Fact>
+    Public Sub AutoPlayGameWithGraphicsRunsToItsEnd()
+        NewLeague()
+        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = "1"
+        [Global].xmlUser.Save([Global].UserFile)
+        PickGame("EXHIBITION", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            For Each p In {f.pnlRunner1, f.pnlRunner2, f.pnlRunner3, f.pnlBatterL, f.pnlBatterR, f.pnlPitcher, f.pnlFielder}
+                Assert.True(p.IsHandleCreated, p.Name)
+            Next
+            f.btnBegin.PerformClick()
+            Assert.Equal("True", f.GameEnd)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
     ' J4: plate appearances played by hand for both teams (pitch choices, dice, next batter); each
     ' play is added to the game's stats file.
     <Fact>

@@ -156,6 +156,14 @@ Partial Public Class frmGame
                     CheckEligible(2)
 
                 End If
+                For x = 1 To 9 ' a game found by the scan starts from each team's first preset lineup, not the last game's
+                    VLineup(x) = stuff.FindPlayerRetro(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/LINEUPS/LINEUP[1]/SLOT[" & x & "]").InnerText.Trim, PlayerList)
+                    VLineup(x + 10) = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/LINEUPS/LINEUP[1]/SLOT[" & x & "]").Attributes("pos").InnerText)
+                    If VLineup(x + 10) = 1 Then VLineup(10) = VLineup(x)
+                    HLineup(x) = stuff.FindPlayerRetro(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/LINEUPS/LINEUP[1]/SLOT[" & x & "]").InnerText.Trim, PlayerList)
+                    HLineup(x + 10) = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/LINEUPS/LINEUP[1]/SLOT[" & x & "]").Attributes("pos").InnerText)
+                    If HLineup(x + 10) = 1 Then HLineup(10) = HLineup(x)
+                Next x
                 CheckScheduleLineup()
             End If
 

@@ -271,8 +271,7 @@ Partial Module stuff
         HTMLTable = HTMLTable & " </tr>" & vbCrLf
         HTMLTable = HTMLTable & "</table>" & vbCrLf & vbCrLf
         pb.Value = 6
-        ' From here TeamRuns is the running score of the log. It counts runs only from plays that
-        ' get a row.
+        ' From here TeamRuns is the running score of the log. It counts runs from every play.
         TeamRuns(0) = 0 : TeamRuns(1) = 0
 
         lbl.Text = "Constructing Log..."
@@ -371,6 +370,29 @@ Partial Module stuff
                     If Val(TildaParser(CurPlayOf3rdBaseRunner(playid), MAXITEMS, 42)) <> 0 Then pk = True
                     If Val(TildaParser(CurPlayOf3rdBaseRunner(playid), MAXITEMS, 46)) <> 0 Then pk = True
             End Select
+            ' Runs are counted for every play, before the row test, so a row's score also
+            ' includes runs from plays that get no row of their own.
+            If _
+                xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/POSSESSION").InnerText.Trim() =
+                VTs Then
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS3").InnerText.Trim()) _
+                    Then TeamRuns(0) += 1
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS2").InnerText.Trim()) _
+                    Then TeamRuns(0) += 1
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS1").InnerText.Trim()) _
+                    Then TeamRuns(0) += 1
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS0").InnerText.Trim()) _
+                    Then TeamRuns(0) += 1
+            Else
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS3").InnerText.Trim()) _
+                    Then TeamRuns(1) += 1
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS2").InnerText.Trim()) _
+                    Then TeamRuns(1) += 1
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS1").InnerText.Trim()) _
+                    Then TeamRuns(1) += 1
+                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS0").InnerText.Trim()) _
+                    Then TeamRuns(1) += 1
+            End If
             If pk Then
                 bat = bat + 1
 
@@ -390,29 +412,6 @@ Partial Module stuff
                             TdCHighlightB(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/INNING").InnerText.Trim(), GuestColor, 0)
 
                 HTMLTable = HTMLTable & TdCHighlightB(outs.ToString(), GuestColor, 0)
-                ' Runs are added before the Score cell is written, so the cell already includes
-                ' runs scored on this play.
-                If _
-                    xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/POSSESSION").InnerText.Trim() =
-                    VTs Then
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS3").InnerText.Trim()) _
-                        Then TeamRuns(0) += 1
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS2").InnerText.Trim()) _
-                        Then TeamRuns(0) += 1
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS1").InnerText.Trim()) _
-                        Then TeamRuns(0) += 1
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS0").InnerText.Trim()) _
-                        Then TeamRuns(0) += 1
-                Else
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS3").InnerText.Trim()) _
-                        Then TeamRuns(1) += 1
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS2").InnerText.Trim()) _
-                        Then TeamRuns(1) += 1
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS1").InnerText.Trim()) _
-                        Then TeamRuns(1) += 1
-                    If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/SCORERS0").InnerText.Trim()) _
-                        Then TeamRuns(1) += 1
-                End If
 
                 ' Visitors' runs first, home second, e.g. "2-1".
                 HTMLTable = HTMLTable & TdCHighlightB(TeamRuns(0).ToString() & "-" & TeamRuns(1).ToString(),

@@ -53,6 +53,7 @@ Partial Public Class frmDataImporter
                 FieldData(IP, ICnt, 9) = 0
                 FieldData(IP, ICnt, 10) = 0
                 If ICnt <= 2 Then FieldData(IP, ICnt, 11) = 0
+                If ICnt = 2 Then FieldData(IP, ICnt, 39) = 0 : FieldData(IP, ICnt, 40) = 0
                 FieldData(IP, ICnt, 34) = 0
                 FieldData(IP, ICnt, 35) = 0
                 FieldData(IP, ICnt, 36) = 0
@@ -306,7 +307,7 @@ DoNext7:
                         FieldData(PlayerOrder(2), 2, 10) += 1
                     ElseIf Cell(169 + IP) = "T" Then
                         FieldData(PlayerOrder(1), 1, 11) += 1
-                        FieldData(PlayerOrder(2), 1, 39) += 1
+                        FieldData(PlayerOrder(2), 2, 39) += 1
                     End If
                 Next IP
                 'cell(141)=miscplays
@@ -349,12 +350,15 @@ DoNext7:
 
         Next IP
 
+        FileClose(SSNum)
         SaveBBFile(xmlBB, BBFile)
 
     End Sub
 
     Private Sub CreateNewPlayerFileToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles CreateNewPlayerFileToolStripMenuItem.Click
-        Call New frmPlayerEditor().CreateNewLeague()
+        With New frmPlayerEditor()
+            .CreateNewLeague() : tbTxtInfo.Text = .tbTxtInfo.Text     'the new file's path
+        End With
     End Sub
 
     Private Sub tbBtnMasterImport_Click(sender As System.Object, e As System.EventArgs) Handles tbBtnMasterImport.Click

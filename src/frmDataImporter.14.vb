@@ -138,6 +138,7 @@ Partial Public Class frmDataImporter
                 End If 'Player Check
             End If 'Not row 1 or 2
         Loop
+        FileClose(SSNum)
 
         ProgressBar1.Maximum = [Global].PlayerLast
         For x = 1 To [Global].PlayerLast
@@ -259,7 +260,7 @@ Partial Public Class frmDataImporter
         Dim BeardMode(40) As String
 
 
-        ReDim LSnapShot([Global].PlayerLast, 9, 40)
+        ReDim LSnapShot([Global].PlayerLast, 12, 40)
         ReDim RSnapShot([Global].PlayerLast, 9, 40)
 
         Dim ErrorMsg As String = "Players not found:" & vbNewLine
@@ -379,6 +380,7 @@ Partial Public Class frmDataImporter
                 End If 'Player Check
             End If 'Not row 1 or 2
         Loop
+        FileClose(SSNum)
 
         ProgressBar1.Maximum = [Global].PlayerLast
         For x = 1 To [Global].PlayerLast

@@ -189,7 +189,7 @@ Partial Public Class frmDataImporter
 
 				' Each record is processed twice. PitchingTeam 1 tallies TeamFieldBatAssisted for
 				' z split by p, and PitchingTeam 2 tallies TeamFieldBatUnassisted for z1 split by
-				' BattingTeam. Code after the player loop runs on both passes.
+				' BattingTeam. Code after the player loop runs on both passes, the team fielding counts on pass 2 only.
 				Do
 					PitchingTeam = PitchingTeam + 1
 					' And binds tighter than Or, so this reads (pass 1 and temps(132) set) or
@@ -541,8 +541,8 @@ Partial Public Class frmDataImporter
 							If pkoffs(1) = 0 Then
 								pkoffs(1) = bttemp(1)
 								TeamFieldBatAssisted(z, p, 15) = TeamFieldBatAssisted(z, p, 15) + 1
-								TeamFieldBatUnassisted(z1, BattingTeam, 17) = TeamFieldBatUnassisted(z1, BattingTeam, 17) + 1
-								TeamFieldBatUnassisted(z1, BattingTeam, 19) = TeamFieldBatUnassisted(z1, BattingTeam, 19) + 1
+								TeamFieldBatUnassisted(z1, 3, 17) = TeamFieldBatUnassisted(z1, 3, 17) + 1
+								TeamFieldBatUnassisted(z1, 3, 19) = TeamFieldBatUnassisted(z1, 3, 19) + 1
 								For ts = 1 To 9
 									TeamFieldUnassisted(z1, ts, 1) = TeamFieldUnassisted(z1, ts, 1) + 1
 									TeamFieldUnassisted(z1, ts, 2) = TeamFieldUnassisted(z1, ts, 2) + 1
@@ -552,16 +552,17 @@ Partial Public Class frmDataImporter
 							If pkoffs(0) = 0 Then
 								pkoffs(0) = bttemp(1)
 								TeamFieldBatAssisted(z, p, 15) = TeamFieldBatAssisted(z, p, 15) + 1
-								TeamFieldBatUnassisted(z1, BattingTeam, 17) = TeamFieldBatUnassisted(z1, BattingTeam, 17) + 1
-								TeamFieldBatUnassisted(z1, BattingTeam, 19) = TeamFieldBatUnassisted(z1, BattingTeam, 19) + 1
-							End If
+								TeamFieldBatUnassisted(z1, 3, 17) = TeamFieldBatUnassisted(z1, 3, 17) + 1
+								TeamFieldBatUnassisted(z1, 3, 19) = TeamFieldBatUnassisted(z1, 3, 19) + 1
 							For ts = 1 To 9
 								TeamFieldUnassisted(z1, ts, 1) = TeamFieldUnassisted(z1, ts, 1) + 1
 								TeamFieldUnassisted(z1, ts, 2) = TeamFieldUnassisted(z1, ts, 2) + 1
 							Next
+							End If
 						End If
 					End If
 
+					If PitchingTeam = 2 Then
 					'***ERRORS TEAM FIELDING
 					For io = 1 To 3
 						If temps(180 + io) <> "0" Then
@@ -631,6 +632,7 @@ Partial Public Class frmDataImporter
 					If temps(148) = "T" Then
 						TeamFieldUnassisted(z1, 2, 8) = TeamFieldUnassisted(z1, 2, 8) + 1
 						TeamFieldUnassisted(z1, 1, 8) = TeamFieldUnassisted(z1, 1, 8) + 1
+					End If
 					End If
 
 					' This runs at the end of both passes. Pass 1 already sets move to this

@@ -120,7 +120,7 @@ Partial Public Class frmDataImporter
                 If C(189) = "0" Then
 
                     ' When C(189) is "0", actions 0 to 3 are credited to the team in C(702).
-                    ' Otherwise they are credited to C(703). Bunts are always credited to C(703).
+                    ' Otherwise they are credited to C(703). Code 15 (action 5) goes to the other team.
                     If C(702) = Teams(II) Then
 
                         ' Selects correct team.
@@ -297,7 +297,7 @@ Partial Public Class frmDataImporter
 
                     End If
 
-                    If C(703) = Teams(II) Then
+                    If C(702) = Teams(II) Then
 
                         'Checks if player batting is after proper bunting situation
                         If C(131) = "15" Then

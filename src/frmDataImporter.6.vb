@@ -196,8 +196,8 @@ Partial Public Class frmDataImporter
         Dim Runner1, Runner2 As Int16
         Dim scr1, scr2 As Boolean
         Dim PlayWeight(9) As Int16
-        Dim W(80) As Int16
-        Dim X(40) As Int16
+        Dim W(80) As Single
+        Dim X(40) As Single
         Dim Total(1) As Integer
         Dim Count As Single
 
@@ -227,7 +227,7 @@ Partial Public Class frmDataImporter
             T = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & I & "]/HIT/STATSvsLHP")
             Count = 0.0F
             Do While (Count <= 80.0F)
-                W(CInt(Count)) = CShort(TildaParser(T.InnerText.Trim, 80, CInt(Count)))
+                W(CInt(Count)) = Val(TildaParser(T.InnerText.Trim, 80, CInt(Count)))
 
                 Count = Count + 1.0F
             Loop
@@ -254,7 +254,7 @@ Partial Public Class frmDataImporter
 
             Count = 0.0F
             Do While (Count <= 40.0F)
-                X(Count) = CShort(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
+                X(Count) = Val(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
                 Count = Count + 1.0F
             Loop
 
@@ -275,7 +275,7 @@ Partial Public Class frmDataImporter
 
             Count = 0.0F
             Do While (Count <= 40.0F)
-                X(Count) = CShort(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
+                X(Count) = Val(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
 
                 Count = Count + 1.0F
             Loop
@@ -299,7 +299,7 @@ Partial Public Class frmDataImporter
 
             Count = 0.0F
             Do While (Count <= 40.0F)
-                X(Count) = CShort(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
+                X(Count) = Val(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
 
                 Count = Count + 1.0F
             Loop
@@ -479,7 +479,7 @@ Partial Public Class frmDataImporter
             Count = 0.0F
 
             Do While (Count <= 80.0F)
-                W(CInt(Count)) = CShort(TildaParser(T.InnerText.Trim, 80, CInt(Count)))
+                W(CInt(Count)) = Val(TildaParser(T.InnerText.Trim, 80, CInt(Count)))
 
                 Count = Count + 1.0F
             Loop
@@ -502,8 +502,6 @@ Partial Public Class frmDataImporter
 
             Count = 0.0F
             Do While (Count <= 40.0F)
-                ' Val turns non-numeric text into 0 here, where the CShort calls in the other
-                ' loops throw.
                 X(Count) = Val(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
                 Count = Count + 1.0F
             Loop
@@ -525,7 +523,7 @@ Partial Public Class frmDataImporter
 
             Count = 0.0F
             Do While (Count <= 40.0F)
-                X(Count) = CShort(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
+                X(Count) = Val(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
                 Count = Count + 1.0F
             Loop
 
@@ -548,7 +546,7 @@ Partial Public Class frmDataImporter
 
             Count = 0.0F
             Do While (Count <= 40.0F)
-                X(Count) = CShort(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
+                X(Count) = Val(TildaParser(P.InnerText.Trim, 0, CInt(Count)))
 
                 Count = Count + 1.0F
             Loop

@@ -154,7 +154,7 @@ Partial Public Class frmDataImporter
         x = 0
 
         'The game and player are from the next ID
-        While Not (EOF(SSNum))
+        Do
             System.Windows.Forms.Application.DoEvents()
 
             For G = 0 To 800
@@ -175,7 +175,7 @@ Partial Public Class frmDataImporter
 
             lblCount.Text = x.ToString & "/" & Records.ToString
 
-            For G = 1 To StatsCount
+            For G = 1 To If(EOF(SSNum), 0, StatsCount)
                 ' StatsNumber maps each spreadsheet field to its TestArray slot, so every entry
                 ' must be within 0 to 800.
                 Input(SSNum, TestArray(StatsNumber(G)))
@@ -234,11 +234,10 @@ Partial Public Class frmDataImporter
 
             End If
 
-            ' Rows are tallied only after NewID has been set from an earlier row. The "Start" and
-            ' header-text values are excluded.
+            ' Every row but the header row is tallied.
             If x <> 1 Then
 
-                If NewID <> "Start" And NewID <> "RETRO GAME ID" Then
+                If TestArray(180) <> "RETRO GAME ID" Then
 
                     PitcherArray(0) = Val(TestArray(191))
                     PitcherArray(1) = Val(TestArray(192))
@@ -316,7 +315,9 @@ Partial Public Class frmDataImporter
 
             End If
 
-        End While
+            ' One more pass after the last row, with no input, settles the last game.
+        Loop Until EOF(SSNum) And TestArray(180) = "0"
+        FileClose(SSNum)
 
         For G = 1 To PlayerLast
 

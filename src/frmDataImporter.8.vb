@@ -53,7 +53,7 @@ Partial Public Class frmDataImporter
 
             ' These are the columns this routine counts. They are zeroed before the records are
             ' read so a repeat import replaces them instead of adding to them.
-            BvsL(i, 13) = 0 : BvsL(i, 14) = 0 : BvsL(i, 18) = 0 : BvsL(i, 80) = 0 : BvsR(i, 80) = 0 : BvsL(i, 78) = 0
+            BvsL(i, 13) = 0 : BvsL(i, 14) = 0 : BvsL(i, 18) = 0 : BvsL(i, 80) = 0 : BvsR(i, 80) = 0 : BvsL(i, 78) = 0 : BvsL(i, 79) = 0
 
             pntrXMLdb = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & CStr(i) & "]/HIT/STATSvsLHP")
 

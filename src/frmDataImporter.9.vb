@@ -6,7 +6,7 @@ Partial Public Class frmDataImporter
 
     Private Sub tbBtnRosters_Click(sender As Object, e As EventArgs) Handles tbBtnRosters.Click
         Dim GameGI As String
-        Dim GI As String, GameDate As String, LeagueYear As String, GameTeams As String
+        Dim GI As String, GameDate As String, LeagueYear As String, GameTeams As String, GameNo As String
         Dim K As Short, I As Integer
         Dim J As Short
         Dim ScheduleDay As Short, W As Short
@@ -61,14 +61,15 @@ Partial Public Class frmDataImporter
             ' GI is first set from the second record because the first is headings.
             If I = 2 Then
                 GI = StatsInput(180)
-                LeagueYear = StatsInput(702)
+                LeagueYear = StatsInput(702) : GameNo = StatsInput(701)
                 GameTeams = Mid(GI, 1, 3)
             End If
 
-            ' A game ends when the game id in field 180 changes or the last record is reached. The
-            ' finished game's rosters are written before this record is counted, so its players go
-            ' to the next game.
-            If (GI <> StatsInput(180)) Or I = Records Then
+            ' A game ends when the game id in field 180 changes or the last record has been counted
+            ' (then field 180 is cleared and this is done again). The finished game's rosters are
+            ' written before this record is counted, so its players go to the next game.
+NextGame:
+            If GI <> StatsInput(180) Then
                 If I > 1 Then  'at least 2 records so there is a game to look at
                     'go back through BBGame for the game and add stats
                     For W = 1 To 2  'finds the schedule day this game happened on - checks last year and this year because they could be in separate files
@@ -80,13 +81,13 @@ Partial Public Class frmDataImporter
                             ScheduleRoot = "SCHEDDATAB"
                         End If
 
-                        If StatsInput(701) = "0" Then
-                            StatsInput(701) = "1"  'game 1 has IGDG = 0 so set to 1
+                        If GameNo = "0" Then
+                            GameNo = "1"  'game 1 has IGDG = 0 so set to 1
                         End If
                         GameDate = Mid(GI, 4, 8)
                         'GI is the same value at the beginning of the year but it bumps up every time it goes to a new month.
                         'The value in BBschdata is always the first day of the month the year starts in - always has a 1 in the DD
-                        GI2 = LeagueInitials & "-" & GameDate & Format(FindTeam(LeagueYear), "00") & Format(FindTeam(GameTeams), "00") & "0" & StatsInput(701) & "1"
+                        GI2 = LeagueInitials & "-" & GameDate & Format(FindTeam(LeagueYear), "00") & Format(FindTeam(GameTeams), "00") & "0" & GameNo & "1"
                         ScheduleDay = 0
                         For J = StartDay To 365  '365 days in a year - normal year - was 366 but that slowed down the program - lots of unnecessary code reading and not getting a match
                             ScheduleNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & ScheduleRoot & "/TODAY[" & J & "]")
@@ -155,7 +156,7 @@ Partial Public Class frmDataImporter
                     ' players would be lost.
                     GI = StatsInput(180)
 
-                    LeagueYear = StatsInput(702)
+                    LeagueYear = StatsInput(702) : GameNo = StatsInput(701)
                     GameTeams = Mid(GI, 1, 3)
                 End If
 
@@ -201,6 +202,7 @@ Partial Public Class frmDataImporter
                 Next
 
             End If
+            If I = Records And StatsInput(180) <> "" Then StatsInput(180) = "" : GoTo NextGame
 
         Loop
         SaveBBFile(xmlBB, BBFile)

@@ -455,6 +455,7 @@ WaitReturn:
                 ' Substitution is enabled only for a team whose pinch-hit slot is 10.
                 If PSlotV = 10 Then EnableSubstitutions("V", True)
                 If PSlotH = 10 Then EnableSubstitutions("H", True)
+                WaitFinish = True
         End Select
         If WaitFinish = True Then Call PBPInitialize()
         ' Runners are redrawn for every state except 0.

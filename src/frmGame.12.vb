@@ -201,6 +201,7 @@ Partial Public Class frmGame
     Private Sub lstBenchV_Click(sender As Object, e As EventArgs) Handles lstBenchV.Click
         ' Clearing the bullpen selection keeps only one list per team selected.
         lstBullpenV.SelectedIndex = -1
+        LastClicked = sender.Name
     End Sub
     Private Sub lstBenchV_DoubleClick(sender As Object, e As EventArgs) Handles lstBenchV.DoubleClick
         ' SelectedIndex is 0-based and the bench arrays are 1-based. With nothing selected the
@@ -214,6 +215,7 @@ Partial Public Class frmGame
 
     Private Sub lstBullpenH_Click(sender As Object, e As EventArgs) Handles lstBullpenH.Click
         lstBenchH.SelectedIndex = -1
+        LastClicked = sender.Name
     End Sub
 
     Private Sub lstBullpenH_DoubleClick(sender As Object, e As EventArgs) Handles lstBullpenH.DoubleClick
@@ -223,6 +225,7 @@ Partial Public Class frmGame
     End Sub
     Private Sub lstBullpenV_Click(sender As Object, e As EventArgs) Handles lstBullpenV.Click
         lstBenchV.SelectedIndex = -1
+        LastClicked = sender.Name
     End Sub
     Private Sub lstBullpenV_DoubleClick(sender As Object, e As EventArgs) Handles lstBullpenV.DoubleClick
         Dim slot As Short = lstBullpenV.SelectedIndex + 1
@@ -231,6 +234,7 @@ Partial Public Class frmGame
     End Sub
     Private Sub lstBenchH_Click(sender As Object, e As EventArgs) Handles lstBenchH.Click
         lstBullpenH.SelectedIndex = -1
+        LastClicked = sender.Name
     End Sub
     Private Sub lstBenchH_DoubleClick(sender As Object, e As EventArgs) Handles lstBenchH.DoubleClick
         Dim slot As Short = lstBenchH.SelectedIndex + 1
@@ -255,10 +259,10 @@ Partial Public Class frmGame
             Case "lstBenchH"
                 If lstBenchH.SelectedIndex + 1 < 1 Then Exit Sub
                 PlayerCurrentRecord = HBench(lstBenchH.SelectedIndex + 1)
-            Case "lstBenchV"
+            Case "lstBullpenV"
                 If lstBullpenV.SelectedIndex + 1 < 1 Then Exit Sub
                 PlayerCurrentRecord = VBullpen(lstBullpenV.SelectedIndex + 1)
-            Case "lstBenchH"
+            Case "lstBullpenH"
                 If lstBullpenH.SelectedIndex + 1 < 1 Then Exit Sub
                 PlayerCurrentRecord = HBullpen(lstBullpenH.SelectedIndex + 1)
             Case Else

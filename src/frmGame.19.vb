@@ -265,6 +265,7 @@ Partial Public Class frmGame
         ' The label's Tag holds the lineup index. An empty or non-numeric Tag gives 0.
         Dim temppos As Short = Val(sender.tag)
         PlayerCurrentRecord = VLineup(temppos)
+        LastClicked = sender.Name
         ' PlayerCurrentRecord must be set before the click, because the button's handler opens the
         ' card for it.
         btnDisplayPlayer.PerformClick()
@@ -272,6 +273,7 @@ Partial Public Class frmGame
     Private Sub lblPlatoon1H_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblPlatoon1H.DoubleClick, lblPlatoon2H.DoubleClick, lblPlatoon3H.DoubleClick, lblPlatoon4H.DoubleClick, lblPlatoon5H.DoubleClick, lblPlatoon6H.DoubleClick, lblPlatoon7H.DoubleClick, lblPlatoon8H.DoubleClick, lblPlatoon9H.DoubleClick, lblPitcherH.DoubleClick
         Dim temppos As Short = Val(sender.tag)
         PlayerCurrentRecord = HLineup(temppos)
+        LastClicked = sender.Name
         btnDisplayPlayer.PerformClick()
     End Sub
     Private Sub lstOStrategy_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstOStrategy.DoubleClick

@@ -572,6 +572,7 @@ Partial Public Class frmGame
             Me.chkAutoPosition.Parent = Me.tblVisitorNew
             Me.tblVisitorNew.SetColumn(Me.chkAutoPosition, 1)
             Me.tblVisitorNew.SetColumnSpan(Me.chkAutoPosition, 4)
+            Me.tblVisitorNew.SetRow(Me.chkAutoPosition, 14)
 
             Me.tblDefense.Parent = Me.tblVisitorNew
             Me.tblVisitorNew.SetColumn(Me.tblDefense, 6)

@@ -365,9 +365,9 @@ Partial Public Class frmGame
 
         Select Case statClick
             Case 0
-                ToolTip1.SetToolTip(lblBatterLAdjustments, "in-game stats; Avg-HR-RBI")
-            Case 1
                 ToolTip1.SetToolTip(lblBatterLAdjustments, "season stats; Avg-HR-RBI")
+            Case 1
+                ToolTip1.SetToolTip(lblBatterLAdjustments, "in-game stats; Avg-HR-RBI")
             Case 2
                 ToolTip1.SetToolTip(lblBatterLAdjustments, "actual stats; Avg-HR-RBI")
         End Select
@@ -387,9 +387,9 @@ Partial Public Class frmGame
 
         Select Case statClick
             Case 0
-                ToolTip1.SetToolTip(lblBatterRAdjustments, "in-game stats; Avg-HR-RBI")
-            Case 1
                 ToolTip1.SetToolTip(lblBatterRAdjustments, "season stats; Avg-HR-RBI")
+            Case 1
+                ToolTip1.SetToolTip(lblBatterRAdjustments, "in-game stats; Avg-HR-RBI")
             Case 2
                 ToolTip1.SetToolTip(lblBatterRAdjustments, "actual stats; Avg-HR-RBI")
         End Select

@@ -478,7 +478,7 @@ Partial Public Class frmGame
 
     Private Sub tbBtnCopyPBP_Click(sender As Object, e As EventArgs) Handles tbBtnCopyPBP.Click
         Clipboard.Clear()
-        Clipboard.SetText(rtfPBP.Text)
+        If rtfPBP.Text <> "" Then Clipboard.SetText(rtfPBP.Text)
     End Sub
 
     ''' <summary>

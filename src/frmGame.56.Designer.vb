@@ -865,7 +865,6 @@ Partial Class frmGame
         Me.btnDisplayPlayer.Text = "Player"
         Me.btnDisplayPlayer.UseVisualStyleBackColor = True
         Me.btnDisplayPlayer.Dock = System.Windows.Forms.DockStyle.Left
-        Me.btnDisplayPlayer.Visible = False
         '
         'btnReplay
         '

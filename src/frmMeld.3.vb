@@ -460,7 +460,9 @@ Partial Public Class frmMeld
     ''' instead of CreateNewMeldFile.
     ''' </summary>
     Private Sub CreateNewMeldFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateNewMeldFileToolStripMenuItem.Click, tbBtnCreateNewFile.Click
+        Dim oldFile As String = xmlBBnew
         CreateNewMeldFile() : tbTxtInfo.Text = xmlBBnew
+        If xmlBBnew = oldFile Then Exit Sub     'no new file: year rejected or dialog cancelled
         ' The new file's path is read back from tbTxtInfo.Text after the call, so everything below
         ' depends on that text box holding the path.
         xmlBBnew = tbTxtInfo.Text

@@ -43,9 +43,9 @@ Partial Public Class frmMeld
             'Added Season Extension to Team Name, Team Initials
             xmlElemM = xmlMeld.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & teamCodeM & "]/TEAMNAME")
             ' The suffix is added after the copy so it lands on the source team's name.
-            xmlElemM.InnerText += SeasonExt
+            If xmlElemM.InnerText.Trim <> "" Then xmlElemM.InnerText += SeasonExt     'an empty team stays empty
             xmlElemM = xmlMeld.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & teamCodeM & "]/TEAMINITIALS")
-            xmlElemM.InnerText += SeasonExt
+            If xmlElemM.InnerText.Trim <> "" Then xmlElemM.InnerText += SeasonExt     'an empty team stays empty
 
             'change in 1.1.11:
             'Clear out team information when transfer to a meld division

@@ -63,11 +63,11 @@ Public Class GameTests
     End Sub
 
     ' A league of 4 teams and a DEMO10 user file in a new folder; the globals of an opened league.
-    Private Shared Function NewLeague() As String
+    Private Shared Function NewLeague(Optional days As Integer = 1) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "brilenex-game-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Folders.Add(dir)
-        Dim bb As String = MakeLeague(dir, 4)
+        Dim bb As String = MakeLeague(dir, 4, days)
         Dim u As New Text.StringBuilder("<USER><REGISTRATION><Registered></Registered><IDCode>DEMO10</IDCode><KeyCode></KeyCode><Version>1.0.0</Version></REGISTRATION><SETTINGS>")
         For Each s In Settings
             Dim kv = s.Split("="c)
@@ -179,6 +179,101 @@ Public Class GameTests
 
     Private Shared Sub SetField(f As frmGame, name As String, value As Object)
         GetType(frmGame).GetField(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).SetValue(f, value)
+    End Sub
+
+    ' J2: the schedule run from the board (RunSched) plays the picked game and then every game
+    ' marked to play up to the play-through day; each gets its stats file (renamed .XGS, no
+    ' compile), its schedule date and PLAY=0, and the games of the day after are left alone. The
+    ' run ends with the box "All scheduled games completed.", which a timer here closes.
+    <Fact>
+    Public Sub RunScheduleStopsAtPlayThroughDay()
+        Dim dir As String = NewLeague(3)
+        [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/PLAYTHROUGH").InnerText = "2"
+        PickGame("SCHEDULE", "RunSched", "AI")
+        Dim f As frmGame = OpenBoard()
+        Dim boxes As New List(Of String)
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each b In Application.OpenForms.Cast(Of Form)().Where(Function(o) o IsNot f AndAlso o.Visible AndAlso o.Modal).ToList()
+                                        boxes.Add(String.Join(" ", b.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(b)))))
+                                        b.Close()
+                                    Next
+                                End Sub
+        Try
+            Assert.True(f.btnBegin.Visible)
+            closer.Start()
+            f.btnBegin.PerformClick()
+            closer.Stop()
+            Assert.Single(boxes)
+            Assert.Contains("All scheduled games completed.", boxes(0))
+            Dim league As New XmlDocument
+            league.Load([Global].BBFile)
+            For d = 1 To 3
+                For g = 1 To 2
+                    Dim statsFile As String = Path.Combine(GamesFolder(dir), "T" & (2 * g - 1) & (2 * g - 1) & "-T" & (2 * g) & (2 * g) & "-GL" & g & "0" & d & "STATS.XGS")
+                    Assert.Equal(If(d <= 2, "0", "1"), league.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[" & d & "]/GAME[" & g & "]").Attributes("PLAY").Value)
+                    Assert.Equal(d <= 2, File.Exists(statsFile))
+                    If d <= 2 Then
+                        Dim x As New XmlDocument
+                        x.Load(statsFile)
+                        Assert.Equal("True", x.SelectSingleNode("/STATSDATA/SETTINGSDATA/WEATHER").Attributes("gameEnd").Value)
+                        Assert.Equal("4/" & d & "/2026", x.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText)
+                    End If
+                Next
+            Next
+            Assert.Equal(4, Directory.GetFiles(GamesFolder(dir)).Length)
+        Finally
+            closer.Dispose()
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J6 (P Slot): giving up the DH (its slot gets a fielding position, both boxes answered OK) makes
+    ' the board wait with the P Slot button; a click on a slot button with nothing picked puts the
+    ' pitcher in that slot as P, and P Slot goes on with the game. (The wait state used to loop
+    ' without end.)
+    <Fact>
+    Public Sub ForfeitedDHPutsPitcherInPickedSlot()
+        NewLeague()
+        [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[2]").Attributes("optionDH").Value = "Y"
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        [Global].VLineup(9) = 19 : [Global].VLineup(19) = 10
+        [Global].HLineup(9) = 44 : [Global].HLineup(19) = 10
+        Dim f As frmGame = OpenBoard()
+        Dim boxes As New List(Of String)
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each b In Application.OpenForms.Cast(Of Form)().Where(Function(o) o IsNot f AndAlso o.Visible AndAlso o.Modal).ToList()
+                                        boxes.Add(String.Join(" ", b.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(b)))))
+                                        Dim ok As Button = b.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK")
+                                        If ok IsNot Nothing Then ok.PerformClick() Else b.Close()
+                                    Next
+                                End Sub
+        Try
+            f.btnBegin.PerformClick()
+            Assert.True(f.btnGetCount.Visible)
+            answer.Start()
+            f.cboPosV9.SelectedIndex = f.cboPosV9.Items.IndexOf("LF")
+            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.cboPosV9, {EventArgs.Empty})
+            answer.Stop()
+            Assert.Equal(2, boxes.Count)
+            Assert.Contains("forfeit the DH", boxes(0))
+            Assert.Equal(15S, CShort(Field(f, "CBS")))
+            Assert.True(f.btnPHitSlot.Visible)
+            f.btnV9.PerformClick()
+            Assert.Equal(1S, [Global].VLineup(9))
+            Assert.Equal(1S, [Global].VLineup(19))
+            f.btnPHitSlot.PerformClick()
+            Assert.Equal(1S, CShort(Field(f, "CBS")))
+            Assert.True(f.btnReset.Visible)
+            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 1, 200)
+            Dim slot9 As XmlNode = xmlStats.SelectNodes("/STATSDATA/PLAYDATA[1]/VLINEUP")(8)
+            Assert.Equal("1", slot9.InnerText)
+            Assert.Equal("1", slot9.Attributes("pos").Value)
+        Finally
+            answer.Dispose()
+            CloseBoard(f)
+        End Try
     End Sub
 
     ' J1: a scheduled game played by the computer for both teams.
@@ -397,6 +492,127 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' Runs a board action that shows modal dialogs; a timer reads each dialog (what; Nothing while
+    ' the dialog is not ready yet) and ends it with a dialog result.
+    Private Shared Function DialogsOpenedBy(action As Action, what As Func(Of Form, String)) As List(Of String)
+        Dim seen As New List(Of String)
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each d In Application.OpenForms.Cast(Of Form)().Where(Function(o) o.Visible AndAlso o.Modal AndAlso o.DialogResult = DialogResult.None).ToList()
+                                        Dim w As String = what(d)
+                                        If w Is Nothing Then Continue For
+                                        seen.Add(w)
+                                        d.DialogResult = DialogResult.Cancel
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            action()
+        Finally
+            closer.Dispose()
+        End Try
+        Return seen
+    End Function
+
+    ' J9: player cards. A bullpen pitcher picked with one click and shown with the Player button
+    ' gets his card; a lineup name double-clicked after that gets the batter's card, not the pick's.
+    <Fact>
+    Public Sub PlayerCardsShowThePickedPlayer()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.btnBegin.PerformClick()
+            Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+            Dim card As Func(Of Form, String) = Function(d) DirectCast(d, frmDisplayPlayer).TextBox1.Text
+            f.lstBullpenH.SelectedIndex = 1
+            GetType(Control).GetMethod("OnClick", flags).Invoke(f.lstBullpenH, {EventArgs.Empty})
+            Dim cards As List(Of String) = DialogsOpenedBy(Sub() f.btnDisplayPlayer.PerformClick(), card)
+            cards.AddRange(DialogsOpenedBy(Sub() GetType(Control).GetMethod("OnDoubleClick", flags).Invoke(f.lblPlatoon3V, {EventArgs.Empty}), card))
+            Assert.Equal(2, cards.Count)
+            Assert.Contains(">F28 Player28<", cards(0))
+            Assert.Contains(">F13 Player13<", cards(1))
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J10: the stat views under the batter and the pitcher: each click goes on to the next view
+    ' (in-game line, actual stats of the league file, season line) and names it in the tooltip.
+    <Fact>
+    Public Sub StatViewsCycleThroughGameActualAndSeason()
+        NewLeague()
+        Dim bat As XmlElement = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[11]/STATS")
+        bat.SetAttribute("AVG", ".311") : bat.SetAttribute("HR", "11") : bat.SetAttribute("RBI", "44")
+        Dim pit As XmlElement = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[26]/STATS")
+        pit.SetAttribute("ERA", "4.05") : pit.SetAttribute("IP", "160") : pit.SetAttribute("HA", "170") : pit.SetAttribute("BBA", "40")
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.btnBegin.PerformClick()
+            f.btnGetCount.PerformClick()
+            Dim click = GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            Dim views As New List(Of String)
+            For Each l In {f.lblBatterLAdjustments, f.lblBatterLAdjustments, f.lblBatterLAdjustments, f.lblPitcherAdjustments, f.lblPitcherAdjustments}
+                click.Invoke(l, {EventArgs.Empty})
+                views.Add(l.Text.Trim & " | " & f.ToolTip1.GetToolTip(l))
+            Next
+            Assert.Equal({"0-0 | in-game stats; Avg-HR-RBI", ".311 11 44 | actual stats; Avg-HR-RBI", "NaN  0  0 | season stats; Avg-HR-RBI",
+                          "0.0 0 0 0 0 | in-game stats; IP R H BB SO", "4.05 160 1.31 | actual stats; ERA IP WHIP"}, views)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J12: the result-number chart covers the board with its menus off; its close box puts the
+    ' board back.
+    <Fact>
+    Public Sub ResultNumberChartOpensOverBoardAndCloses()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.tbBtnDisplayRN.PerformClick()
+            Assert.Equal(0, f.Controls.GetChildIndex(f.pnlWeb))
+            Assert.Equal(f.tblMain.Width, f.pnlWeb.Width)
+            Assert.False(f.MenuItem1.Enabled Or f.MenuItem2.Enabled)
+            f.tbBtnCloseBox.PerformClick()
+            Assert.Equal(f.Controls.Count - 1, f.Controls.GetChildIndex(f.pnlWeb))
+            Assert.True(f.MenuItem1.Enabled And f.MenuItem2.Enabled)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' J14: the board's other windows. Stats opens on the box score of the game being played,
+    ' Rotations on both teams' rotations, Help on topic 301.
+    <Fact>
+    Public Sub StatsRotationsAndHelpOpenFromTheBoard()
+        NewLeague()
+        xmlHelp = New XmlDocument
+        xmlHelp.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "BBHelp.XML"))
+        ' the team names Form1 keeps for an opened league (the stats window lists them)
+        For t = 1 To 80
+            TeamNames(t) = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t & "]/TEAMNAME").InnerText
+        Next
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Dim page = Function(n As String) File.ReadAllText(Path.Combine(Application.StartupPath, n))
+        Try
+            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 1, 200)
+            Assert.Equal({"frmStats"}, DialogsOpenedBy(Sub() f.tbBtnStats.PerformClick(), Function(d) If(DirectCast(d, frmStats).tbBtnExit.Enabled, d.GetType().Name, Nothing)))
+            Assert.Contains("<TITLE>T1 " & f.lblScoreVT.Text.Trim & " at T2 " & f.lblScoreHT.Text.Trim & "</TITLE>", page("tmpp.htm"))
+            Assert.Equal({"frmDisplayRotations"}, DialogsOpenedBy(Sub() f.tbBtnRotations.PerformClick(), Function(d) d.GetType().Name))
+            Assert.Contains("Team1 Rotation", page("tmp.htm"))
+            Assert.Contains("F1 Player1", page("tmp.htm"))
+            Assert.Contains("F26 Player26", page("tmpp.htm"))
+            Assert.Equal({"Game"}, DialogsOpenedBy(Sub() f.tbBtnHelp.PerformClick(), Function(d) DirectCast(d, frmHelp).txtLabel.Text))
+            Assert.Equal(301, HelpTopic)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
     ' The play-by-play milestones name ordinals in words.
     <Fact>
     Public Sub OrdinalsInWords()
@@ -407,6 +623,119 @@ Public Class GameTests
         Assert.Equal("one hundred third", NumToWord(103))
     End Sub
 
+    ' J13: the play-by-play tools of a game played by hand. Copy PBP puts the shown play-by-play
+    ' on the clipboard; Replay shows the last batter's again after the next batter cleared it;
+    ' Pause waits until Cancel (or Pause again) is pressed, and Cancel marks the game to be stopped.
+    <Fact>
+    Public Sub PlayByPlayCopyReplayPauseAndCancel()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Try
+            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 2 AndAlso f.btnReset.Visible, 2000)
+            Pump(0.5)
+            Dim shown As String = f.rtfPBP.Text
+            Assert.NotEqual("", shown)
+            f.tbBtnCopyPBP.PerformClick()
+            Assert.Equal(shown, Clipboard.GetText())
+            f.btnReset.PerformClick()
+            Pump(0.5)
+            Assert.Equal("", f.rtfPBP.Text)
+            f.tbBtnCopyPBP.PerformClick()
+            Assert.Equal("", Clipboard.GetText())
+            f.btnReplay.PerformClick()
+            Assert.Equal(shown, f.rtfPBP.Text)
+
+            Dim pausedThen As Boolean = False
+            Dim cancel As New Timer With {.Interval = 300}
+            AddHandler cancel.Tick, Sub()
+                                        cancel.Stop()
+                                        pausedThen = CBool(Field(f, "PauseFlag"))
+                                        GetType(frmGame).GetMethod("btnCancel_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.btnCancel, EventArgs.Empty})
+                                    End Sub
+            cancel.Start()
+            GetType(frmGame).GetMethod("btnPause_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {f.btnPause, EventArgs.Empty})
+            cancel.Dispose()
+            Assert.True(pausedThen)
+            Assert.False(CBool(Field(f, "PauseFlag")))
+            Assert.True(CBool(Field(f, "CancelFlag")))
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' A game played by hand with ManualDiceRoll=1: each roll (the weather at the start, the count,
+    ' the play) is asked in the manual dice box, and the play is recorded with the dice entered.
+    <Fact>
+    Public Sub ManualDiceAreAskedForEachRollAndRecorded()
+        NewLeague()
+        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/ManualDiceRoll").InnerText = "1"
+        [Global].xmlUser.Save([Global].UserFile)
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim asked As New List(Of String)
+        Dim answer As New Timer With {.Interval = 50}
+        AddHandler answer.Tick, Sub()
+                                    For Each md In Application.OpenForms.OfType(Of frmManualDice)().Where(Function(d) d.Visible).ToList()
+                                        asked.Add(md.Text)
+                                        Dim dice = {md.cboManual10a, md.cboManual10b, md.cboManual20, md.cboManual6a, md.cboManual6b}
+                                        Dim values = {"3", "5", "12", "2", "4"}
+                                        For k = 0 To 4
+                                            If dice(k).Enabled Then dice(k).Text = values(k)
+                                        Next
+                                        md.btnManualGo.PerformClick()
+                                    Next
+                                End Sub
+        answer.Start()
+        Dim f As frmGame = OpenBoard()
+        Try
+            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 2, 2000)
+            Assert.Equal({"Weather...Wind", "Weather...Temp", "Weather...Precip", "Get Count"}, asked.Take(4))
+            Assert.Contains("Run Play", asked)
+            Dim dice As XmlElement = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[1]/DICE")
+            Assert.Equal("2", dice.GetAttribute("d6a"))
+            Assert.Equal("4", dice.GetAttribute("d6b"))
+        Finally
+            answer.Dispose()
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' The board opened from the main window's toolbar (Board Game) after a visitor (Team3) and a
+    ' home team (Team4, the team picked last) were chosen: it shows these teams and, with no
+    ' lineups made, does not begin but names the first team's missing slot.
+    <Fact>
+    Public Sub BoardFromToolbarShowsThePickedTeams()
+        Dim dir As String = NewLeague()
+        Array.Clear(VLineup, 0, VLineup.Length)
+        Array.Clear(HLineup, 0, HLineup.Length)
+        [Global].Visitor = 3
+        [Global].TeamCurrentRecord = 4
+        [Global].TypeOfGame = "EXHIBITION"
+        [Global].StatsFile = ""
+        [Global].ProgramType = "HELPER"
+        [Global].BC = ""
+        Made.AddRange(PutProgramFiles())
+        Dim main As New Form1
+        Try
+            GetType(Form1).GetMethod("tbBtnBoardGame_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main.tbBtnBoardGame, EventArgs.Empty})
+            Dim f As frmGame = Application.OpenForms.OfType(Of frmGame)().Single()
+            Pump(1.5)
+            Try
+                Assert.Equal(4, CInt([Global].Home))
+                Assert.Equal("Team3", f.lblScoreBoardV.Text.Trim)
+                Assert.Equal("Team4", f.lblScoreBoardH.Text.Trim)
+                Assert.True(f.btnBegin.Visible)
+                f.btnBegin.PerformClick()
+                Assert.Equal("Team3 lineup is not ready at slot 10", f.tbLblInfo.Text)
+                Assert.Empty(Directory.GetFiles(GamesFolder(dir)))
+            Finally
+                CloseBoard(f)
+            End Try
+        Finally
+            main.Dispose()
+        End Try
+    End Sub
+
     Private Shared Function Zeros(n As Integer) As String
         Dim sb As New System.Text.StringBuilder
         For i = 0 To n - 1
@@ -415,7 +744,7 @@ Public Class GameTests
         Return sb.ToString
     End Function
 
-    Private Shared Function MakeLeague(folder As String, nTeams As Integer) As String
+    Private Shared Function MakeLeague(folder As String, nTeams As Integer, Optional days As Integer = 1) As String
         Dim base401 = Zeros(401), b11 = Zeros(11), b13 = Zeros(13), b41 = Zeros(41)
         Dim w As New System.Text.StringBuilder
         Dim L = Sub(s As String) w.AppendLine(s)
@@ -528,9 +857,9 @@ Public Class GameTests
             For d = 1 To 365
                 Dim dt As Date = #4/1/2026#.AddDays(d - 1)
                 L("    <TODAY NUM=""" & d & """ THISDATE=""" & dt.ToString("M/d/yyyy") & " 12:00:00 AM"">")
-                If d = 1 Then
+                If d <= days Then
                     For g = 1 To nTeams \ 2
-                        L("      <GAME NUM=""" & g & """ VIS=""" & (2 * g - 1) & """ HOM=""" & (2 * g) & """ PLAY=""1"" DAYNIGHT=""1"" vLineup="""" hLineup="""">GL" & g & "01</GAME>")
+                        L("      <GAME NUM=""" & g & """ VIS=""" & (2 * g - 1) & """ HOM=""" & (2 * g) & """ PLAY=""1"" DAYNIGHT=""1"" vLineup="""" hLineup="""">GL" & g & d.ToString("00") & "</GAME>")
                     Next
                 End If
                 L("    </TODAY>")

@@ -323,6 +323,167 @@ Public Class ImporterTests
         End Try
     End Sub
 
+    ' Answers the dialogs the action opens, in order: the button to press, then the text or file
+    ' name to fill in. A dialog with no answer left is closed. Returns the answers left over plus
+    ' the dialogs closed unanswered, so 0 means each dialog came as expected and none more.
+    Private Shared Function Answering(action As Action, ParamArray answers As String()()) As Integer
+        Dim todo As New Queue(Of String())(answers)
+        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+        Dim seen As New Dictionary(Of Form, Integer)
+        Dim extra As Integer = 0
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick,
+            Sub()
+                For Each d As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If known.Contains(d) OrElse Not d.Visible Then Continue For
+                    seen(d) = If(seen.ContainsKey(d), seen(d), 0) + 1
+                    If seen(d) = 1 Then Continue For
+                    known.Add(d)
+                    If todo.Count = 0 Then extra += 1 : d.Close() : Continue For
+                    Dim a As String() = todo.Dequeue()
+                    For Each c As Control In AllControls(d)
+                        If a.Length > 1 AndAlso TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = a(1)
+                        If a.Length > 1 AndAlso TypeOf c Is TextBox AndAlso c.Visible AndAlso Not CType(c, TextBox).ReadOnly AndAlso Not CType(c, TextBox).Multiline Then c.Text = a(1)
+                    Next
+                    Dim b As Button = AllControls(d).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "").Trim.ToUpper = a(0).ToUpper)
+                    If b IsNot Nothing Then b.PerformClick() Else d.Close()
+                Next
+            End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return todo.Count + extra
+    End Function
+
+    Private Shared Function AllControls(c As Control) As List(Of Control)
+        Dim l As New List(Of Control)
+        For Each k As Control In c.Controls
+            l.Add(k)
+            l.AddRange(AllControls(k))
+        Next
+        Return l
+    End Function
+
+    <Fact>
+    Public Sub ImporterCreateNewPlayerFileWritesBlankLeague()
+        Dim f = ShowImporter()
+        Try
+            Dim file = Path.Combine(Dir, "players1981.X4BB")
+            Assert.Equal(0, Answering(Sub() f.CreateNewPlayerFileToolStripMenuItem.PerformClick(), {"OK", "1981"}, {"Save", file}, {"OK"}))
+            Assert.Equal(file, f.tbTxtInfo.Text)
+            Assert.Equal("1981", Saved(file, "/LEAGUEDATA/SEASON"))
+            Assert.Equal("", Saved(file, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]", "last"))
+            ' the team and league STATS nodes are added (UpdateBBFile)
+            Assert.NotNull(Saved(file, "/LEAGUEDATA/LEAGUE/TEAMDATA[80]/STATS/FIELD[10]"))
+            Assert.NotNull(Saved(file, "/LEAGUEDATA/LEAGUE/STATS[3]/PITCH[3]"))
+            ' the open league is left as it was
+            Assert.Equal("1960", [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/SEASON").InnerText)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MeldCreateNewFileLoadsItAndCancelKeepsIt()
+        OpenLeague()
+        Dim f As New frmMeld
+        Try
+            f.Show()
+            Dim file = Path.Combine(Dir, "meld1976.X4BB")
+            Assert.Equal(0, Answering(Sub() f.tbBtnCreateNewFile.PerformClick(), {"OK", "1976"}, {"Save", file}, {"OK"}, {"OK"}))
+            Assert.Equal(file, GetF(f, "xmlBBnew"))
+            Assert.Equal("Meld File: " & file, f.lblMeldFile.Text)
+            Assert.Equal("1976", CType(GetF(f, "xmlMeld"), XmlDocument).SelectSingleNode("/LEAGUEDATA/SEASON").InnerText)
+            Assert.Equal("1976", Saved(file, "/LEAGUEDATA/SEASON"))
+            Assert.NotNull(Saved(file, "/LEAGUEDATA/LEAGUE/TEAMDATA[80]/STATS/FIELD[10]"))
+
+            ' no year: only the program's own message, and the meld file stays the same
+            Assert.Equal(0, Answering(Sub() f.CreateNewMeldFileToolStripMenuItem.PerformClick(), {"Cancel"}, {"OK"}))
+            Assert.Equal(file, GetF(f, "xmlBBnew"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MeldOpenMeldFileShowsTeamsAndPlayersAndUpdatesIt()
+        OpenLeague()
+        Dim meld = MakeLeague("meld.X4BB", "1962", {"East"},
+            {Tuple.Create("Aces", "ACE", New Integer() {1, 2}, "")},
+            {New P("Al", "Zed", "zeda001", "ACE", 1, 6), New P("Bo", "Yan", "yanb001", "ACE", 8, 7)})
+        Dim f As New frmMeld
+        Try
+            f.Show()
+            Assert.Equal(0, Answering(Sub() f.tbBtnOpenMeldFile.PerformClick(), {"Open", meld}))
+            Assert.Equal("Meld File: " & meld, f.lblMeldFile.Text)
+            Assert.Equal(10, f.lstViewMeldTeams.Items.Count)
+            Assert.Equal("1 Aces", Names(f.lstViewMeldTeams)(0))
+            Assert.Equal("East", f.txtMeldDivisionName.Text)
+            Assert.Equal({"Al Zed", "Bo Yan"}, Names(f.lstViewMeldPlayers))
+            ' opening brings the file up to date: team STATS get HIT and FIELD lines
+            Assert.NotNull(Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/FIELD[10]"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MeldTransferTeamNamesCopiesSourceDivisionToMeldDivision()
+        OpenLeague()
+        Dim meld = NewMeldFile()
+        Dim f As New frmMeld
+        Try
+            f.Show()
+            OpenMeld(f, meld)
+            OpenSource(f, SourceLeague())
+            f.btnMeldDiv2.PerformClick()
+            Assert.Equal(0, Answering(Sub() f.btnTransferTeamNames.PerformClick(), {"Yes"}, {"OK", " 61"}))
+
+            Assert.Equal("American 61", Saved(meld, "/LEAGUEDATA/LEAGUE/DIVISIONS/DIVISION[2]"))
+            Assert.Equal("Boston 61", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[11]/TEAMNAME"))
+            Assert.Equal("BOS 61", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[11]/TEAMINITIALS"))
+            Assert.Equal("DET", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[12]/TEAMINITIALS", "retro"))
+            ' rosters are cleared
+            Assert.Equal("0", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[11]/PLAYERS/PLAYER[1]"))
+            Assert.Equal("", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[11]/PLAYERS/PLAYER[1]", "retro"))
+            ' an empty source team stays empty (no team named by the extension alone)
+            Assert.Equal("", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[13]/TEAMNAME"))
+            Assert.Equal("", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[13]/TEAMINITIALS"))
+            Assert.Equal("11 Boston 61", Names(f.lstViewMeldTeams)(0))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MeldTransfersPlayersCheckedInTheAllPlayersList()
+        OpenLeague()
+        Dim meld = NewMeldFile()
+        Dim f As New frmMeld
+        Try
+            f.Show()
+            OpenMeld(f, meld)
+            OpenSource(f, SourceLeague())
+            f.TabControl1.SelectedTab = f.TabPage2
+            Application.DoEvents()
+            f.btnAllPlayers.PerformClick()
+            f.btnSourcePlayersSelectAll.PerformClick()
+            f.btnSourcePlayersSelectNone.PerformClick()
+            f.btnSourcePlayersSelectAll.PerformClick()
+            f.btnTransfer.PerformClick()
+            Assert.Equal("4 players transferred", f.lblTransferInfo.Text)
+            Assert.Equal({"Al Zed", "Bo Yan", "Cy Xu", "John Doe"}, Names(f.lstViewMeldPlayers))
+            Assert.Equal("Doe", Saved(meld, "/LEAGUEDATA/PLAYERDATA/PLAYER[4]", "last"))
+            Assert.Equal("4", Saved(meld, "/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[4]", "num"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 #End Region
 
 #Region "Data importer"
@@ -336,6 +497,173 @@ Public Class ImporterTests
             Assert.False(f.tbBtnUBR.Available)
             Assert.False(f.tbBtnUZR.Available)
             Assert.False(f.tbBtnXtraBaseTaken.Available)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Boston as team 2 (retro BOS), and the team initials Form1 caches when it shows the league.
+    Private Shared Sub AddBoston()
+        Dim ti As XmlElement = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[2]/TEAMINITIALS")
+        ti.InnerText = "BOS"
+        ti.SetAttribute("retro", "BOS")
+        For i = 1 To 80
+            ti = [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & i & "]/TEAMINITIALS")
+            [Global].TeamInitials(i) = ti.InnerText.Trim
+            [Global].RetroInitials(i) = ti.GetAttribute("retro").Trim
+        Next
+        [Global].LeagueInitials = "L1960"
+    End Sub
+
+    ' The 365 days of SCHEDDATA and SCHEDDATAB, as a new league has them, holding the given games
+    ' (day, GAME text).
+    Private Shared Sub AddSchedule(ParamArray games As Tuple(Of Integer, String)())
+        Dim x = [Global].xmlBB
+        For Each root In {"SCHEDDATA", "SCHEDDATAB"}
+            Dim sd As XmlNode = x.SelectSingleNode("/LEAGUEDATA/" & root)
+            If sd Is Nothing Then sd = x.DocumentElement.InsertAfter(x.CreateElement(root), x.SelectSingleNode("/LEAGUEDATA/SCHEDDATA"))
+            For d = 1 To 365
+                Dim today = sd.AppendChild(x.CreateElement("TODAY"))
+                For Each g In games
+                    If g.Item1 = d Then today.AppendChild(x.CreateElement("GAME")).InnerText = g.Item2
+                Next
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TeamImportTalliesTeamPitchingHittingAndFieldingOnce()
+        Dim f = ShowImporter()
+        Try
+            AddBoston()
+            stuff.UpdateBBFile([Global].xmlBB, [Global].BBFile, f.tbTxtInfo, f.ProgressBar1)
+            ' top of the 1st: Roe (NYA) gets three Boston batters out; bottom: Doe homers, walks, reaches on an error
+            OpenCsv(f, "team.csv",
+                "RETRO GAME ID,RETRO VIS,RETRO BATTING TEAM,RETRO INNING,RETRO BATTER,RETRO BATTER HAND,RETRO PITCHER,RETRO PITCHER HAND,RETRO RESULT CODE,RETRO DP,RETRO RBI,RETRO BATTED BALL TYPE,RETRO PUTOUT1,RETRO PUTOUT2,RETRO ASSIST1,RETRO ERROR1",
+                "NYA196004120,BOS,0,1,bosa001,L,roer001,R,20,F,0,L,0,0,0,0",
+                "NYA196004120,BOS,0,1,bosb001,L,roer001,R,3,F,0,,2,0,0,0",
+                "NYA196004120,BOS,0,1,bosa001,L,roer001,R,2,T,0,G,4,3,6,0",
+                "NYA196004120,BOS,1,1,doej001,R,bosp001,L,23,F,1,F,0,0,0,0",
+                "NYA196004120,BOS,1,1,doej001,R,bosp001,L,14,F,0,,0,0,0,0",
+                "NYA196004120,BOS,1,1,doej001,R,bosp001,L,18,F,0,G,0,0,0,6")
+            f.tbBtnTeamImport.PerformClick()
+
+            Dim tm = "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/"
+            Dim p3 = Saved([Global].BBFile, tm & "PITCH[3]")
+            ' outs, AB, H, SO, G, GS
+            Assert.Equal({"3", "3", "1", "1", "1", "1"}, {Field(p3, 0), Field(p3, 5), Field(p3, 1), Field(p3, 9), Field(p3, 17), Field(p3, 19)})
+            Assert.Equal("3", Field(Saved([Global].BBFile, tm & "PITCH[1]"), 5))
+            Dim h1 = Saved([Global].BBFile, tm & "HIT[1]")
+            ' vs the left-handed pitcher: AB, H, HR, RBI, BB, G
+            Assert.Equal({"2", "1", "1", "1", "1", "1"}, {Field(h1, 5), Field(h1, 1), Field(h1, 4), Field(h1, 7), Field(h1, 8), Field(h1, 15)})
+            ' fielding: each putout, assist, double play and game counted once
+            Assert.Equal({"1", "1", "3"}, {Field(Saved([Global].BBFile, tm & "FIELD[1]"), 1), Field(Saved([Global].BBFile, tm & "FIELD[2]"), 4), Field(Saved([Global].BBFile, tm & "FIELD[1]"), 3)})
+            Assert.Equal({"1", "1"}, {Field(Saved([Global].BBFile, tm & "FIELD[6]"), 5), Field(Saved([Global].BBFile, tm & "FIELD[4]"), 7)})
+            Dim bosSS = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[2]/STATS/FIELD[6]")
+            Assert.Equal({"1", "1"}, {Field(bosSS, 1), Field(bosSS, 6)})
+            Assert.Equal("3", Field(Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/STATS[3]/PITCH[3]"), 0))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GameStartersImportWritesLineupsOfScheduledGames()
+        Dim f = ShowImporter()
+        Try
+            AddBoston()
+            AddSchedule(Tuple.Create(3, "L1960-196004120201011"), Tuple.Create(4, "L1960-196004130201011"), Tuple.Create(4, "L1960-196004130201021"))
+            OpenCsv(f, "starters.csv",
+                "RETRO DATE,RETRO GAME NUMBER,RETRO VIS,RETRO HOM,RETRO VIS LINEUP 1,RETRO VIS POSITION 1,RETRO VIS STARTING PITCHER,RETRO HOM LINEUP 1,RETRO HOM POSITION 1,RETRO HOM STARTING PITCHER",
+                "19600412,0,BOS,NYA,bosa001,8,bosp001,doej001,6,roer001",
+                "19600413,2,BOS,NYA,bosb001,9,bosq001,poes001,2,roer001")
+            f.tbBtnGmStarters.PerformClick()
+
+            ' batters 1-9 and the starter, positions 1-9, then the starter's position
+            Dim g = "/LEAGUEDATA/SCHEDDATA/TODAY[3]/GAME[1]"
+            Assert.Equal("x~bosa001~" & Zeros(8) & "bosp001~8~" & Zeros(8) & "1~", Saved([Global].BBFile, g, "vLineup"))
+            Assert.Equal("x~doej001~" & Zeros(8) & "roer001~6~" & Zeros(8) & "1~", Saved([Global].BBFile, g, "hLineup"))
+            Assert.Equal("x~poes001~" & Zeros(8) & "roer001~2~" & Zeros(8) & "1~", Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATAB/TODAY[4]/GAME[2]", "hLineup"))
+            Assert.Equal("", Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATA/TODAY[4]/GAME[1]", "hLineup"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RostersImportListsPlayersOfEachGameIncludingDoubleheaderAndLastRow()
+        Dim f = ShowImporter()
+        Try
+            AddBoston()
+            AddSchedule(Tuple.Create(3, "L1960-196004120201011"), Tuple.Create(4, "L1960-196004130201011"), Tuple.Create(4, "L1960-196004130201021"))
+            OpenCsv(f, "rosters.csv",
+                "RETRO GAME ID,RETRO GAME NUMBER,RETRO VIS,RETRO BATTING TEAM,RETRO BATTER,RETRO PITCHER,RETRO C,RETRO SS,RETRO RUNNER1",
+                "NYA196004120,0,BOS,0,bosa001,roer001,poes001,doej001,",
+                "NYA196004131,1,BOS,1,doej001,bosp001,,,",
+                "NYA196004132,2,BOS,0,bosa001,roer001,,,",
+                "NYA196004132,2,BOS,1,poes001,bosp001,,,doej001")
+            f.tbBtnRosters.PerformClick()
+
+            ' league players only: fielders, pitcher, batter and runners of the home team
+            Assert.Equal("x~poes001~doej001~roer001~" & Zeros(37), Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATA/TODAY[3]/GAME[1]", "hRoster"))
+            Assert.Equal("x~" & Zeros(40), Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATA/TODAY[3]/GAME[1]", "vRoster"))
+            Assert.Equal("x~doej001~" & Zeros(39), Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATA/TODAY[4]/GAME[1]", "hRoster"))
+            Assert.Equal("x~roer001~poes001~doej001~" & Zeros(37), Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATAB/TODAY[4]/GAME[2]", "hRoster"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LineupSlotsImportCountsBattingOrderByPitcherHand()
+        Dim f = ShowImporter()
+        Try
+            [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[3]").Attributes("throws").Value = "L"
+            [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP").InnerText = "12~" & Zeros(80)
+            OpenCsv(f, "slots.csv", "RETRO BATTER,RETRO PITCHER,RETRO LINEUP SLOT,RETRO BATTER EVENT FLAG",
+                "doej001,poes001,2,T", "doej001,poes001,2,F", "doej001,roer001,4,T", "doej001,roer001,4,T", "poes001,roer001,9,T")
+            f.tbBtnLineupSlots.PerformClick()
+
+            ' slot n is field 31+n; the other fields are kept
+            Dim lhp = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP")
+            Dim rhp = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsRHP")
+            Assert.Equal({"12", "1", "0"}, {Field(lhp, 0), Field(lhp, 33), Field(lhp, 35)})
+            Assert.Equal({"0", "2"}, {Field(rhp, 33), Field(rhp, 35)})
+            Assert.Equal("1", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/HIT/STATSvsRHP"), 40))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ManagerProfileCountsSituationsForBattingAndFieldingTeams()
+        Dim f = ShowImporter()
+        Try
+            AddBoston()
+            Dim x = [Global].xmlBB
+            x.SelectSingleNode("/LEAGUEDATA/LEAGUE").AppendChild(x.CreateElement("BASELINES")).AppendChild(x.CreateElement("LGBASELINE"))
+            For t = 1 To 80
+                x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t & "]").AppendChild(x.CreateElement("COACH")).AppendChild(x.CreateElement("TMBASELINE"))
+            Next
+            OpenCsv(f, "manager.csv",
+                "RETRO GAME ID,RETRO VIS,RETRO HOM,RETRO BATTING TEAM,RETRO INNING,RETRO OUTS,RETRO VIS SCORE,RETRO HOME SCORE,RETRO RESULT CODE,RETRO SH,RETRO RUNNER1,RETRO RUNNER2,RETRO RUNNER3,RETRO SB1,RETRO RUNNERDEST1",
+                "NYA196004120,BOS,NYA,0,1,0,0,0,20,F,bosa001,,,F,3",
+                "NYA196004120,BOS,NYA,1,2,1,1,0,15,F,,doej001,,F,0",
+                "NYA196004120,BOS,NYA,0,7,2,1,0,2,T,bosa001,,,T,0",
+                "NYA196004120,BOS,NYA,0,8,0,1,2,15,F,,,,F,0")
+            f.tbBtnManagerProfile.PerformClick()
+
+            ' field (((action*3+outs)*3+inning)*8+runners)*11+score; score 6 = batting team one run behind
+            Dim nya = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/COACH/TMBASELINE")
+            Dim bos = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[2]/COACH/TMBASELINE")
+            Assert.Equal(4752, nya.Split("~"c).Length - 1)
+            ' NYA bats (1 out, runner on 2nd) and gives the 8th-inning walk; BOS gives the 2nd-inning one
+            Assert.Equal({"1", "1", "0"}, {Field(nya, 292), Field(nya, 4142), Field(nya, 4252)})
+            Assert.Equal({"1", "0", "1"}, {Field(bos, 4252), Field(bos, 4142), Field(bos, 182)})
+            ' BOS: runner from 1st to 3rd on a single (chance and taken), sacrifice, steal
+            Assert.Equal({"1", "1", "1", "1"}, {Field(bos, 1584), Field(bos, 1848), Field(bos, 1508), Field(bos, 3092)})
+            Dim lg = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/BASELINES/LGBASELINE")
+            Assert.Equal({"1", "1"}, {Field(lg, 4142), Field(lg, 4252)})
         Finally
             f.Dispose()
         End Try
@@ -526,6 +854,186 @@ Public Class ImporterTests
             Assert.Equal({"150", "400", "0"}, {Field(lhp, 15), Field(lhp, 5), Field(lhp, 1)})
             Assert.Equal("doejo01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]", "bref"))
             Assert.Contains("Nobody, Known", f.txtNameless.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DefenseImportCreditsFieldersFromPlayByPlay()
+        Dim f = ShowImporter()
+        Try
+            ' Roe pitches, Poe catches and Doe plays 1B to RF, in two games
+            Dim t = ",roer001,poes001" & String.Concat(Enumerable.Repeat(",doej001", 7))
+            Dim csv = OpenCsv(f, "defense.csv",
+                "RETRO GAME ID,RETRO RESULT CODE,RETRO BATTER,RETRO PITCHER,RETRO C,RETRO 1B,RETRO 2B,RETRO 3B,RETRO SS,RETRO LF,RETRO CF,RETRO RF,RETRO FIELDED BY,RETRO RUNNER1,RETRO RUNNER2,RETRO RUNNER3,RETRO DP,RETRO PB,RETRO SB1,RETRO CS1,RETRO PKO1,RETRO PITCH SEQUENCE,RETRO PUTOUT1,RETRO PUTOUT2,RETRO ASSIST1,RETRO ERROR1",
+                "NYA196004120,2,bat0001" & t & ",6,,,,F,F,F,F,F,BX,3,0,6,0",
+                "NYA196004120,20,doej001" & t & ",8,,,,F,F,F,F,F,X,0,0,0,0",
+                "NYA196004120,2,bat0001" & t & ",4,doej001,,,T,F,F,F,F,X,6,3,4,0",
+                "NYA196004130,3,bat0001" & t & ",0,doej001,,,F,T,F,F,T,CB*S,2,0,0,0",
+                "NYA196004130,21,doej001" & t & ",7,,bat0001,,F,F,F,F,F,X,0,0,0,7",
+                "NYA196004130,2,bat0001" & t & ",1,doej001,,,F,F,T,F,F,X,3,0,1,0")
+            f.tbBtnDefense.PerformClick()
+
+            Dim pl = "/LEAGUEDATA/PLAYERDATA/PLAYER["
+            ' games, innings (5 outs), assists, PB, SB, pickoffs, fielded, chances
+            Dim p = Saved([Global].BBFile, pl & "1]/FIELD/STATS[1]")
+            Assert.Equal({"2", "1", "1", "1", "1", "1", "1", "5"}, {Field(p, 1), Field(p, 3), Field(p, 5), Field(p, 8), Field(p, 9), Field(p, 11), Field(p, 34), Field(p, 35)})
+            ' the catcher's putout, block, pickoff and plays with runners on, in his catcher row
+            Dim c = Saved([Global].BBFile, pl & "3]/FIELD/STATS[2]")
+            Assert.Equal({"1", "1", "1", "3"}, {Field(c, 4), Field(c, 11), Field(c, 39), Field(c, 40)})
+            Assert.Equal(Zeros(41), Saved([Global].BBFile, pl & "3]/FIELD/STATS[1]"))
+            ' 1B putouts, 2B double play and pull-side weight, LF error and hit
+            Assert.Equal({"3", "1", "0.8", "1", "1"}, {Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[3]"), 4), Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[4]"), 7),
+                Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[4]"), 34), Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[7]"), 6), Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[7]"), 36)})
+
+            ' the file is closed, and a second run replaces the counts
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            f.tbBtnDefense.PerformClick()
+            c = Saved([Global].BBFile, pl & "3]/FIELD/STATS[2]")
+            Assert.Equal({"1", "1", "3"}, {Field(c, 4), Field(c, 39), Field(c, 40)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WpPbImportCountsEventsAndOpportunitiesByBases()
+        Dim f = ShowImporter()
+        Try
+            ' a double play with a runner on 1st, a wild pitch with a runner on 3rd, a balk and a passed ball with two on and two out
+            Dim csv = OpenCsv(f, "wppb.csv",
+                "RETRO RESULT CODE,RETRO BATTER,RETRO BATTER HAND,RETRO PITCHER,RETRO PITCHER HAND,RETRO C,RETRO OUTS,RETRO RUNNER1,RETRO RUNNER2,RETRO RUNNER3,RETRO DP,RETRO BATTED BALL TYPE,RETRO WP,RETRO PB",
+                "2,doej001,R,roer001,R,poes001,0,r1,,,T,G,F,F",
+                "14,doej001,L,roer001,R,poes001,1,,,r3,F,,T,F",
+                "11,doej001,R,roer001,R,poes001,2,r1,r2,,F,,F,T")
+            f.tbBtnWPPB.PerformClick()
+
+            ' pitcher: WP, balks, GDP, GDP and SF chances; plays with runners on by batter hand
+            Dim lhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB")
+            Assert.Equal({"1", "1", "1", "1", "1", "1"}, {Field(lhb, 13), Field(lhb, 14), Field(lhb, 18), Field(lhb, 78), Field(lhb, 79), Field(lhb, 80)})
+            Assert.Equal("2", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsRHB"), 80))
+            ' batter: GDP, GDP and SF chances
+            Dim lhp = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP")
+            Assert.Equal({"1", "1", "1"}, {Field(lhp, 16), Field(lhp, 18), Field(lhp, 19)})
+            ' passed ball for pitcher and catcher, the wild pitch for the catcher
+            Assert.Equal("1", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/STATS[1]"), 8))
+            Dim c = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[2]")
+            Assert.Equal({"1", "1"}, {Field(c, 8), Field(c, 12)})
+
+            ' the file is closed, and a second run replaces the counts
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            f.tbBtnWPPB.PerformClick()
+            lhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB")
+            Assert.Equal({"1", "1"}, {Field(lhb, 78), Field(lhb, 79)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BRefPitchImportCopiesTickedColumnsAndSplitsTotals()
+        Dim f = ShowImporter()
+        Try
+            [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB").InnerText = "0~0~0~0~0~300~" & Zeros(75)
+            [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsRHB").InnerText = "0~0~0~0~0~400~" & Zeros(75)
+            ' line 2 ticks the columns to use (not HR)
+            Dim csv = OpenCsv(f, "brefp.csv", "LAST,FIRST,BREF ID,BREF P-W,BREF P-G,BREF P-GS,BREF P-IP,BREF P-AB,BREF P-HR,BREF P-SO",
+                "x,x,x,TRUE,TRUE,TRUE,TRUE,TRUE,FALSE,TRUE", "Roe,Rick,roeri01,15,30,29,200.1,800,20,120", "Nobody,Known,nobod01,1,1,1,1,1,1,1")
+            f.tbBtnLahmanPitch.PerformClick()
+
+            Dim st = "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/STATS"
+            Assert.Equal({"15", "30", "29", "200.1"}, {Saved([Global].BBFile, st, "W"), Saved([Global].BBFile, st, "G"), Saved([Global].BBFile, st, "GS"), Saved([Global].BBFile, st, "IP")})
+            ' the 100 AB not yet split go 300:400 to the two sides; with nothing stored, all SO go to the first
+            Dim lhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB")
+            Dim rhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsRHB")
+            Assert.Equal({"343", "457", "120", "0", "0"}, {Field(lhb, 5), Field(rhb, 5), Field(lhb, 9), Field(rhb, 9), Field(lhb, 4)})
+            Assert.Equal({"15", "30", "29"}, {Field(lhb, 21), Field(lhb, 26), Field(lhb, 19)})
+            Assert.Equal("roeri01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]", "bref"))
+            Assert.Contains("Nobody, Known", f.txtNameless.Text)
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub BRefFieldImportFillsTheRowOfEachPosition()
+        Dim f = ShowImporter()
+        Try
+            ' line 2 ticks the columns to use (not CS); Doe is found by his retro id, a DH row is passed over
+            Dim csv = OpenCsv(f, "breff.csv", "LAST,FIRST,BREF ID,RETRO ID,BREF F-POS,BREF F-G,BREF F-INN,BREF F-PO,BREF F-CS,BREF F-PKO,BREF F-WP",
+                "x,x,x,x,x,TRUE,TRUE,TRUE,FALSE,x,x",
+                "Poe,Sam,poesa01,poes001,C,100,850.1,700,20,3,30",
+                "X,Y,doejo01,doej001,SS,140,1200,220,0,0,0",
+                "Poe,Sam,poesa01,poes001,DH,20,0,0,0,0,0",
+                "Nobody,Known,nobod01,nobok001,1B,1,1,1,1,1,1")
+            f.tbBtnLahmanField.PerformClick()
+
+            ' G, INN, PO, CS (not ticked), WP, pickoffs
+            Dim c = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[2]")
+            Assert.Equal({"100", "850.1", "700", "0", "30", "3"}, {Field(c, 1), Field(c, 3), Field(c, 4), Field(c, 10), Field(c, 12), Field(c, 39)})
+            Assert.Equal("0", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[2]", "cERA"))
+            Assert.Equal("140", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/STATS[6]"), 1))
+            Assert.Equal("doejo01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]", "bref"))
+            Assert.Contains("Nobody, Known", f.txtNameless.Text)
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub XbtImportCountsExtraBasesTakenAndKeepsOtherFields()
+        Dim f = ShowImporter()
+        Try
+            [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP").InnerText = Zeros(72) & "28.4~" & Zeros(8)
+            [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/STATS[7]").InnerText = Zeros(34) & "0.8~" & Zeros(6)
+            ' Doe goes 1st to 3rd on a single to LF and scores from 1st on a double to CF; Poe stops at 3rd from 2nd on a single to RF
+            OpenCsv(f, "xbt.csv", "RETRO RESULT CODE,RETRO FIELDED BY,RETRO LF,RETRO CF,RETRO RF,RETRO RUNNER1,RETRO RUNNER2,RETRO RUNNERDEST1,RETRO RUNNERDEST2",
+                "20,7,roer001,roer001,poes001,doej001,,3,0", "20,9,roer001,roer001,poes001,,poes001,0,3", "21,8,roer001,roer001,poes001,doej001,,4,0")
+            ' hidden in the demo edition: the handler is called directly
+            CallM(f, "tbBtnXtraBaseTaken_Click", f.tbBtnXtraBaseTaken, EventArgs.Empty)
+
+            Dim doe = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP")
+            Assert.Equal({"2", "2", "28.4"}, {Field(doe, 68), Field(doe, 69), Field(doe, 72)})
+            Dim poe = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/HIT/STATSvsLHP")
+            Assert.Equal({"1", "0"}, {Field(poe, 68), Field(poe, 69)})
+            ' the fielder's chances and bases given, in the row of his position
+            Dim lf = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/STATS[7]")
+            Dim rf = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[9]")
+            Assert.Equal({"1", "1", "1", "0"}, {Field(lf, 11), Field(lf, 12), Field(rf, 11), Field(rf, 12)})
+            Assert.Equal("1", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/STATS[8]"), 12))
+            Assert.Equal("0.8", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/STATS[7]"), 34))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CgImportCountsGamesAndCompleteGamesOfEveryGame()
+        Dim f = ShowImporter()
+        Try
+            ' Roe starts three home games; Poe relieves him in the second; Boston scores in none of the other two
+            Dim csv = OpenCsv(f, "cg.csv", "RETRO GAME ID,RETRO VIS,RETRO BATTING TEAM,RETRO INNING,RETRO PITCHER,RETRO VIS SCORE,RETRO HOME SCORE,RETRO PUTOUT1,RETRO PUTOUT2",
+                "NYA196004120,BOS,0,1,roer001,0,0,3,0",
+                "NYA196004120,BOS,1,1,bosp001,0,0,8,0",
+                "NYA196004120,BOS,0,9,roer001,0,3,6,4",
+                "NYA196004130,BOS,0,1,roer001,0,0,3,0",
+                "NYA196004130,BOS,0,7,poes001,2,1,5,0",
+                "NYA196004140,BOS,0,1,roer001,0,0,3,0")
+            ' hidden in the demo edition: the handler is called directly
+            CallM(f, "tbBtnCG_Click", f.tbBtnCG, EventArgs.Empty)
+
+            Dim st = "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/STATS"
+            Assert.Equal({"3", "3"}, {Saved([Global].BBFile, st, "G"), Saved([Global].BBFile, st, "GS")})
+            ' outs as a starter (5 = 1.2 innings), complete games, shutouts
+            Dim lhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB")
+            Assert.Equal({"1.2", "2", "2"}, {Field(lhb, 27), Field(lhb, 28), Field(lhb, 29)})
+            Assert.Equal("3", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/POS[1]"), 1))
+            Assert.Equal("1", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[1]"), 1))
+            Assert.Equal("2", Field(Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/PITCH[3]"), 28))
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
         Finally
             f.Dispose()
         End Try

@@ -191,19 +191,9 @@ Public Class GameTests
         [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/PLAYTHROUGH").InnerText = "2"
         PickGame("SCHEDULE", "RunSched", "AI")
         Dim f As frmGame = OpenBoard()
-        Dim boxes As New List(Of String)
-        Dim closer As New Timer With {.Interval = 200}
-        AddHandler closer.Tick, Sub()
-                                    For Each b In Application.OpenForms.Cast(Of Form)().Where(Function(o) o IsNot f AndAlso o.Visible AndAlso o.Modal).ToList()
-                                        boxes.Add(String.Join(" ", b.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(b)))))
-                                        b.Close()
-                                    Next
-                                End Sub
         Try
             Assert.True(f.btnBegin.Visible)
-            closer.Start()
-            f.btnBegin.PerformClick()
-            closer.Stop()
+            Dim boxes As List(Of String) = DialogsOpenedBy(Sub() f.btnBegin.PerformClick(), AddressOf BoxText)
             Assert.Single(boxes)
             Assert.Contains("All scheduled games completed.", boxes(0))
             Dim league As New XmlDocument
@@ -223,7 +213,6 @@ Public Class GameTests
             Next
             Assert.Equal(4, Directory.GetFiles(GamesFolder(dir)).Length)
         Finally
-            closer.Dispose()
             CloseBoard(f)
         End Try
     End Sub
@@ -240,22 +229,11 @@ Public Class GameTests
         [Global].VLineup(9) = 19 : [Global].VLineup(19) = 10
         [Global].HLineup(9) = 44 : [Global].HLineup(19) = 10
         Dim f As frmGame = OpenBoard()
-        Dim boxes As New List(Of String)
-        Dim answer As New Timer With {.Interval = 200}
-        AddHandler answer.Tick, Sub()
-                                    For Each b In Application.OpenForms.Cast(Of Form)().Where(Function(o) o IsNot f AndAlso o.Visible AndAlso o.Modal).ToList()
-                                        boxes.Add(String.Join(" ", b.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(b)))))
-                                        Dim ok As Button = b.Controls.OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK")
-                                        If ok IsNot Nothing Then ok.PerformClick() Else b.Close()
-                                    Next
-                                End Sub
         Try
             f.btnBegin.PerformClick()
             Assert.True(f.btnGetCount.Visible)
-            answer.Start()
             f.cboPosV9.SelectedIndex = f.cboPosV9.Items.IndexOf("LF")
-            GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.cboPosV9, {EventArgs.Empty})
-            answer.Stop()
+            Dim boxes As List(Of String) = DialogsOpenedBy(Sub() GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.cboPosV9, {EventArgs.Empty}), AddressOf BoxText, DialogResult.OK)
             Assert.Equal(2, boxes.Count)
             Assert.Contains("forfeit the DH", boxes(0))
             Assert.Equal(15S, CShort(Field(f, "CBS")))
@@ -271,7 +249,6 @@ Public Class GameTests
             Assert.Equal("1", slot9.InnerText)
             Assert.Equal("1", slot9.Attributes("pos").Value)
         Finally
-            answer.Dispose()
             CloseBoard(f)
         End Try
     End Sub
@@ -493,8 +470,8 @@ Public Class GameTests
     End Sub
 
     ' Runs a board action that shows modal dialogs; a timer reads each dialog (what; Nothing while
-    ' the dialog is not ready yet) and ends it with a dialog result.
-    Private Shared Function DialogsOpenedBy(action As Action, what As Func(Of Form, String)) As List(Of String)
+    ' the dialog is not ready yet) and ends it with the dialog result given.
+    Private Shared Function DialogsOpenedBy(action As Action, what As Func(Of Form, String), Optional result As DialogResult = DialogResult.Cancel) As List(Of String)
         Dim seen As New List(Of String)
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
@@ -502,7 +479,7 @@ Public Class GameTests
                                         Dim w As String = what(d)
                                         If w Is Nothing Then Continue For
                                         seen.Add(w)
-                                        d.DialogResult = DialogResult.Cancel
+                                        d.DialogResult = result
                                     Next
                                 End Sub
         closer.Start()
@@ -512,6 +489,11 @@ Public Class GameTests
             closer.Dispose()
         End Try
         Return seen
+    End Function
+
+    ' The text of a message box: its string fields.
+    Private Shared Function BoxText(b As Form) As String
+        Return String.Join(" ", b.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(b))))
     End Function
 
     ' J9: player cards. A bullpen pitcher picked with one click and shown with the Player button

@@ -327,45 +327,13 @@ Public Class ImporterTests
     ' name to fill in. A dialog with no answer left is closed. Returns the answers left over plus
     ' the dialogs closed unanswered, so 0 means each dialog came as expected and none more.
     Private Shared Function Answering(action As Action, ParamArray answers As String()()) As Integer
-        Dim todo As New Queue(Of String())(answers)
-        Dim known As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
-        Dim seen As New Dictionary(Of Form, Integer)
-        Dim extra As Integer = 0
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick,
-            Sub()
-                For Each d As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If known.Contains(d) OrElse Not d.Visible Then Continue For
-                    seen(d) = If(seen.ContainsKey(d), seen(d), 0) + 1
-                    If seen(d) = 1 Then Continue For
-                    known.Add(d)
-                    If todo.Count = 0 Then extra += 1 : d.Close() : Continue For
-                    Dim a As String() = todo.Dequeue()
-                    For Each c As Control In AllControls(d)
-                        If a.Length > 1 AndAlso TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown Then c.Text = a(1)
-                        If a.Length > 1 AndAlso TypeOf c Is TextBox AndAlso c.Visible AndAlso Not CType(c, TextBox).ReadOnly AndAlso Not CType(c, TextBox).Multiline Then c.Text = a(1)
-                    Next
-                    Dim b As Button = AllControls(d).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "").Trim.ToUpper = a(0).ToUpper)
-                    If b IsNot Nothing Then b.PerformClick() Else d.Close()
-                Next
-            End Sub
-        t.Start()
-        Try
+        Using w As New DialogWatch
+            For Each a In answers
+                w.Answers.Enqueue(a)
+            Next
             action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return todo.Count + extra
-    End Function
-
-    Private Shared Function AllControls(c As Control) As List(Of Control)
-        Dim l As New List(Of Control)
-        For Each k As Control In c.Controls
-            l.Add(k)
-            l.AddRange(AllControls(k))
-        Next
-        Return l
+            Return w.Answers.Count + w.Unexpected.Count
+        End Using
     End Function
 
     <Fact>

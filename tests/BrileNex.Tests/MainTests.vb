@@ -10,14 +10,7 @@ Public Class MainTests
 
     Private Shared TemplateFile As String
     Private ReadOnly Dir As String
-    Private ReadOnly Forms As New List(Of Form)
-    Private ReadOnly Watch As New Timer With {.Interval = 200}
-    Private ReadOnly Before As New HashSet(Of Form)
-    Private ReadOnly Seen As New Dictionary(Of Form, Integer)
-    Private ReadOnly Unexpected As New List(Of String)
-    ''' <summary>Answers for the dialogs to come, in order: the button to press, and a text or file name.</summary>
-    Private ReadOnly Answers As New Queue(Of String())
-    Private ReadOnly Shown As New List(Of String)
+    Private ReadOnly Dialogs As New DialogWatch
 
     Private ReadOnly OldCulture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
@@ -26,61 +19,21 @@ Public Class MainTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Dir = Path.Combine(Path.GetTempPath(), "brilenex-main-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dir)
-        Before.UnionWith(Application.OpenForms.Cast(Of Form)())
-        AddHandler Watch.Tick, AddressOf WatchTick
-        Watch.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Watch.Stop()
+        Dialogs.Dispose()
         Threading.Thread.CurrentThread.CurrentCulture = OldCulture
-        For Each f As Form In Forms
+        For Each f As Form In Dialogs.Forms
             f.Dispose()
         Next
-        Assert.Empty(Unexpected)
-    End Sub
-
-    ''' <summary>
-    ''' Answers each dialog the program opens with the next entry of Answers (text box or file name
-    ''' filled in, then the button pressed); a dialog with no answer waiting is closed and counts as
-    ''' a failure, so no test waits on one.
-    ''' </summary>
-    Private Sub WatchTick(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Before.Contains(f) OrElse Forms.Contains(f) OrElse Not f.Visible Then Continue For
-            If Not Seen.ContainsKey(f) Then Seen(f) = 0
-            Seen(f) += 1
-            If Seen(f) = 1 Then Continue For
-            Dim labels As String = String.Join(" ", AllControls(f).OfType(Of Label)().Select(Function(l) l.Text)) & " " & String.Join(" ", f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f))))
-            If Answers.Count = 0 Then
-                Unexpected.Add(f.Text & ": " & labels)
-                f.Close()
-                Continue For
-            End If
-            Dim a As String() = Answers.Dequeue()
-            Shown.Add(f.Text & ": " & labels)
-            For Each c As Control In AllControls(f)
-                If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso a.Length > 1 Then c.Text = a(1)
-                If TypeOf c Is TextBox AndAlso c.Visible AndAlso Not CType(c, TextBox).ReadOnly AndAlso Not CType(c, TextBox).Multiline AndAlso a.Length > 1 Then c.Text = a(1)
-            Next
-            Dim b As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "").Trim.ToUpper = a(0).ToUpper)
-            If b IsNot Nothing Then b.PerformClick() Else f.Close()
-        Next
+        Assert.Empty(Dialogs.Unexpected)
     End Sub
 
     ' ---------------------------------------------------------------- helpers
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Dim l As New List(Of Control)
-        For Each k As Control In c.Controls
-            l.Add(k)
-            l.AddRange(AllControls(k))
-        Next
-        Return l
-    End Function
-
     Private Sub Answer(ParamArray a As String())
-        Answers.Enqueue(a)
+        Dialogs.Answers.Enqueue(a)
     End Sub
 
     Private Shared Function Node(x As XmlDocument, p As String) As XmlElement
@@ -121,8 +74,8 @@ Public Class MainTests
                 TemplateFile = tf
             End If
         End SyncLock
-        Answers.Clear()
-        Shown.Clear()
+        Dialogs.Answers.Clear()
+        Dialogs.Shown.Clear()
         Return TemplateFile
     End Function
 
@@ -177,7 +130,7 @@ Public Class MainTests
         DivisionCurrentRecord = 1
         TeamCurrentRecord = 0
         Dim f As New Form1
-        Forms.Add(f)
+        Dialogs.Forms.Add(f)
         Return f
     End Function
 
@@ -419,7 +372,7 @@ Public Class MainTests
         Dim f As Form1 = MainWindow()
         Answer("OK")
         Click(f, "mnuAbout_Click", f.mnuAbout)
-        Assert.Contains(Application.ProductVersion, Shown.Single())
+        Assert.Contains(Application.ProductVersion, Dialogs.Shown.Single())
     End Sub
 
     ' ---------------------------------------------------------------- schedule panel
@@ -557,10 +510,10 @@ Public Class MainTests
     Public Sub ScheduleButtonOpensTheScheduleModuleAndShowsTheScheduleAgain()
         Dim f As Form1 = Opened()
         Click(f, "btnNextGame_Click", f.btnNextGame)
-        Shown.Clear()
+        Dialogs.Shown.Clear()
         Answer("Close")
         Click(f, "mnuSchedule_Click", f.tbBtnSchedule)
-        Assert.StartsWith("Schedule", Shown.Single())
+        Assert.StartsWith("Schedule", Dialogs.Shown.Single())
         Assert.Equal(101, SchedCurrentRecord)
     End Sub
     ' ---------------------------------------------------------------- starting a game
@@ -625,7 +578,7 @@ Public Class MainTests
         Dim f As Form1 = MainWindow()
         HelpTopic = 1
         Dim h As New frmHelp
-        Forms.Add(h)
+        Dialogs.Forms.Add(h)
         h.Show()
         Application.DoEvents()
         Assert.Equal("Main Window", h.txtLabel.Text)
@@ -656,6 +609,6 @@ Public Class MainTests
         Dim u As New XmlDocument
         u.Load(UserFile)
         Assert.Equal("11", u.SelectSingleNode("/USER/REGISTRATION/KeyCode").InnerText)
-        Assert.Empty(Shown)
+        Assert.Empty(Dialogs.Shown)
     End Sub
 End Class

@@ -46,17 +46,17 @@ Public Class PlayersTests
             If Seen(f) = 1 Then Continue For
             If TypeOf f Is frmDisplayPlayer Then f.Close() : Continue For
             If Not Answer OrElse Seen(f) > 20 Then
-                Unexpected.Add(f.Text & ": " & String.Join(" ", AllControls(f).OfType(Of Label)().Select(Function(l) l.Text)))
+                Unexpected.Add(f.Text & ": " & String.Join(" ", DialogWatch.AllControls(f).OfType(Of Label)().Select(Function(l) l.Text)))
                 f.Close()
                 Continue For
             End If
-            For Each c As Control In AllControls(f)
+            For Each c As Control In DialogWatch.AllControls(f)
                 If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso AnswerFile <> "" Then c.Text = AnswerFile
                 If TypeOf c Is TextBox AndAlso c.Visible AndAlso Not CType(c, TextBox).ReadOnly AndAlso Not CType(c, TextBox).Multiline AndAlso AnswerText <> "" Then c.Text = AnswerText
             Next
             Dim ok As IButtonControl = f.AcceptButton
             If ok Is Nothing Then
-                ok = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "SAVE", "OPEN", "YES"}.Contains(b.Text.Replace("&", "").Trim.ToUpper))
+                ok = DialogWatch.AllControls(f).OfType(Of Button)().FirstOrDefault(Function(b) {"OK", "SAVE", "OPEN", "YES"}.Contains(b.Text.Replace("&", "").Trim.ToUpper))
             End If
             If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
         Next
@@ -75,15 +75,6 @@ Public Class PlayersTests
             Answer = False
         End Try
     End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Dim l As New List(Of Control)
-        For Each k As Control In c.Controls
-            l.Add(k)
-            l.AddRange(AllControls(k))
-        Next
-        Return l
-    End Function
 
     ''' <summary>A blank league file written by frmPlayerEditor.CreateNewLeague for the year given.</summary>
     Private Function CreateLeague(file As String, year As String) As Boolean

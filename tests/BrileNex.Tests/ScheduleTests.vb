@@ -9,74 +9,28 @@ Public Class ScheduleTests
 
     Private Shared TemplateFile As String
     Private ReadOnly Dir As String
-    Private ReadOnly Forms As New List(Of Form)
-    Private ReadOnly Watch As New Timer With {.Interval = 200}
-    Private ReadOnly Before As New HashSet(Of Form)
-    Private ReadOnly Seen As New Dictionary(Of Form, Integer)
-    Private ReadOnly Unexpected As New List(Of String)
-    ''' <summary>Answers for the dialogs to come, in order: the button to press, and a text or file name.</summary>
-    Private ReadOnly Answers As New Queue(Of String())
-    Private ReadOnly Shown As New List(Of String)
+    Private ReadOnly Dialogs As New DialogWatch
 
-    ''' <summary>
-    ''' A timer watches for the dialogs the program opens. Each is answered by the next entry of
-    ''' Answers (a text box or file name filled in, then the button pressed); a dialog with no answer
-    ''' waiting is closed and counts as a failure. So no test waits on one.
-    ''' </summary>
+    ''' <summary>Dialogs watches for the dialogs the program opens and answers them (DialogWatch).</summary>
     Public Sub New()
         Dir = Path.Combine(Path.GetTempPath(), "brilenex-schedule-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dir)
-        Before.UnionWith(Application.OpenForms.Cast(Of Form)())
-        AddHandler Watch.Tick, AddressOf WatchTick
-        Watch.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Watch.Stop()
-        For Each f As Form In Forms
+        Dialogs.Dispose()
+        For Each f As Form In Dialogs.Forms
             f.Close()
             f.Dispose()
         Next
-        Assert.Empty(Unexpected)
-    End Sub
-
-    Private Sub WatchTick(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If Before.Contains(f) OrElse Forms.Contains(f) OrElse Not f.Visible Then Continue For
-            If Not Seen.ContainsKey(f) Then Seen(f) = 0
-            Seen(f) += 1
-            If Seen(f) = 1 Then Continue For
-            Dim labels As String = String.Join(" ", AllControls(f).OfType(Of Label)().Select(Function(l) l.Text)) & " " & String.Join(" ", f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(f))))
-            If Answers.Count = 0 Then
-                Unexpected.Add(f.Text & ": " & labels)
-                f.Close()
-                Continue For
-            End If
-            Dim a As String() = Answers.Dequeue()
-            Shown.Add(labels)
-            For Each c As Control In AllControls(f)
-                If TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown AndAlso a.Length > 1 Then c.Text = a(1)
-                If TypeOf c Is TextBox AndAlso c.Visible AndAlso Not CType(c, TextBox).ReadOnly AndAlso Not CType(c, TextBox).Multiline AndAlso a.Length > 1 Then c.Text = a(1)
-            Next
-            Dim b As Button = AllControls(f).OfType(Of Button)().FirstOrDefault(Function(x) x.Text.Replace("&", "").Trim.ToUpper = a(0).ToUpper)
-            If b IsNot Nothing Then b.PerformClick() Else f.Close()
-        Next
+        Assert.Empty(Dialogs.Unexpected)
     End Sub
 
     ' ---------------------------------------------------------------- helpers
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Dim l As New List(Of Control)
-        For Each k As Control In c.Controls
-            l.Add(k)
-            l.AddRange(AllControls(k))
-        Next
-        Return l
-    End Function
-
     ''' <summary>Queues the answers (button text, optional text / file name) for the next dialogs.</summary>
     Private Sub Answer(ParamArray a As String())
-        Answers.Enqueue(a)
+        Dialogs.Answers.Enqueue(a)
     End Sub
 
     Private Shared Function Node(path As String) As XmlElement
@@ -104,7 +58,7 @@ Public Class ScheduleTests
                 TemplateFile = tf
             End If
         End SyncLock
-        Answers.Clear()
+        Dialogs.Answers.Clear()
         Dim file As String = Path.Combine(Dir, "League.X4BB")
         IO.File.Copy(TemplateFile, file, True)
 
@@ -142,7 +96,7 @@ Public Class ScheduleTests
 
     ''' <summary>The form, shown (its Load runs) and closed when the test ends.</summary>
     Private Function Open(Of T As Form)(f As T) As T
-        Forms.Add(f)
+        Dialogs.Forms.Add(f)
         f.WindowState = FormWindowState.Normal
         f.Show()
         Application.DoEvents()
@@ -267,7 +221,7 @@ Public Class ScheduleTests
         f.btnGenSchedStartDate.PerformClick()
         Answer("OK")
         f.btnAutoSchedule.PerformClick()
-        Assert.Contains(Shown, Function(s) s.Contains("only availabe for the ""Original"""))
+        Assert.Contains(Dialogs.Shown, Function(s) s.Contains("only availabe for the ""Original"""))
         Assert.Empty(Games(xmlBB, "SCHEDDATAB"))
         Assert.Empty(Games(xmlBB, "SCHEDDATA"))
     End Sub
@@ -721,7 +675,7 @@ Public Class ScheduleTests
         Next
         f.mnuAutoDraftFillRosters.PerformClick()
         ' the team count gives the rounds: 34 players, 4 teams
-        Assert.Contains(Shown, Function(s) s.Contains("select 8 players"))
+        Assert.Contains(Dialogs.Shown, Function(s) s.Contains("select 8 players"))
         Dim x As XmlDocument = Saved()
         For n As Integer = 29 To 34
             Assert.Equal("N", CType(x.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & n & "]"), XmlElement).GetAttribute("status1"))

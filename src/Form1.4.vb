@@ -543,6 +543,9 @@ Partial Public Class Form1
             ' modeless, so TeamCurrentRecord is not saved or restored here.
             Home = TeamCurrentRecord
             tbTxtInfo.Clear()
+            ' A new exhibition's stats file, as btnReady leaves it for picked teams.
+            StatsFile = ""
+            TypeOfGame = "EXHIBITION"
             Dim PlayBall As New frmGame
             PlayBall.Show()
 

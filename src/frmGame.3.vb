@@ -143,12 +143,14 @@ Partial Public Class frmGame
         'If doubleheader then change number of innings if different to stadium xml
         Dim NumberInnings2 As Integer = 0
         NumberInnings2 = Val(e.GetAttribute("optionInningsDoubleHeader"))
-        ' The innings can only change when the two inning settings differ. The last two characters
+        ' The innings can only change when the two inning settings differ and there is a game
+        ' today (an exhibition has none). The last two characters
         ' of today's current game text are replaced with "21", and if any GAME entry 1 to 50 for
         ' today matches that text, the doubleheader inning count is used. For example, "ABC11" is
         ' compared as "ABC21".
-        If NumberInnings <> NumberInnings2 Then
-            Sched = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & SchedCurrentGame & "]").InnerText.Trim
+        Dim TodayGame As XmlNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & SchedCurrentGame & "]")
+        If NumberInnings <> NumberInnings2 And TodayGame IsNot Nothing Then
+            Sched = TodayGame.InnerText.Trim
             Compare = Mid(Sched, 1, Len(Sched) - 2)
             Compare = Compare & "21"
             For x = 1 To 50

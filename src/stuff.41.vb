@@ -307,7 +307,8 @@ Partial Module stuff
     ''' <summary>
     ''' Brings league file doc up to the current layout and saves it to path: adds the
     ''' team and league STATS nodes (PITCH 1-3, HIT 1-3, FIELD 1-10, 81 fields each) that the
-    ''' importer, the league stats and the coach read, where they are missing.
+    ''' importer, the league stats and the coach read, and each team's FGKOLOR@alt and
+    ''' optionInningsDoubleHeader (its optionInn) that the board reads, where they are missing.
     ''' </summary>
     Public Sub UpdateBBFile(ByVal doc As Xml.XmlDocument, ByVal path As String, ByVal tb As ToolStripTextBox, ByVal pb As ToolStripProgressBar)
         Dim blank As String = ""
@@ -322,6 +323,12 @@ Partial Module stuff
         For i = 1 To 80
             pb.Value = i
             AddStatsNodes(doc, doc.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & i & "]"), 1, blank)
+            ' The board reads FGKOLOR@alt and the double-header innings of every team.
+            Dim team As Xml.XmlElement = doc.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & i & "]")
+            If team Is Nothing Then Continue For
+            If Not team.HasAttribute("optionInningsDoubleHeader") Then team.SetAttribute("optionInningsDoubleHeader", team.GetAttribute("optionInn"))
+            Dim fg As Xml.XmlElement = team.SelectSingleNode("FGKOLOR")
+            If fg IsNot Nothing AndAlso Not fg.HasAttribute("alt") Then fg.SetAttribute("alt", "")
         Next
         For i = 1 To 3
             pb.Value = 80 + i

@@ -696,6 +696,19 @@ Public Class GameTests
         [Global].StatsFile = ""
         [Global].ProgramType = "HELPER"
         [Global].BC = ""
+        OnBoardFromToolbar(Sub(f)
+                               Assert.Equal(4, CInt([Global].Home))
+                               Assert.Equal("Team3", f.lblScoreBoardV.Text.Trim)
+                               Assert.Equal("Team4", f.lblScoreBoardH.Text.Trim)
+                               Assert.True(f.btnBegin.Visible)
+                               f.btnBegin.PerformClick()
+                               Assert.Equal("Team3 lineup is not ready at slot 10", f.tbLblInfo.Text)
+                               Assert.Empty(Directory.GetFiles(GamesFolder(dir)))
+                           End Sub)
+    End Sub
+
+    ' Presses the main window's toolbar Board Game and runs check on the board it opens.
+    Private Shared Sub OnBoardFromToolbar(check As Action(Of frmGame))
         Made.AddRange(PutProgramFiles())
         Dim main As New Form1
         Try
@@ -703,19 +716,88 @@ Public Class GameTests
             Dim f As frmGame = Application.OpenForms.OfType(Of frmGame)().Single()
             Pump(1.5)
             Try
-                Assert.Equal(4, CInt([Global].Home))
-                Assert.Equal("Team3", f.lblScoreBoardV.Text.Trim)
-                Assert.Equal("Team4", f.lblScoreBoardH.Text.Trim)
-                Assert.True(f.btnBegin.Visible)
-                f.btnBegin.PerformClick()
-                Assert.Equal("Team3 lineup is not ready at slot 10", f.tbLblInfo.Text)
-                Assert.Empty(Directory.GetFiles(GamesFolder(dir)))
+                check(f)
             Finally
                 CloseBoard(f)
             End Try
         Finally
             main.Dispose()
         End Try
+    End Sub
+
+    ' Issue 23: a league made by Organization > Create New, with the scripted league's players on
+    ' teams 1 and 2, goes through the game options (home double-header innings 7, not the 9 innings)
+    ' to an AutoPlay exhibition that plays to its end and is compiled.
+    <Fact>
+    Public Sub NewLeagueFromCreateNewPlaysAutoPlayGameToCompiledStats()
+        Dim dir As String = NewLeague()
+        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/CompileStats").InnerText = "1"
+        [Global].xmlUser.Save([Global].UserFile)
+        Dim scripted As XmlDocument = [Global].xmlBB
+        Dim made As String = Path.Combine(dir, "New2026.X4BB")
+        Using d As New DialogWatch, ed As New frmPlayerEditor
+            ed.SaveFileDialog1.FileName = made
+            d.Answers.Enqueue({"OK", "2026"})
+            d.Answers.Enqueue({"Save", made})
+            d.Answers.Enqueue({"OK"})
+            ed.CreateNewLeague()
+        End Using
+        Dim x As New XmlDocument
+        x.Load(made)
+        x.DocumentElement.ReplaceChild(x.ImportNode(scripted.SelectSingleNode("/LEAGUEDATA/PLAYERDATA"), True), x.SelectSingleNode("/LEAGUEDATA/PLAYERDATA"))
+        Dim stats As XmlNode = x.SelectSingleNode("/LEAGUEDATA/STATSDATA")
+        stats.ReplaceChild(x.ImportNode(scripted.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA"), True), stats.SelectSingleNode("PLAYERDATA"))
+        For t = 1 To 2
+            Dim team As XmlNode = x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t & "]")
+            For Each n In {"TEAMNAME", "TEAMINITIALS", "PLAYERS"}
+                team.ReplaceChild(x.ImportNode(scripted.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & t & "]/" & n), True), team.SelectSingleNode(n))
+            Next
+        Next
+        x.Save(made)
+        [Global].BBFile = made
+        [Global].xmlBB = x
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        [Global].SchedCurrentGame = 0
+        [Global].BC = "NEWGAME"
+        Using d As New DialogWatch, o As New frmGameOptions
+            d.Forms.Add(o)
+            o.Show()
+            Pump(0.3)
+            PickGame("EXHIBITION", "NORMAL", "Human")
+            [Global].SchedCurrentGame = 0
+            Assert.Equal(9D, o.numInningsDoubleHeader.Value)
+            o.numInningsDoubleHeader.Value = 7
+            o.rdoGameAuto.Checked = True
+            o.btnOK.PerformClick()
+            Pump(0.3)
+            Assert.Empty(d.Unexpected)
+        End Using
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.btnBegin.PerformClick()
+            Assert.Equal("True", f.GameEnd)
+            Dim compiled As String = Directory.GetFiles(GamesFolder(dir), "*.XGC").Single()
+            Dim s As New XmlDocument
+            s.Load(compiled)
+            Assert.True(Val(s.SelectSingleNode("/STATSDATA/SETTINGSDATA/INNING").InnerText) >= 9)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
+    ' Issue 23: the toolbar's Board Game after a game, whose stats file path StatsFile still holds
+    ' and whose lineups the game options left, starts a new exhibition that plays to its end.
+    <Fact>
+    Public Sub BoardFromToolbarAfterAGamePlaysANewOne()
+        Dim dir As String = NewLeague()
+        PickGame("SCHEDULE", "AutoPlay", "AI")
+        [Global].StatsFile = Path.Combine(GamesFolder(dir), "T11-T22-GL101STATS.XGM")
+        [Global].TeamCurrentRecord = 2
+        OnBoardFromToolbar(Sub(f)
+                               f.btnBegin.PerformClick()
+                               Assert.Equal("True", f.GameEnd)
+                               Assert.StartsWith("T11-T22-GL-", Path.GetFileName(Directory.GetFiles(GamesFolder(dir), "*.XGS").Single()))
+                           End Sub)
     End Sub
 
     Private Shared Function Zeros(n As Integer) As String

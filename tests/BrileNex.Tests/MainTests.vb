@@ -338,6 +338,20 @@ Public Class MainTests
         Assert.Equal("1 Aces", f.lstTeams.Items(0))
     End Sub
 
+    ' Issue 23: a league made by Create New, with no alternate colour set by hand, is a source.
+    <Fact>
+    Public Sub ImportColorsFromALeagueMadeByCreateNew()
+        Dim f As Form1 = Opened()
+        Dim other As String = MakeLeague("Other League", "Other.X4BB")
+        Dim x As XmlDocument = Saved(other)
+        Node(x, "/LEAGUEDATA/LEAGUE/TEAMDATA[2]/FGKOLOR").InnerText = "16711680"
+        x.Save(other)
+        Answer("Open", other)
+        Answer("OK")
+        Click(f, "mnuImportAllColors_Click", f.mnuImportAllColors)
+        Assert.Equal("16711680", Saved().SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[2]/FGKOLOR").InnerText)
+    End Sub
+
     ' ---------------------------------------------------------------- organization, about
 
     <Fact>

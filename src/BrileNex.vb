@@ -150,8 +150,10 @@ Partial Public Class frmStats
                     SchedSetRange(0) = 0 ' finished set up
                     Exit Do
                 Case 0
-                    ' Loads the chosen day, then lets the Next button handler pick a game from it.
+                    ' Loads the chosen day, then lets the Next button handler pick a game from it,
+                    ' starting before its first game (Next adds one to SchedCurrentGame first).
                     ShowBox(SchedCurrentRecord)
+                    SchedCurrentGame = 0
                     tbBtnBoxNext.PerformClick()
                     Exit Do
                 ' The start is stored and the outer loop opens the pop-up again for the end date.

@@ -329,22 +329,6 @@ Partial Public Class Form1
 
         SchedCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/FIRSTGAME").InnerText.Trim)
         play = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/PLAYTHROUGH").InnerText.Trim)
-        sNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "")
-
-        If Not sNode.Attributes("jump") Is Nothing Then
-            'This is an update, use the jump game entry to set the beginning of Playthrough for calendar
-            Count1 = Val(sNode.GetAttribute("jump"))
-            If Count1 = 0 Then
-                Count1 = SchedCurrentRecord
-                sNode.SetAttribute("jump", Count1.ToString)
-                stuff.SaveBBFile(xmlBB, BBFile)
-            End If
-        Else
-            'No, this is an original (or conversion). Add the jump entry with SchedCurrentRecord
-            Count1 = SchedCurrentRecord
-            sNode.SetAttribute("jump", Count1.ToString)
-            stuff.SaveBBFile(xmlBB, BBFile)
-        End If
 
         If SchedCurrentRecord <> 0 Then
             'Verify that we are starting with an even date (VIS team = 0)
@@ -387,6 +371,23 @@ Partial Public Class Form1
         'Better be sure a starting point was established or we will have NO SCHEDULE
         If SchedCurrentRecord = 0 Then
             SchedCurrentRecord = 1
+        End If
+
+        sNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "")
+
+        If Not sNode.Attributes("jump") Is Nothing Then
+            'This is an update, use the jump game entry to set the beginning of Playthrough for calendar
+            Count1 = Val(sNode.GetAttribute("jump"))
+            If Count1 = 0 Then
+                Count1 = SchedCurrentRecord
+                sNode.SetAttribute("jump", Count1.ToString)
+                stuff.SaveBBFile(xmlBB, BBFile)
+            End If
+        Else
+            'No, this is an original (or conversion). Add the jump entry with SchedCurrentRecord
+            Count1 = SchedCurrentRecord
+            sNode.SetAttribute("jump", Count1.ToString)
+            stuff.SaveBBFile(xmlBB, BBFile)
         End If
 
         ShowSched(SchedCurrentRecord)

@@ -21,7 +21,7 @@ Partial Public Class Form1
 
         ImportLeagueName = ""
 
-        If TeamCurrentRecord < 0 Then
+        If TeamCurrentRecord < 1 Then
             MsgBox("Select a team, first")
             Exit Sub
         End If

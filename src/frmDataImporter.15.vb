@@ -72,6 +72,7 @@ Partial Public Class frmDataImporter
 		' Stops only when all 80 initials are blank; partly set initials are accepted.
 		If temp = 0 Then
 			MsgBox("The retro team initials have not been set. Please rectify and try again.")
+			FileClose(SSNum)
 			Exit Sub
 		End If
 

@@ -67,6 +67,7 @@ Partial Public Class frmDataImporter
         ' anything can match.
         If TotalTeams < 1 Then
             MsgBox("Please import the Retrosheet 3-letter team designations before using this function.")
+            FileClose(SSNum)
             Exit Sub
         End If
 

@@ -93,6 +93,7 @@ Partial Public Class frmDataImporter
                     T = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & I & "]/TEAMINITIALS")
                     If T.InnerText.Trim = C(705) And C(705) <> "0" And Trim2(T.InnerText.Trim) <> "" Then
                         T.SetAttribute("retro", C(704))
+                        RetroInitials(I) = C(704).Trim
                     End If
                 Next
             End If

@@ -556,11 +556,11 @@ Partial Public Class frmGameOptions
 
     End Sub
     ''' <summary>
-    ''' Only slots 1–10 are scanned, so slot 0 and the position slots 11–20 never match.
+    ''' Slots 1 to last (default 10) are scanned, so slot 0 and the position slots 11–20 never match.
     ''' </summary>
-    Private Function CheckInLineup(ByVal x As Short, ByVal lnup As Short()) As Boolean
+    Private Function CheckInLineup(ByVal x As Short, ByVal lnup As Short(), Optional ByVal last As Short = 10) As Boolean
         Dim ctr As Short
-        For ctr = 1 To 10
+        For ctr = 1 To last
             If lnup(ctr) = x Then Return True
         Next
         Return False

@@ -222,7 +222,7 @@ Partial Public Class frmGameOptions
         ' Val returns 0 for non-numeric text.
         PlayerUserNum = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Visitor & "]/PLAYERS/PLAYER[" & PlayerNum & "]").InnerText.Trim) 'Get user number of player
 
-        If CheckInLineup(PlayerUserNum, VLineup) Then 'Check for player already in lineup
+        If CheckInLineup(PlayerUserNum, VLineup, If(chkVUseDH.Checked, 10, 9)) Then 'Check for player already in lineup; the pitcher's slot 10 only with the DH
             txtMessage.Text = "That player is already in the lineup."
             Exit Sub
         End If
@@ -280,7 +280,7 @@ Partial Public Class frmGameOptions
 
         PlayerUserNum = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Home & "]/PLAYERS/PLAYER[" & PlayerNum & "]").InnerText.Trim) 'Get user number of player
 
-        If CheckInLineup(PlayerUserNum, HLineup) Then 'Check for player already in lineup
+        If CheckInLineup(PlayerUserNum, HLineup, If(chkHUseDH.Checked, 10, 9)) Then 'Check for player already in lineup; the pitcher's slot 10 only with the DH
             txtMessage.Text = "That player is already in the lineup."
             Exit Sub
         End If

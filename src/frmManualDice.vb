@@ -86,13 +86,6 @@ Public Class frmManualDice
         cboManual20.Text = "-"
         cboManual6a.Text = "-"
         cboManual6b.Text = "-"
-        ' These must come after the combo resets, or the "-" copied in by their handlers would
-        ' stay in the text boxes.
-        txtD10a.Text = ""
-        txtD10b.Text = ""
-        txtD20.Text = ""
-        txtD6a.Text = ""
-        txtD6b.Text = ""
     End Sub
 
     ''' <summary>

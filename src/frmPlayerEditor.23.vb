@@ -175,6 +175,7 @@ Partial Public Class frmPlayerEditor
     ''' Empties the fielding stat boxes that ShowStatsFielder fills.
     ''' </summary>
     Private Sub btnClearFielding_Click(sender As System.Object, e As System.EventArgs) Handles btnClearFielding.Click
+        cboPosition.SelectedIndex = -1
         cboPosition.Text = "Pos"
         txtFieldingGames.Clear()
         txtFieldingInnings.Clear()

@@ -244,6 +244,8 @@ Partial Public Class frmStats
                     CntrC = CntrC
                 ElseIf RetVal <> "" Then
                     tbTxtInfo.Text = RetVal
+                    ' The log is built from xmlStats, so the found game is loaded first.
+                    xmlStats.Load(RetVal)
                     TmpText &= DisplayGameLogExtendedCSV(RetVal, ToolStripProgressBar1, tbTxtInfo)
                 End If
             Loop While CntrC <> 0

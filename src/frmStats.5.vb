@@ -243,8 +243,12 @@ Partial Public Class frmStats
         StatP1(79 + 2) = Val(txtStatWins.Text)
         StatP1(79 + 3) = Val(txtStatLoss.Text)
         StatP1(79 + 4) = Val(txtStatSaves.Text)
-        StatP1(40 + 1) = Val(txtStatWP.Text)
-        StatP1(40 + 6) = Val(txtStatBK.Text)
+        ' Wild pitches and balks sit in the vs-LHB/vs-RHB blocks, shown as 241 + 341 and 246 +
+        ' 346, so the typed total goes to the left block and the right one is cleared.
+        StatP1(241) = Val(txtStatWP.Text)
+        StatP1(246) = Val(txtStatBK.Text)
+        StatP1(341) = 0
+        StatP1(346) = 0
         StatP1(79 + 5) = Val(txtStatCG.Text)
         StatP1(79 + 6) = Val(txtStatSHO.Text)
 
@@ -275,8 +279,10 @@ Partial Public Class frmStats
         StatP2(79 + 2) = Val(txtStatWins.Text)
         StatP2(79 + 3) = Val(txtStatLoss.Text)
         StatP2(79 + 4) = Val(txtStatSaves.Text)
-        StatP2(40 + 1) = Val(txtStatWP.Text)
-        StatP2(40 + 6) = Val(txtStatBK.Text)
+        StatP2(241) = Val(txtStatWP.Text)
+        StatP2(246) = Val(txtStatBK.Text)
+        StatP2(341) = 0
+        StatP2(346) = 0
         StatP2(79 + 5) = Val(txtStatCG.Text)
         StatP2(79 + 6) = Val(txtStatSHO.Text)
 

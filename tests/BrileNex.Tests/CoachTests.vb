@@ -476,6 +476,31 @@ Public Class CoachTests
         Assert.Equal(21, VLineup(1))
     End Sub
 
+    ' Issue 25: the starting pitcher picked first with the P button can then bat ninth without the
+    ' DH (his slot gets position P); with the DH he is still refused.
+    <Fact>
+    Public Sub GameOptionsPitcherPickedFirstBatsNinthWithoutDH()
+        Array.Clear(VLineup, 0, VLineup.Length) : Array.Clear(HLineup, 0, HLineup.Length)
+        Dim f = OpenOptions()
+        Dim click = Sub(name As String, b As Button) GetType(frmGameOptions).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {b, EventArgs.Empty})
+        Try
+            f.chkVUseDH.Checked = False
+            f.chkHUseDH.Checked = True
+            f.lstViewVisitor.Items(0).Selected = True
+            click("btnVP_Click", f.btnVP)
+            click("btnV1_Click", f.btnV9)
+            Assert.Equal("", f.txtMessage.Text)
+            Assert.Equal({1S, 1S, 1S}, {VLineup(9), VLineup(10), VLineup(19)})
+            f.lstViewHome.Items(0).Selected = True
+            click("btnHP_Click", f.btnHP)
+            click("btnH1_Click", f.btnH9)
+            Assert.Equal("That player is already in the lineup.", f.txtMessage.Text)
+            Assert.NotEqual(26S, HLineup(9))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
 #End Region
 
 #Region "Play-by-play editor"

@@ -646,28 +646,37 @@ Public Class GameTests
         End Try
     End Sub
 
-    ' A game played by hand with ManualDiceRoll=1: each roll (the weather at the start, the count,
-    ' the play) is asked in the manual dice box, and the play is recorded with the dice entered.
-    <Fact>
-    Public Sub ManualDiceAreAskedForEachRollAndRecorded()
+    ' A new league with ManualDiceRoll=1 and a game picked by hand; a timer records the title of
+    ' each manual dice box the board opens, lets pick choose its dice and presses its button.
+    Private Shared Function ManualDiceGame(asked As List(Of String), pick As Action(Of frmManualDice)) As Timer
         NewLeague()
         [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/ManualDiceRoll").InnerText = "1"
         [Global].xmlUser.Save([Global].UserFile)
         PickGame("EXHIBITION", "NORMAL", "Human")
-        Dim asked As New List(Of String)
         Dim answer As New Timer With {.Interval = 50}
         AddHandler answer.Tick, Sub()
                                     For Each md In Application.OpenForms.OfType(Of frmManualDice)().Where(Function(d) d.Visible).ToList()
                                         asked.Add(md.Text)
-                                        Dim dice = {md.cboManual10a, md.cboManual10b, md.cboManual20, md.cboManual6a, md.cboManual6b}
-                                        Dim values = {"3", "5", "12", "2", "4"}
-                                        For k = 0 To 4
-                                            If dice(k).Enabled Then dice(k).Text = values(k)
-                                        Next
+                                        pick(md)
                                         md.btnManualGo.PerformClick()
                                     Next
                                 End Sub
         answer.Start()
+        Return answer
+    End Function
+
+    ' A game played by hand with ManualDiceRoll=1: each roll (the weather at the start, the count,
+    ' the play) is asked in the manual dice box, and the play is recorded with the dice entered.
+    <Fact>
+    Public Sub ManualDiceAreAskedForEachRollAndRecorded()
+        Dim asked As New List(Of String)
+        Dim answer As Timer = ManualDiceGame(asked, Sub(md)
+                                                       Dim dice = {md.cboManual10a, md.cboManual10b, md.cboManual20, md.cboManual6a, md.cboManual6b}
+                                                       Dim values = {"3", "5", "12", "2", "4"}
+                                                       For k = 0 To 4
+                                                           If dice(k).Enabled Then dice(k).Text = values(k)
+                                                       Next
+                                                   End Sub)
         Dim f As frmGame = OpenBoard()
         Try
             PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 2, 2000)
@@ -997,4 +1006,26 @@ Public Class GameTests
         File.WriteAllText(bbPath, w.ToString, System.Text.Encoding.GetEncoding("ISO-8859-1"))
         Return bbPath
     End Function
+
+    ' Issue 25: with manual dice, the first dice box (weather) answered OK with no die chosen comes
+    ' back, and the board is built once the dice are given.
+    <Fact>
+    Public Sub ManualDiceBoxLeftUnchosenIsAskedAgain()
+        Dim asked As New List(Of String)
+        Dim answer As Timer = ManualDiceGame(asked, Sub(md)
+                                                       If asked.Count > 1 Then
+                                                           For Each c In {md.cboManual10a, md.cboManual10b, md.cboManual20, md.cboManual6a, md.cboManual6b}.Where(Function(d) d.Enabled)
+                                                               c.SelectedIndex = 1
+                                                           Next
+                                                       End If
+                                                   End Sub)
+        Dim f As frmGame = OpenBoard()
+        Try
+            Assert.Equal({"Weather...Wind", "Weather...Wind", "Weather...Temp"}, asked.Take(3))
+            Assert.True(f.btnBegin.Visible)
+        Finally
+            answer.Dispose()
+            CloseBoard(f)
+        End Try
+    End Sub
 End Class

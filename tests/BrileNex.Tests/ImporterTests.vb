@@ -1009,4 +1009,41 @@ Public Class ImporterTests
 
 #End Region
 
+    ' Issue 27
+
+    <Fact>
+    Public Sub TeamImportAndManagerProfileCloseTheFileWhenRetroInitialsAreUnset()
+        Dim f = ShowImporter()
+        Try
+            CType([Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/TEAMINITIALS"), XmlElement).SetAttribute("retro", "")
+            Dim csv = OpenCsv(f, "team.csv", "RETRO GAME ID,RETRO VIS,RETRO HOM", "NYA196004120,BOS,NYA")
+            Assert.Equal(0, Answering(Sub() f.tbBtnTeamImport.PerformClick(), {"OK"}))
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            Assert.Equal(0, Answering(Sub() f.tbBtnManagerProfile.PerformClick(), {"OK"}))
+            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GameStartersFindTeamByRetroCodeFromTeamInitialsImport()
+        Dim f = ShowImporter()
+        Try
+            ' the league was opened with no retro code for New York
+            CType([Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/TEAMINITIALS"), XmlElement).SetAttribute("retro", "")
+            AddBoston()
+            AddSchedule(Tuple.Create(3, "L1960-196004120201011"))
+            OpenCsv(f, "initials.csv", "RETRO TEAM INITIALS,COMMON TEAM INITIALS", "NYA,NYY")
+            f.tbBtnTeamInitials.PerformClick()
+            OpenCsv(f, "starters.csv",
+                "RETRO DATE,RETRO GAME NUMBER,RETRO VIS,RETRO HOM,RETRO VIS LINEUP 1,RETRO VIS POSITION 1,RETRO VIS STARTING PITCHER,RETRO HOM LINEUP 1,RETRO HOM POSITION 1,RETRO HOM STARTING PITCHER",
+                "19600412,0,BOS,NYA,bosa001,8,bosp001,doej001,6,roer001")
+            f.tbBtnGmStarters.PerformClick()
+            Assert.Equal("x~doej001~" & Zeros(8) & "roer001~6~" & Zeros(8) & "1~", Saved([Global].BBFile, "/LEAGUEDATA/SCHEDDATA/TODAY[3]/GAME[1]", "hLineup"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -625,4 +625,44 @@ Public Class MainTests
         Assert.Equal("11", u.SelectSingleNode("/USER/REGISTRATION/KeyCode").InnerText)
         Assert.Empty(Dialogs.Shown)
     End Sub
+
+    ' Issue 24: Jump To in a league whose schedule had no jump day goes to the first game day.
+    <Fact>
+    Public Sub JumpToInALeagueWithNoJumpDayGoesToTheFirstGameDay()
+        Dim file As String = MakeLeague("Test League")
+        Dim x As XmlDocument = Saved(file)
+        Node(x, "/LEAGUEDATA/SCHEDDATA").RemoveAttribute("jump")
+        x.Save(file)
+        Dim f As Form1 = MainWindow()
+        OpenFromMenu(f, file)
+        Assert.Equal("101", Node(Saved(), "/LEAGUEDATA/SCHEDDATA").GetAttribute("jump"))
+        Click(f, "btnNextGame_Click", f.btnNextGame)
+        Click(f, "btnJumpTo_Click", f.btnJumpTo)
+        Assert.Equal(101, SchedCurrentRecord)
+        Assert.Equal("4/10/1960", f.lblToday2.Text)
+    End Sub
+
+    ' Issue 24: a tick is kept for the day it was made on when another day is shown before Timer1
+    ' saves (Next > on the original schedule, a calendar date on the as-played one).
+    <Fact>
+    Public Sub PlayMarkIsKeptForItsDayWhenAnotherDayIsShownBeforeTheTimerSaves()
+        Dim f As Form1 = Opened()
+        f.lstSched2.Items(1).Checked = True
+        CallPrivate(f, "lstSched2_ItemChecked", f.lstSched2, New ItemCheckedEventArgs(f.lstSched2.Items(1)))
+        Click(f, "btnNextGame_Click", f.btnNextGame)
+        f.rdoUseAsPlayedSched.Checked = True
+        Click(f, "btnPrevGame_Click", f.btnPrevGame)
+        f.lstSched2.Items(0).Checked = False
+        CallPrivate(f, "lstSched2_ItemChecked", f.lstSched2, New ItemCheckedEventArgs(f.lstSched2.Items(0)))
+        CallPrivate(f, "Calendar1_DateSelected", f.Calendar1, New DateRangeEventArgs(#4/14/1960#, #4/14/1960#))
+        For i As Integer = 1 To 4
+            CallPrivate(f, "Timer1_Tick", f.Timer1, EventArgs.Empty)
+        Next
+        Dim x As XmlDocument = Saved()
+        Assert.Equal("1", Node(x, "/LEAGUEDATA/SCHEDDATA/TODAY[101]/GAME[2]").GetAttribute("PLAY"))
+        Assert.Equal("0", Node(x, "/LEAGUEDATA/SCHEDDATAB/TODAY[101]/GAME[1]").GetAttribute("PLAY"))
+        Click(f, "btnPrevGame_Click", f.btnPrevGame)
+        Click(f, "btnPrevGame_Click", f.btnPrevGame)
+        Assert.False(f.lstSched2.Items(0).Checked)
+    End Sub
 End Class

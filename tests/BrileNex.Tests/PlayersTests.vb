@@ -659,4 +659,20 @@ Public Class PlayersTests
         Assert.Equal("0", Field(x, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/POS[1]", 0))
         Assert.Equal("5", Field(x, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/POS[1]", 0))
     End Sub
+
+    ' ---------------------------------------------------------------- issue 27
+
+    <Fact>
+    Public Sub ClearFieldingLeavesNoPositionSoSaveWritesNothing()
+        League()
+        PlayerCurrentRecord = 3
+        Dim f = Editor()
+        Press(f.btnFieldingLF)
+        Press(f.btnClearFielding)
+        Assert.Equal(-1, f.cboPosition.SelectedIndex)
+        f.txtFieldingE.Text = "99"
+        Press(f.btnSaveStatsF)
+        Dim x = Saved()
+        Assert.Equal({"100", "200", "3"}, {1, 4, 6}.Select(Function(n) Field(x, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[7]", n)).ToArray())
+    End Sub
 End Class

@@ -289,15 +289,20 @@ Public Class StatsTests
         File.WriteAllText(Path.Combine(games, name), x)
     End Sub
 
-    ' Mini box score, next and previous game of the team: "previous" shows that game.
-    <Fact>
-    Public Sub MiniBoxScorePreviousShowsPreviousGame()
+    ' A new league with two played games of team 1: AA 5 at BB 2, then BB 4 at AA 1.
+    Private Shared Sub TwoPlayedGames()
         Dim d As String = Folder()
         NewLeague(d)
         Dim games As String = Path.Combine(d, "Test League", "Games")
         Directory.CreateDirectory(games)
         GameFile(games, "AA1-BB2-TL-20260101STATS.XGC", 1, 2, "0~2~0~3~", "0~0~2~0~")
         GameFile(games, "BB2-AA1-TL-20260102STATS.XGC", 2, 1, "0~4~0~0~", "0~0~0~1~")
+    End Sub
+
+    ' Mini box score, next and previous game of the team: "previous" shows that game.
+    <Fact>
+    Public Sub MiniBoxScorePreviousShowsPreviousGame()
+        TwoPlayedGames()
         TeamCurrentRecord = 1
         SchedCurrentRecord = 1
         SchedCurrentGame = 0
@@ -458,6 +463,95 @@ Public Class StatsTests
         End Using
 
         Assert.Equal({"AA1-BB2-TL-20260103STATS.XGM"}, Directory.GetFiles(games).Select(Function(n) Path.GetFileName(n)).ToArray())
+    End Sub
+
+    ' Issue 26
+    ' Pop-up schedule after stepping through games with Next: the picked day's first game of the
+    ' team is shown.
+    <Fact>
+    Public Sub PickedDayInPopUpScheduleShowsItsFirstGame()
+        TwoPlayedGames()
+        TeamCurrentRecord = 1
+        SchedCurrentRecord = 1
+        SchedCurrentGame = 0
+
+        Using w As New DialogWatch, f As New frmStats
+            f.tbBtnBoxNext.PerformClick()
+            f.tbBtnBoxNext.PerformClick()
+            Assert.Contains("<TITLE>BB 4 at AA 1</TITLE>", f.TextBox1.Text)
+            w.Answers.Enqueue({"OK"})
+            Invoke(f, "tbBtnSchedule_Click")
+            Assert.Equal(1, w.Shown.Count)
+            Assert.Contains("<TITLE>AA 5 at BB 2</TITLE>", f.TextBox1.Text)
+            Assert.Equal({1, 1}, {CInt(SchedCurrentRecord), CInt(SchedCurrentGame)})
+        End Using
+    End Sub
+
+    ' Pitching editor: wild pitches and balks saved by hand, and wins, losses and saves added,
+    ' are shown again.
+    <Fact>
+    Public Sub HandEditedWildPitchesAndAddedWinsAreShown()
+        NewLeague(Folder())
+        TeamCurrentRecord = 1
+
+        Using f As New frmStats
+            f.GetType().GetMethod("PopulatePitcherList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+            f.cboPitcher.SelectedIndex = 1
+            f.txtStatWP.Text = "3"
+            f.txtStatBK.Text = "1"
+            Invoke(f, "btnSaveHandStatsP_Click")
+            Assert.Equal({"3", "1"}, {f.txtStatWP.Text, f.txtStatBK.Text})
+            f.chkAllowMultipleEditsP.Checked = True
+            f.txtAddWins.Text = "2"
+            f.txtAddLoss.Text = "1"
+            f.txtAddSaves.Text = "4"
+            Invoke(f, "btnAddtoStatsP_Click")
+            Assert.Equal({"2", "1", "4", "3", "1"}, {f.txtStatWins.Text, f.txtStatLoss.Text, f.txtStatSaves.Text, f.txtStatWP.Text, f.txtStatBK.Text})
+        End Using
+    End Sub
+
+    ' Extracted reports, "Game Logs": each played game's rows come from its own file, not from
+    ' the game loaded before.
+    <Fact>
+    Public Sub ExtractedGameLogsLogEachPlayedGame()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        For Each n As String In {"AA1-BB2-TL-20260101STATS.XGC", "BB2-AA1-TL-20260102STATS.XGC"}
+            GameFile(games, n, 1, 2, "0~", "0~")
+            Dim x As New XmlDocument
+            x.Load(Path.Combine(games, n))
+            x.DocumentElement.SetAttribute("version", "1.4")
+            Add(x.DocumentElement, "NETFILEID").InnerText = n
+            ' Two plays; the second one (field 46 of FIELDING0 set, no outs) is written to the log.
+            For p As Integer = 1 To 2
+                Dim play As XmlElement = Add(x.DocumentElement, "PLAYDATA")
+                play.SetAttribute("num", p.ToString)
+                For Each el As String In {"FIELDING0", "FIELDING1", "FIELDING2", "FIELDING3"}
+                    Add(play, el).InnerText = If(p = 2 And el = "FIELDING0", String.Concat(Enumerable.Repeat("0~", 46)) & "1~" & String.Concat(Enumerable.Repeat("0~", 24)), String.Concat(Enumerable.Repeat("0~", 71)))
+                Next
+                For Each el As String In {"POSSESSION", "SCORERS0", "SCORERS1", "SCORERS2", "SCORERS3", "OUTS", "INNING", "BALLS", "STRIKES", "BATTER", "BATS", "PITCHER", "THROWS", "BEGINRUNNERS1", "BEGINRUNNERS2", "BEGINRUNNERS3", "DEFENSE2", "DEFENSE3", "DEFENSE4", "DEFENSE5", "DEFENSE6", "DEFENSE7", "DEFENSE8", "DEFENSE9", "RESULTNUMBER", "MATCHUPWINNER", "PITCHES", "DICE"}
+                    Dim e As XmlElement = Add(play, el)
+                    e.InnerText = "0"
+                    For Each a As String In {"positioning", "matchup", "OPoints", "DPoints", "OPitch", "DPitch", "d10a", "d10b", "d20", "d6a", "d6b", "d10aZ", "d10bZ", "d20Z", "d6aZ", "d6bZ"}
+                        e.SetAttribute(a, "")
+                    Next
+                Next
+            Next
+            x.Save(Path.Combine(games, n))
+        Next
+        ' The first game is the one loaded earlier.
+        xmlStats.Load(Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGC"))
+        Dim teams(80) As Boolean
+        teams(1) = True
+
+        Using f As New frmStats
+            f.GetType().GetMethod("ExtractedGameLog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {teams})
+            Dim log As String = f.TextBox1.Text
+            Assert.Contains("""1/1/2026"",""AA1-BB2-TL-20260101STATS.XGC"",""1(2)"",", log)
+            Assert.Contains("""1/1/2026"",""BB2-AA1-TL-20260102STATS.XGC"",""1(2)"",", log)
+        End Using
     End Sub
 
 End Class

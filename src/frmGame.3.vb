@@ -144,10 +144,9 @@ Partial Public Class frmGame
         Dim NumberInnings2 As Integer = 0
         NumberInnings2 = Val(e.GetAttribute("optionInningsDoubleHeader"))
         ' The innings can only change when the two inning settings differ and there is a game
-        ' today (an exhibition has none). The last two characters
-        ' of today's current game text are replaced with "21", and if any GAME entry 1 to 50 for
-        ' today matches that text, the doubleheader inning count is used. For example, "ABC11" is
-        ' compared as "ABC21".
+        ' today (an exhibition has none). The last two characters of today's current game text are
+        ' replaced with "21", and if any GAME entry 1 to 50 for today matches that text, the
+        ' doubleheader inning count is used. For example, "ABC11" is compared as "ABC21".
         Dim TodayGame As XmlNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & SchedCurrentGame & "]")
         If NumberInnings <> NumberInnings2 And TodayGame IsNot Nothing Then
             Sched = TodayGame.InnerText.Trim

@@ -322,10 +322,10 @@ Partial Module stuff
         pb.Maximum = 83
         For i = 1 To 80
             pb.Value = i
-            AddStatsNodes(doc, doc.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & i & "]"), 1, blank)
-            ' The board reads FGKOLOR@alt and the double-header innings of every team.
             Dim team As Xml.XmlElement = doc.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & i & "]")
+            AddStatsNodes(doc, team, 1, blank)
             If team Is Nothing Then Continue For
+            ' The board reads FGKOLOR@alt and the double-header innings of every team.
             If Not team.HasAttribute("optionInningsDoubleHeader") Then team.SetAttribute("optionInningsDoubleHeader", team.GetAttribute("optionInn"))
             Dim fg As Xml.XmlElement = team.SelectSingleNode("FGKOLOR")
             If fg IsNot Nothing AndAlso Not fg.HasAttribute("alt") Then fg.SetAttribute("alt", "")

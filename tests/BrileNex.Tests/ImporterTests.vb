@@ -171,6 +171,11 @@ Public Class ImporterTests
         Return l.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
 
+    ' The import closed its CSV: the file opens with no sharing.
+    Private Shared Sub AssertClosed(csv As String)
+        IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+    End Sub
+
     ' What OpenCSVUniversal does once its dialog returns a file: the headings of line 1 mapped by
     ' the form's FindStatsNumberValue, the number of columns and of records,
     ' and the players' retro ids.
@@ -856,7 +861,7 @@ Public Class ImporterTests
                 Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[4]"), 34), Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[7]"), 6), Field(Saved([Global].BBFile, pl & "2]/FIELD/STATS[7]"), 36)})
 
             ' the file is closed, and a second run replaces the counts
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
             f.tbBtnDefense.PerformClick()
             c = Saved([Global].BBFile, pl & "3]/FIELD/STATS[2]")
             Assert.Equal({"1", "1", "3"}, {Field(c, 4), Field(c, 39), Field(c, 40)})
@@ -890,7 +895,7 @@ Public Class ImporterTests
             Assert.Equal({"1", "1"}, {Field(c, 8), Field(c, 12)})
 
             ' the file is closed, and a second run replaces the counts
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
             f.tbBtnWPPB.PerformClick()
             lhb = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH/STATSvsLHB")
             Assert.Equal({"1", "1"}, {Field(lhb, 78), Field(lhb, 79)})
@@ -919,7 +924,7 @@ Public Class ImporterTests
             Assert.Equal({"15", "30", "29"}, {Field(lhb, 21), Field(lhb, 26), Field(lhb, 19)})
             Assert.Equal("roeri01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]", "bref"))
             Assert.Contains("Nobody, Known", f.txtNameless.Text)
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
         Finally
             f.Dispose()
         End Try
@@ -945,7 +950,7 @@ Public Class ImporterTests
             Assert.Equal("140", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/STATS[6]"), 1))
             Assert.Equal("doejo01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]", "bref"))
             Assert.Contains("Nobody, Known", f.txtNameless.Text)
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
         Finally
             f.Dispose()
         End Try
@@ -1001,7 +1006,7 @@ Public Class ImporterTests
             Assert.Equal("3", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/POS[1]"), 1))
             Assert.Equal("1", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[3]/FIELD/STATS[1]"), 1))
             Assert.Equal("2", Field(Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/PITCH[3]"), 28))
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
         Finally
             f.Dispose()
         End Try
@@ -1018,9 +1023,9 @@ Public Class ImporterTests
             CType([Global].xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/TEAMINITIALS"), XmlElement).SetAttribute("retro", "")
             Dim csv = OpenCsv(f, "team.csv", "RETRO GAME ID,RETRO VIS,RETRO HOM", "NYA196004120,BOS,NYA")
             Assert.Equal(0, Answering(Sub() f.tbBtnTeamImport.PerformClick(), {"OK"}))
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
             Assert.Equal(0, Answering(Sub() f.tbBtnManagerProfile.PerformClick(), {"OK"}))
-            IO.File.Open(csv, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+            AssertClosed(csv)
         Finally
             f.Dispose()
         End Try

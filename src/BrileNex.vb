@@ -142,7 +142,7 @@ Partial Public Class frmStats
                     ' Val gives 0 for a non-numeric note.
                     If InStr(theDay, "-") < 1 Then SchedCurrentRecord = Val(theDay)
                 End If
-            Loop While InStr(theDay, "-") >= 1
+            Loop While result = DialogResult.OK AndAlso InStr(theDay, "-") >= 1
 
             Select Case SchedSetRange(0)
                 Case 2

@@ -12,8 +12,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' This handler runs for both the menu command and FormClosing. Each cleanup step sits in its
-    ''' own Try so one failure does not skip the later steps. Caught exceptions are only kept in
-    ''' TempEx and are never shown.
+    ''' own Try so one failure does not skip the later steps. The last caught exception is kept in
+    ''' TempEx and shown before the program ends.
     ''' </summary>
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click, Me.FormClosing
         Dim TempEx As Exception
@@ -41,6 +41,7 @@ Partial Public Class Form1
         Catch ex As Exception
             TempEx = ex
         End Try
+        If TempEx IsNot Nothing Then MsgBox("Error while saving on exit: " & TempEx.Message)
         ' Collect, wait for finalizers, then collect again, so objects waiting on finalization are
         ' released before End stops the process.
         GC.Collect()

@@ -196,6 +196,9 @@ Partial Public Class Form1
                 xeRegistered = xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPHighlight")
                 xeRegistered.InnerText = My.Settings.SizePBPHighlight.ToString
 
+                xeRegistered = xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelay")
+                xeRegistered.InnerText = My.Settings.PBPDelay.ToString
+
                 xeRegistered = xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelayAutoPlay")
                 xeRegistered.InnerText = My.Settings.PBPDelayAutoPlay.ToString
 

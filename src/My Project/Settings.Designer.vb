@@ -106,6 +106,16 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("4")> _
+        Public Property PBPDelay() As Single
+            Get
+                Return CType(Me("PBPDelay"), Single)
+            End Get
+            Set(ByVal value As Single)
+                Me("PBPDelay") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), Global.System.Configuration.DefaultSettingValueAttribute("4")> _
         Public Property PBPDelayAutoPlay() As Single
             Get
                 Return CType(Me("PBPDelayAutoPlay"), Single)

@@ -280,11 +280,11 @@ Partial Public Class Form1
 
     Private Sub tbBtnPlayByPlay_Click(sender As Object, e As EventArgs) Handles tbBtnPlayByPlay.Click
         Dim frm As frmPBP
+        TeamCurrentWhenLastHere = TeamCurrentRecord
         frm = New frmPBP
         frm.ShowDialog()
         frm = Nothing
-        ' Restores the team kept by the last coach or data importer visit. Before either has run,
-        ' the value is zero.
+        ' Restores the team that was selected before the play-by-play form opened.
         TeamCurrentRecord = TeamCurrentWhenLastHere
         ShowTeam()
     End Sub

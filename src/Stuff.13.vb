@@ -137,17 +137,17 @@ Partial Module stuff
                     tmpBody = tmpBody & "<TD>" & (Temp(&H1A) + Temp(&H20)).ToString & "</TD>"  'sb
                     tmpBody = tmpBody & "<TD>" & Temp(&H22).ToString & "</TD>"  'cs
                     tmpBody = tmpBody & "<TD>" & Format((Temp(&HB) + Temp(&HC) + Temp(&HD) + Temp(&HE) + Temp(&HF) + Temp(&H10) + Temp(&H11) + Temp(&H12) + Temp(&H13) + Temp(&H17) + Temp(&H19) + Temp(&H1B) + Temp(&H1C) + Temp(&H1D) + Temp(&H25) + Temp(&H26) + Temp(&H27) + Temp(&H2F) + Temp(&H30) + Temp(&H31) + Temp(&H6F) + Temp(&H70) + Temp(&H71) + Temp(&H72) + Temp(&H73) + Temp(&H74) + Temp(&H75) + Temp(&H76) + Temp(&H77) + Temp(&H7B) + Temp(&H7D) + Temp(&H7F) + Temp(&H80) + Temp(&H81) + Temp(&H89) + Temp(&H8A) + Temp(&H8B) + Temp(&H93) + Temp(&H94) + Temp(&H95)) _
-                        / (Temp(&H28) - Temp(&H2C) - Temp(&H2D) - Temp(&H3C) - Temp(&H24) + Temp(&H8C) - Temp(&H90) - Temp(&H91) - Temp(&HA0) - Temp(&H88)), ".000") & "</TD>" 'BA
+                        / Math.Max(1, Temp(&H28) - Temp(&H2C) - Temp(&H2D) - Temp(&H3C) - Temp(&H24) + Temp(&H8C) - Temp(&H90) - Temp(&H91) - Temp(&HA0) - Temp(&H88)), ".000") & "</TD>" 'BA
                     tmpBody = tmpBody & "<TD>" & Format((Temp(&H2C) + Temp(&H90) + Temp(&H2D) + Temp(&H91) + Temp(&HB) + Temp(&HC) + Temp(&HD) + Temp(&HE) + Temp(&HF) + Temp(&H10) + Temp(&H11) + Temp(&H12) + Temp(&H13) + Temp(&H17) + Temp(&H19) + Temp(&H1B) + Temp(&H1C) + Temp(&H1D) + Temp(&H25) + Temp(&H26) + Temp(&H27) + Temp(&H2F) + Temp(&H30) + Temp(&H31) + Temp(&H6F) + Temp(&H70) + Temp(&H71) + Temp(&H72) + Temp(&H73) + Temp(&H74) + Temp(&H75) + Temp(&H76) + Temp(&H77) + Temp(&H7B) + Temp(&H7D) + Temp(&H7F) + Temp(&H80) + Temp(&H81) + Temp(&H89) + Temp(&H8A) + Temp(&H8B) + Temp(&H93) + Temp(&H94) + Temp(&H95)) _
                         / (Temp(&H28) + Temp(&H8C)), ".000") & "</TD>" 'OBP
                     tmpBody = tmpBody & "<TD>" & Format((Temp(&HB) + Temp(&HC) + Temp(&HD) + Temp(&HE) + Temp(&HF) + Temp(&H10) + Temp(&H11) + Temp(&H12) + Temp(&H13) + Temp(&H17) * 2 + Temp(&H19) * 2 + Temp(&H1B) * 2 + Temp(&H1C) * 2 + Temp(&H1D) * 2 + Temp(&H25) * 3 + Temp(&H26) * 3 + Temp(&H27) * 3 + Temp(&H2F) * 4 + Temp(&H30) * 4 + Temp(&H31) * 4 + Temp(&H6F) + Temp(&H70) + Temp(&H71) + Temp(&H72) + Temp(&H73) + Temp(&H74) + Temp(&H75) + Temp(&H76) + Temp(&H77) + Temp(&H7B) * 2 + Temp(&H7D) * 2 + Temp(&H7F) * 2 + Temp(&H80) * 2 + Temp(&H81) * 2 + Temp(&H89) * 3 + Temp(&H8A) * 3 + Temp(&H8B) * 3 + Temp(&H93) * 4 + Temp(&H94) * 4 + Temp(&H95) * 4) _
-                             / (Temp(&H28) - Temp(&H2C) - Temp(&H2D) - Temp(&H3C) - Temp(&H24) + Temp(&H8C) - Temp(&H90) - Temp(&H91) - Temp(&HA0) - Temp(&H88)), ".000") & "</TD>" 'SLG
+                             / Math.Max(1, Temp(&H28) - Temp(&H2C) - Temp(&H2D) - Temp(&H3C) - Temp(&H24) + Temp(&H8C) - Temp(&H90) - Temp(&H91) - Temp(&HA0) - Temp(&H88)), ".000") & "</TD>" 'SLG
                     OPS = (Temp(&H2C) + Temp(&H90) + Temp(&H2D) + Temp(&H91) + Temp(&HB) + Temp(&HC) + Temp(&HD) _
                         + Temp(&HE) + Temp(&HF) + Temp(&H10) + Temp(&H11) + Temp(&H12) + Temp(&H13) + Temp(&H17) _
                         + Temp(&H19) + Temp(&H1B) + Temp(&H1C) + Temp(&H1D) + Temp(&H25) + Temp(&H26) + Temp(&H27) + Temp(&H2F) + Temp(&H30) + Temp(&H31) + Temp(&H6F) + Temp(&H70) + Temp(&H71) + Temp(&H72) + Temp(&H73) + Temp(&H74) + Temp(&H75) + Temp(&H76) + Temp(&H77) + Temp(&H7B) + Temp(&H7D) + Temp(&H7F) + Temp(&H80) + Temp(&H81) + Temp(&H89) + Temp(&H8A) + Temp(&H8B) + Temp(&H93) + Temp(&H94) + Temp(&H95)) _
                         / (Temp(&H28) + Temp(&H8C))
                     OPS = OPS + (Temp(&HB) + Temp(&HC) + Temp(&HD) + Temp(&HE) + Temp(&HF) + Temp(&H10) + Temp(&H11) + Temp(&H12) + Temp(&H13) + Temp(&H17) * 2 + Temp(&H19) * 2 + Temp(&H1B) * 2 + Temp(&H1C) * 2 + Temp(&H1D) * 2 + Temp(&H25) * 3 + Temp(&H26) * 3 + Temp(&H27) * 3 + Temp(&H2F) * 4 + Temp(&H30) * 4 + Temp(&H31) * 4 + Temp(&H6F) + Temp(&H70) + Temp(&H71) + Temp(&H72) + Temp(&H73) + Temp(&H74) + Temp(&H75) + Temp(&H76) + Temp(&H77) + Temp(&H7B) * 2 + Temp(&H7D) * 2 + Temp(&H7F) * 2 + Temp(&H80) * 2 + Temp(&H81) * 2 + Temp(&H89) * 3 + Temp(&H8A) * 3 + Temp(&H8B) * 3 + Temp(&H93) * 4 + Temp(&H94) * 4 + Temp(&H95) * 4) _
-                        / (Temp(&H28) - Temp(&H2C) - Temp(&H2D) - Temp(&H3C) - Temp(&H24) + Temp(&H8C) - Temp(&H90) - Temp(&H91) - Temp(&HA0) - Temp(&H88))
+                        / Math.Max(1, Temp(&H28) - Temp(&H2C) - Temp(&H2D) - Temp(&H3C) - Temp(&H24) + Temp(&H8C) - Temp(&H90) - Temp(&H91) - Temp(&HA0) - Temp(&H88))
                     'OPS
                     tmpBody = tmpBody & "<TD>" & Format(OPS, ".000") & "</TD>"
                     tmpBody = tmpBody & "  </TR>" & vbCrLf
@@ -387,7 +387,7 @@ Partial Module stuff
                         tmpBody = tmpBody & "<TD>" & Temp(100 + X).ToString & "</TD>"  'PO
                         tmpBody = tmpBody & "<TD>" & Temp(200 + X).ToString & "</TD>"  'A
                         tmpBody = tmpBody & "<TD>" & Temp(300 + X).ToString & "</TD>"  'E
-                        tmpBody = tmpBody & "<TD>" & Format((Temp(100 + X) + Temp(200 + X)) / (Temp(100 + X) + Temp(200 + X) +
+                        tmpBody = tmpBody & "<TD>" & Format((Temp(100 + X) + Temp(200 + X)) / Math.Max(1, Temp(100 + X) + Temp(200 + X) +
                             Temp(300 + X)), ".000") & "</TD>"     'Fld
                         If X = 2 Then
                             tmpBody = tmpBody & "<TD>" & Temp(42).ToString & "</TD>"     'PB

@@ -179,6 +179,7 @@ Partial Public Class frmDataImporter
 
             End If ' End If of Valid Record
         Loop
+        FileClose(SSNum)
 
         For PCount As Integer = 1 To PlayerLast
             PB = "" : RecCount = 0
@@ -315,6 +316,7 @@ Partial Public Class frmDataImporter
                 End If
             End If
         Loop
+        FileClose(SSNum)
         ProgressBar1.Maximum = PlayerLast
         For L = 1 To PlayerLast
             Application.DoEvents()

@@ -115,6 +115,7 @@ Partial Public Class frmDataImporter
                 End If
             End If
         End While
+        FileClose(SSNum)
         'We've read the stats file and stored the data in our player variable now we save to our xml
         ProgressBar1.Maximum = PlayerLast
         For PIndex = 1 To PlayerLast
@@ -234,6 +235,7 @@ Partial Public Class frmDataImporter
                 End If
             End If
         End While
+        FileClose(SSNum)
         'We've read the stats file and stored the data in our player variable now we save to our xml
         'Write the Player array back to an XML.
         ProgressBar1.Maximum = PlayerLast
@@ -347,6 +349,7 @@ Partial Public Class frmDataImporter
 
             End If
         End While
+        FileClose(SSNum)
 
         ProgressBar1.Maximum = PlayerLast
         For PIndex = 1 To PlayerLast

@@ -120,7 +120,7 @@ Partial Public Class frmDataImporter
                     ErrorMsg = PitchingRow.GetAttribute("last").Trim
                     ErrorMsg = PitchingRow.GetAttribute("first").Trim
 
-                    If BatterName(750) = PitchingRow.GetAttribute("bref") Or (UCase(BatterName(1)) = UCase(PitchingRow.GetAttribute("last").Trim) And UCase(BatterName(2)) = UCase(PitchingRow.GetAttribute("first").Trim)) Then
+                    If (BatterName(750) <> "0" And BatterName(750) = PitchingRow.GetAttribute("bref")) Or (UCase(BatterName(1)) = UCase(PitchingRow.GetAttribute("last").Trim) And UCase(BatterName(2)) = UCase(PitchingRow.GetAttribute("first").Trim)) Then
                         PlayerNum = x
                         Exit For
                     End If

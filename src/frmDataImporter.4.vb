@@ -162,6 +162,7 @@ Partial Public Class frmDataImporter
             MsgBox("Could not open file.")
             Exit Sub
         End Try
+        Try
         While Not EOF(SSNum)
             Application.DoEvents()
             For m = 0 To 800
@@ -199,6 +200,7 @@ Partial Public Class frmDataImporter
                 For j = startingday To 365
                     'go to today
                     aNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & IDFound & "/TODAY[" & j & "]")
+                    If aNode Is Nothing Then Exit For
                     'find each game in the "slot"
                     For k = 1 To aNode.ChildNodes.Count
                         aLine = xmlBB.SelectSingleNode("/LEAGUEDATA/" & IDFound & "/TODAY[" & j & "]/GAME[" & k & "]")
@@ -235,6 +237,9 @@ Partial Public Class frmDataImporter
             Next
 
         End While
+        Finally
+            FileClose(SSNum)
+        End Try
 
         'Fill the data into the file
         SaveBBFile(xmlBB, BBFile)

@@ -99,6 +99,7 @@ Partial Public Class frmDataImporter
             End If
 
         End While
+        FileClose(SSNum)
 
         SaveBBFile(xmlBB, BBFile)
         ProgressBar2.Value = 0
@@ -166,6 +167,7 @@ Partial Public Class frmDataImporter
             End If
 
         End While
+        FileClose(SSNum)
 
         SaveBBFile(xmlBB, BBFile)
 

@@ -31,6 +31,8 @@ Partial Public Class frmDataImporter
             Exit Sub
         End Try
 
+        Try
+
         ' The record counter j wraps back to 1 after Records, so the bar never goes past its
         ' Maximum.
         ProgressBar1.Maximum = Records
@@ -215,6 +217,7 @@ Partial Public Class frmDataImporter
                     ' Sac flies, steals and steals of home are counted once per record, after pass
                     ' 1, using indexes into PlayerList.
                     If j <> 1 And i6 = 1 Then
+                        tNum(1) = 0 : tNum(2) = 0
                         If SSData(161) <> "0" Or SSData(162) <> "0" Or SSData(163) <> "0" Then 'Error/WP/GDP
                             For i = 1 To PlayerLast
                                 If SSData(134) = PlayerList(i) Then
@@ -295,7 +298,9 @@ Partial Public Class frmDataImporter
 
         ' The export is closed before the league file is saved, so the save is reached only after
         ' every record has been read.
-        FileClose(SSNum)
+        Finally
+            FileClose(SSNum)
+        End Try
 
         SaveBBFile(xmlBB, BBFile)
 

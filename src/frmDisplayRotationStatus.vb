@@ -17,12 +17,13 @@ Public Class frmDisplayRotationStatus
     End Sub
 
     ''' <summary>
-    ''' Makes up to 11 attempts and swallows errors. It writes the same tmp.htm file as the visitor
+    ''' Makes up to 11 attempts and reports the last error if all fail. It writes the same tmp.htm file as the visitor
     ''' pane of frmDisplayRotations.
     ''' </summary>
     Private Sub ShowRotation(ByVal Tm As Short)
         Dim retry As Short
         Dim s As String
+        Dim lastError As String = ""
         Dim fp As Short
         s = WebRotation(Tm)
         fp = FreeFile()
@@ -38,8 +39,12 @@ Public Class frmDisplayRotationStatus
                 ' -1 marks success and ends the loop.
                 retry = -1
             Catch ex As Exception
+                lastError = ex.Message
             End Try
         Loop Until retry = -1 Or retry > 10
+        If retry > 10 Then
+            MsgBox("Unable to display the rotation: " & lastError, MsgBoxStyle.Exclamation)
+        End If
 
     End Sub
 

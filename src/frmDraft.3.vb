@@ -157,6 +157,7 @@ Partial Public Class frmDraft
 
                 Else
                     Decision = ""
+                    list1name = ""
 
                 End If
 
@@ -439,6 +440,7 @@ NextPlayer:
     End Sub
     Private Sub List1_DrawItem(sender As Object, e As DrawItemEventArgs) Handles List1.DrawItem
         e.DrawBackground()
+        If e.Index < 0 Then Exit Sub
         ' PosList is 1-based, so row e.Index uses PosList row e.Index+1. The first matching group
         ' sets the colour: 1, then 2, then 3-6, then 7-9.
         If PosList(e.Index + 1, 1) > 0 Then

@@ -201,7 +201,7 @@ Partial Public Class frmDraft
         If RepPlayer = 0 Then Exit Sub
         'Mark the removed player as available
         UpdateLine = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & RepPlayer & "]")
-        UpdateLine.Attributes("status1").InnerText = "A"
+        UpdateLine.Attributes("status" & LeagueCurrentRecord).InnerText = "A"
         SaveBBFile(xmlBB, BBFile)
         'TradePlayer contains the player removed this is used in trades.
         StartPlayerList = RepPlayer
@@ -229,6 +229,7 @@ Partial Public Class frmDraft
 
     End Sub
     Private Sub cmdTrade_Click(sender As System.Object, e As System.EventArgs) Handles cmdTrade.Click
+        TradePlayer = 0
         RemoveMan()
         If TradePlayer = 0 Then Exit Sub
         cboTrade.Enabled = True
@@ -344,7 +345,7 @@ Partial Public Class frmDraft
                     ' Or if he holds rotation position 1-5 or 10-20. Positions 6-9 are never
                     ' checked.
                     For CheckVal = 1 To 20
-                        If CheckVal <= 5 Or CheckVal >= 10 Then
+                        If ActiveRoster(j) = "N" And (CheckVal <= 5 Or CheckVal >= 10) Then
                             If ExtractRetro(PlayerID) = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Tm & "]/ROTATION/PITCHER[" & CheckVal & "]").InnerText.Trim Then
                                 List2.SetItemChecked(j - 1, True)
                                 ActiveRoster(j) = "Y"

@@ -184,6 +184,8 @@ Partial Public Class frmDraft
 
 #End Region
 
+    Private lastAutoRate As Single
+
     ''' <summary>
     ''' Adds the best-rated available player to the first empty roster slot of the current team,
     ''' marks that player as taken in the current league, then re-sorts the roster by player number.
@@ -205,7 +207,6 @@ Partial Public Class frmDraft
         End If
         x1 = AutoSelect(cboPos.SelectedIndex)
         If x1 = 0 Then
-            MsgBox("There are no more players available")
             Exit Sub
         End If
         k1 = 1
@@ -232,7 +233,7 @@ Partial Public Class frmDraft
         ' The status attribute is kept per league, so "N" removes the player only from the current
         ' league's draft pool.
         player.SetAttribute("status" & LeagueCurrentRecord, "N")
-        txtSelection.Text = ExtractFirstName(x1) & " " & ExtractLastName(x1) & " " & Int(rate(x1) + 0.5).ToString()
+        txtSelection.Text = ExtractFirstName(x1) & " " & ExtractLastName(x1) & " " & Int(lastAutoRate + 0.5).ToString()
         SaveBBFile(xmlBB, BBFile)
         For k1 = 1 To 100
             ArrSort(k1) = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & k1 & "]").InnerText.Trim())
@@ -395,6 +396,7 @@ Partial Public Class frmDraft
             MsgBox("There are no more players available")
             Return 0
         End If
+        lastAutoRate = rate(nBest)
         Return nBest
 
     End Function

@@ -121,11 +121,13 @@ Partial Public Class frmDraft
                 xCtr += 1
                 For t = 1 To 100
                     y = 0
+                    posRank = 0
                     x = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & i & "]/PLAYERS/PLAYER[" & t & "]").InnerText.Trim)
                     If x <> 0 Then
                         TeamPos(i, 0) += 1
                         For k = 1 To 9
-                            If FindPos(x, k.ToString) > y Then
+                            If FindPos(x, k.ToString) > posRank Then
+                                posRank = FindPos(x, k.ToString)
                                 y = k
                             End If
                         Next
@@ -149,6 +151,8 @@ Partial Public Class frmDraft
                     mr = MsgBox("Are you sure you want to stop the process?", MsgBoxStyle.YesNo, "Stop Draft?")
                     If mr = DialogResult.Yes Then
                         tbBtnCancel.Enabled = False
+                        CancelFlag = False
+                        Me.Cursor = Cursors.Default
                         Exit Sub
                     Else
                         CancelFlag = False
@@ -159,9 +163,10 @@ Partial Public Class frmDraft
                 ' A team holding 100 players has no free slot and only gets a log line.
                 If DraftPos(i, t) <> 0 And TeamPos(TeamCurrentRecord, 0) < 100 Then
                     teamString = Trim2(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/TEAMINITIALS").InnerText.Trim)
-                    bestPos = 0
+                    bestPos = Short.MaxValue
                     Select Case TeamPos(TeamCurrentRecord, 0)
                         Case Is <= CInt(Val(numBestAvailableTil.Value.ToString))
+                            selection = 0
                             If TeamPos(TeamCurrentRecord, 1) = 0 Then
                                 ' find empty Position
                                 selection = 0
@@ -207,17 +212,17 @@ Partial Public Class frmDraft
                                         lowPos = x
                                     End If
                                 Next
-                                x = lowPos
+                                selection = lowPos
                             End If
                     End Select
 
                     ' set the selection to best available when all teams have a position
                     If (TeamPos(0, 0) <= xCtr) Then selection = 0
                     playerNum = AutoSelect(selection)
-                    ' Roster and pool counts change even when AutoSelect returns 0.
-                    TeamPos(TeamCurrentRecord, 0) += 1
-                    TeamPos(0, 0) -= 1
                     If playerNum <> 0 Then
+                        ' Roster and pool counts change only when AutoSelect returns a player.
+                        TeamPos(TeamCurrentRecord, 0) += 1
+                        TeamPos(0, 0) -= 1
                         y = 0
                         posRank = 0
                         For k = 1 To 9
@@ -233,6 +238,7 @@ Partial Public Class frmDraft
                         txtSelection.Text = txtSelection.Text & teamString & " selects " & PosByNum(y) & " " & ExtractLastName(playerNum) & vbNewLine
                     End If
                 ElseIf DraftPos(i, t) <> 0 Then
+                    teamString = Trim2(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/TEAMINITIALS").InnerText.Trim)
                     txtSelection.Text = txtSelection.Text & teamString & " has a full roster" & vbNewLine
                 End If
                 ' Moving the caret to the end keeps the latest pick in view.
@@ -244,6 +250,7 @@ Partial Public Class frmDraft
         txtSelection.Text = txtSelection.Text & "Finished" & vbNewLine
 
         tbBtnCancel.Enabled = False
+        Me.Cursor = Cursors.Default
         ProgressBar1.Value = 0
         ShowPlayers()
         ' The draft loop leaves this set to the last picking team, which may be 0.

@@ -227,6 +227,7 @@ WaitReturn:
                 btnDefender.Visible = True
                 cboDefender.Visible = True
                 lblOffDef.Text = "Select Defender from Drop-Down"
+                WaitFinish = True
             Case 4
                 OPlay4 = ""
                 DPlay2 = ""

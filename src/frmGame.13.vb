@@ -79,7 +79,7 @@ Partial Public Class frmGame
                                     Fatigue = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]/PITCH").Attributes("pitchCountStart").InnerText.Trim)
                                     If Fatigue = 0 Then Fatigue = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]/PITCH").Attributes("pitchCountRelief").InnerText.Trim)
                                     If WeatherTemp = "HOT" Then Fatigue -= 10
-                                    Fatigue -= Val(UpdateFatigue(TN, x, SchedCurrentRecord, "endurance"))
+                                    Fatigue -= Val(UpdateFatigue(TN, x, SchedCurrentRecord, "pitches"))
                                     If Fatigue <= 0 Then Fatigue = 50
                                 ElseIf BC = "RESUME" And VH = "V" Then
                                     Fatigue = VPitches(0)

@@ -54,9 +54,9 @@ Partial Public Class frmGame
         If x > 0 Then   'PINCH HITTER!!
             BLast = x    'Brings in batter from bench.  If ABC calls for DH, BLast already set.
         Else
-            ' Reached only when x is below 1 and CBS is 15. It also needs PSlotH to be 10 for
-            ' either team, and BLast becomes the player held in slot 10.
-            If CBS = 15 And PSlotH = 10 Then ' Bring in the DH
+            ' Reached only when x is below 1 and CBS is 15. It also needs the changing team's
+            ' PSlotV or PSlotH to be 10, and BLast becomes the player held in slot 10.
+            If CBS = 15 And ((VH = "V" And PSlotV = 10) Or (VH <> "V" And PSlotH = 10)) Then ' Bring in the DH
                 If VH = "V" Then
                     PSlotV = -1
                 Else
@@ -66,6 +66,7 @@ Partial Public Class frmGame
                 BLast = DumyLineup(10)
                 DumyLineup(BnchPosition + 10) = 1
                 AddedBenchPlayer = True
+                Pinch = False
             Else 'tHIS IS NOT the DH upgrade
                 Exit Sub
             End If
@@ -166,6 +167,7 @@ Partial Public Class frmGame
                 Array.Clear(DisplayFielders, 0, 12)
                 M1 = 0 ' Starting value of unqualilfied player spot
                 P = 0
+                SP = 0
                 PitcherTest = False
 
                 If M3 = 1 Then         'Home Away Switch
@@ -196,8 +198,8 @@ Partial Public Class frmGame
                 Next
 
                 ' Marks each fielding value held by slots 1 to PosCount, and keeps in SP a value
-                ' seen twice. SP is a fielding value, not a player. It is reset only at the top of
-                ' the sub, so a value found for the visitors or on an earlier pass stays in SP.
+                ' seen twice. SP is a fielding value, not a player. It is reset at the start of
+                ' each pass, so it only holds a value seen on this pass.
                 ' Fielding values must lie from 0 to 12, the bounds of DisplayFielders.
                 For SwapBackPosition = 11 To 10 + PosCount
                     If DisplayFielders(D(SwapBackPosition)) = True Then   ' D-LINEUP(X) is the players position, BDISPLAYFIELDERS tells if we have seen that player once before.
@@ -305,8 +307,9 @@ Partial Public Class frmGame
                         ' and therefore leaving the first spot, expand it to other positions as required.
                         X = -1
                         ' Collects up to two slots from 1 to 9 that play the duplicated value;
-                        ' slot 10 is not searched. If fewer than two match, DLLevel keeps values
-                        ' from an earlier pass, 0 at first.
+                        ' slot 10 is not searched. If fewer than two match, the unmatched entries
+                        ' of DLLevel stay 0.
+                        Array.Clear(DLLevel, 0, 2)
                         For j = 1 To 9
                             If D(10 + j) = SP Then        'j tells position number
                                 X = X + 1S
@@ -330,7 +333,7 @@ Partial Public Class frmGame
 
                     Else                        'Most Common Point in the Loop
                         j = FindTopDefender(B, P.ToString)
-                        If j <> 0 Then
+                        If j <> 0 And M1 > 0 Then
                             D(M1) = j
                             D(M1 + 10) = P
                             ChangeValue = -1
@@ -355,7 +358,7 @@ Partial Public Class frmGame
                                 For tmp2 = 1 To 9      'Find the (1) player that benchGuy will replace (Possibly make 1=pitcher; a good door to open?)
                                     If FindPos(D(tmp2), P.ToString) > 0 Then
                                         D(tmp2 + 10) = P
-                                        D(M1 + 10) = ChangeValue 'benchguys new position
+                                        If M1 > 0 Then D(M1 + 10) = ChangeValue 'benchguys new position
                                         Exit For
                                     End If
                                 Next

@@ -49,12 +49,12 @@ Partial Public Class frmGame
                 End If
                 'Get the percentage of Y offset of the player's label on the overlay
             ElseIf e.Y <= sender.Height * 0.33 Then
-                ' Both adjustment blocks run for every fielder, so depth can move by two before
-                ' the clamps settle it. For example, an outfielder at 7 goes to 10, then 11, and
-                ' is clamped back to 10. An infielder at 1 goes to 2, then to 5.
+                ' The first adjustment runs only for outfielders and the second for every fielder,
+                ' so an outfielder's depth can move by two before the clamps settle it. For example,
+                ' an outfielder at 7 goes to 10, then 11, and is clamped back to 10.
                 If TmpPos >= 7 And (FielderDepth(TmpPos) = 7 Or FielderDepth(TmpPos) = 8 Or FielderDepth(TmpPos) = 9) Then
                     FielderDepth(TmpPos) = 10
-                Else
+                ElseIf TmpPos >= 7 Then
                     FielderDepth(TmpPos) += 1
                 End If
                 If TmpPos <= 6 And (FielderDepth(TmpPos) = 2 Or FielderDepth(TmpPos) = 3 Or FielderDepth(TmpPos) = 4) Then
@@ -74,10 +74,10 @@ Partial Public Class frmGame
                 End If
             ElseIf e.Y >= sender.Height * 0.67 Then
                 ' Moving down mirrors moving up. An outfielder goes from 10 to 7 to 6, and an
-                ' infielder goes from 6 to 2 to 1.
+                ' infielder moves one allowed depth per click.
                 If TmpPos >= 7 And (FielderDepth(TmpPos) = 7 Or FielderDepth(TmpPos) = 8 Or FielderDepth(TmpPos) = 9) Then
                     FielderDepth(TmpPos) = 6
-                Else
+                ElseIf TmpPos >= 7 Then
                     FielderDepth(TmpPos) -= 1
                 End If
                 If TmpPos <= 6 And (FielderDepth(TmpPos) = 2 Or FielderDepth(TmpPos) = 3 Or FielderDepth(TmpPos) = 4) Then

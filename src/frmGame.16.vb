@@ -266,8 +266,10 @@ Partial Public Class frmGame
                     FileClose(ff)
                     i = -1
                 Catch ex As Exception
-                    If i > 1000 Then MsgBox(ex.ToString)
-                    Exit Do
+                    If i > 1000 Then
+                        MsgBox(ex.ToString)
+                        Exit Do
+                    End If
                 End Try
             Loop Until i > 1000 Or i = -1
         End If

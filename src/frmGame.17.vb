@@ -77,6 +77,7 @@ Partial Public Class frmGame
                     PlayerMoved = PlayerMoved + 1
                 Loop
                 K = 0
+                pos = lnup(j + 10)
                 For i = 1 To Dressed
                     ' Batting position 10 accepts any player who has no position 1. Any other
                     ' position needs a player listed at that position.
@@ -289,6 +290,10 @@ NEXTACTIVEPLAYER:
                 K = K + 1
                 ListRosters(iHome0Visitor1, K) = PlayerListSort(i)
             End If
+        Next
+
+        For i = K + 1 To Dressed
+            ListRosters(iHome0Visitor1, i) = 0
         Next
 
         ' Writes the active flags set above back to the league file.

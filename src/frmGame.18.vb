@@ -356,6 +356,11 @@ Partial Public Class frmGame
             picD20.Visible = showD20
             picD6a.Visible = showD6a
             picD6b.Visible = showD6b
+            Dim oldD10a As Image = picD10a.Image
+            Dim oldD10b As Image = picD10b.Image
+            Dim oldD20 As Image = picD20.Image
+            Dim oldD6a As Image = picD6a.Image
+            Dim oldD6b As Image = picD6b.Image
 
             ToolTip1.SetToolTip(picD10a, d10a.ToString)
             ' A value outside these cases leaves the previous image showing while the tooltip
@@ -495,6 +500,11 @@ Partial Public Class frmGame
             picD6bClone.Image = picD6b.Image
             picD6bClone.Visible = showD6b
             ToolTip1.SetToolTip(picD6bClone, d6b.ToString)
+            If oldD10a IsNot Nothing AndAlso oldD10a IsNot picD10a.Image Then oldD10a.Dispose()
+            If oldD10b IsNot Nothing AndAlso oldD10b IsNot picD10b.Image Then oldD10b.Dispose()
+            If oldD20 IsNot Nothing AndAlso oldD20 IsNot picD20.Image Then oldD20.Dispose()
+            If oldD6a IsNot Nothing AndAlso oldD6a IsNot picD6a.Image Then oldD6a.Dispose()
+            If oldD6b IsNot Nothing AndAlso oldD6b IsNot picD6b.Image Then oldD6b.Dispose()
 
         End If
     End Sub

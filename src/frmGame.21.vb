@@ -126,7 +126,7 @@ Partial Public Class frmGame
                         ' of BaseOdds. Jump 12 with BaseOdds 50 gives (12 - 14) * 5 = -10.
                         Odds = (DefProf - (10 + Proficiency)) * (BaseOdds * 0.1)
 
-                    ElseIf DefProf > 10 And BaseOdds * 0.17 < 75 Then
+                    ElseIf DefProf > 10 And BaseOdds * 0.17 > 75 Then
                         Odds = (DefProf - (10 + Proficiency)) * 75
 
                     Else

@@ -321,8 +321,8 @@ Partial Public Class frmGame
                     lblOffDef.Text &= "...ball"
                     BallStrikeCall = "ball"
                 ' A roll above every pitcher threshold is looked up again, with the same number,
-                ' in the hitter's COUNTB table. If it also exceeds every COUNTB threshold, neither
-                ' count changes there.
+                ' in the hitter's COUNTB table. If it also exceeds every COUNTB threshold, only a
+                ' hitter listed at position 1 gets a strike there.
                 Case Else
                     xmlDice = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & Hitter & "]/COUNTB")
                     Select Case CInt(d10aZ * 10 + d10bZ)
@@ -377,14 +377,15 @@ Partial Public Class frmGame
                             Balls = Balls + 1
                             lblOffDef.Text &= "...ball"
                             BallStrikeCall = "ball"
+                        Case Else
+                            ' This runs only when the roll exceeds every COUNTB threshold, so when
+                            ' FindPos(Hitter, "1") is positive that pitch counts as one strike.
+                            If FindPos(Hitter, "1") > 0 Then
+                                Strikes = Strikes + 1
+                                lblOffDef.Text &= "...strike"
+                                BallStrikeCall = "strike"
+                            End If
                     End Select
-                    ' This runs after the COUNTB lookup, so when FindPos(Hitter, "1") is positive
-                    ' one pitch can add a ball and a strike, or two strikes.
-                    If FindPos(Hitter, "1") > 0 Then
-                        Strikes = Strikes + 1
-                        lblOffDef.Text &= "...strike"
-                        BallStrikeCall = "strike"
-                    End If
             End Select
             Balls = Balls
             Strikes = Strikes

@@ -354,7 +354,7 @@ Partial Public Class frmGame
                         Runners(3) = 0
                         DoGraphic = False
                         AdvanceTheBatter = False
-                        Fielding(Outs, 0) = 3
+                        Fielding(Outs, 0) = 5
                         Fielding(Outs, 1) = 2
                         Fielding(Outs, 24) = 1
                         ScoringString &= "Runner picked off, 2-5"
@@ -678,8 +678,11 @@ Partial Public Class frmGame
                             End If
                             NewAdvanceBatter = 1
                         Else
-                            ' In this branch no out is added, while the putout is still recorded
-                            ' in the row for the current Outs.
+                            ' In this branch the batter is out and the putout is recorded in the
+                            ' row for the new Outs.
+                            Outs += 1
+                            ShadowOuts += 1
+                            If Outs > 3 Then Outs = 3
                             ScoringString = "3-unassisted putout"
                             Fielding(Outs, 0) = 3
                             AdvanceBatter(3) = 0

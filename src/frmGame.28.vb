@@ -497,7 +497,7 @@ Partial Public Class frmGame
 
                     AdvanceTheBatter = False
 
-                    Fielding(Outs, 0) = 3
+                    Fielding(Outs, 0) = 6
                     Fielding(Outs, 1) = 1
 
                     Fielding(Outs, 24) = 1
@@ -979,7 +979,7 @@ Partial Public Class frmGame
                             Fielding(Outs, 1) = 6
 
                             Fielding(Outs + 1, 0) = 3
-                            Fielding(Outs + 1, 1) = 6
+                            Fielding(Outs + 1, 1) = 4
                             Fielding(Outs + 1, 61) = 1
 
 

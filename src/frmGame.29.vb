@@ -926,6 +926,8 @@ Partial Public Class frmGame
 						End If
 					Else
 						If OPlay = "Safety Squeeze" Then
+							frmManualDice.titleBar = "Runner Beats Throw?"
+							RollDiceZ(False, False, True, False, False, True)
 							If d20Z <= Val(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & CStr(Runners(3)) & "]/HIT").Attributes("run").InnerText.Trim) Then
 								Advs(1) = 1
 								Advs(3) = 1
@@ -1586,22 +1588,22 @@ Partial Public Class frmGame
 						OtherPlay = OtherPlay & vbNewLine & " Runner is caught off first. "
 						Select Case ResultNumber
 							Case 81
-								OtherPlay = "1-3 Force"
+								OtherPlay = OtherPlay & "1-3 Force"
 								Fielding((Outs), 0) = 3
 								Fielding((Outs), 1) = 1
 							Case 83
-								OtherPlay = "3-unassisted"
+								OtherPlay = OtherPlay & "3-unassisted"
 								Fielding((Outs), 0) = 3
 							Case 84
-								OtherPlay = "4-3 Force"
+								OtherPlay = OtherPlay & "4-3 Force"
 								Fielding((Outs), 0) = 3
 								Fielding((Outs), 1) = 4
 							Case 85
-								OtherPlay = "5-3 Force"
+								OtherPlay = OtherPlay & "5-3 Force"
 								Fielding((Outs), 0) = 3
 								Fielding((Outs), 1) = 5
 							Case 86
-								OtherPlay = "6-3 Force"
+								OtherPlay = OtherPlay & "6-3 Force"
 								Fielding((Outs), 0) = 3
 								Fielding((Outs), 1) = 6
 						End Select

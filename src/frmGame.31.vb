@@ -1257,23 +1257,23 @@ Partial Public Class frmGame
                             Descriptor = Descriptor & vbNewLine & " Runner is caught off first.  Triple play! "
                             Select Case ResultNumber
                                 Case 81
-                                    Descriptor = "1-4 Force"
+                                    Descriptor = Descriptor & "1-4 Force"
                                     Fielding(Outs, 0) = 3
                                     Fielding(Outs, 1) = 4
                                 Case 83
-                                    Descriptor = "3-6 Force"
+                                    Descriptor = Descriptor & "3-6 Force"
                                     Fielding(Outs, 0) = 3
                                     Fielding(Outs, 1) = 6
                                 Case 84
-                                    Descriptor = "4-6 Force"
+                                    Descriptor = Descriptor & "4-6 Force"
                                     Fielding(Outs, 0) = 3
                                     Fielding(Outs, 1) = 6
                                 Case 85
-                                    Descriptor = "5-4 Force"
+                                    Descriptor = Descriptor & "5-4 Force"
                                     Fielding(Outs, 0) = 3
                                     Fielding(Outs, 1) = 4
                                 Case 86
-                                    Descriptor = "6-4 Force"
+                                    Descriptor = Descriptor & "6-4 Force"
                                     Fielding(Outs, 0) = 3
                                     Fielding(Outs, 1) = 4
                             End Select
@@ -1445,6 +1445,7 @@ Partial Public Class frmGame
                     PBPRunner3Sit = "Holds"
                 Case 1
                     PBPRunner3Sit = "Safe"
+                    If Runners(3) = 0 Then Exit Select
                     PBPScoring = PBPScoring & vbNewLine & stuff.ExtractLastName(Runners(3)) & " scores!"
                     NumberOfScores = NumberOfScores + 1
                     Scorers(3) = Runners(3)

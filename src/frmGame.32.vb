@@ -413,7 +413,7 @@ Partial Public Class frmGame
 
             ' Only triples (33 to 39) are rewritten here, to the double with the same ones digit.
             If mvbtr = 2 Then
-                Fielding(Outs, ResultNumber) = 0
+                If ResultNumber >= 30 Then Fielding(Outs, ResultNumber) = 0
                 Select Case ResultNumber
                     Case 33
                         Fielding(Outs, ResultNumber) = 0

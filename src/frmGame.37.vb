@@ -29,8 +29,8 @@ Partial Public Class frmGame
                 result = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & p & "]/FIELD/POS[" & posCompare & "]").InnerText.Trim()
                 ' Codes are the digit 1 or 2 followed by the position number. The replacement is
                 ' case-sensitive and replaces every occurrence.
-                result = Replace(result, fillCode1, compareCode1, 1, -1, CompareMethod.Binary)
-                result = Replace(result, fillCode2, compareCode2, 1, -1, CompareMethod.Binary)
+                result = Replace(result, compareCode1, fillCode1, 1, -1, CompareMethod.Binary)
+                result = Replace(result, compareCode2, fillCode2, 1, -1, CompareMethod.Binary)
             End If
         End If
         Return result
@@ -307,7 +307,7 @@ Partial Public Class frmGame
                 ' 7 above and never occur.
                 If FielderLane(i) = lane AndAlso (depth - FielderDepth(i) = 1 Or (FielderDepth(i) = 7 And depth = 10)) Then
                     nearFielder = i
-                    If i > 10 Then
+                    If depth > 10 Then
                         safeHit = True
                     End If
                     Defender = i

@@ -629,7 +629,7 @@ Partial Public Class frmGame
                 If CloserQualify(VH) = True And FoundClosr = True Then
                     If Inning >= 9 And TmPCloser9th = 1 Then
                         ReplacePitcher = True
-                    ElseIf Inning >= 8 And TmPCloser9th = 0 Then
+                    ElseIf Inning >= 8 And TmPCloser9th = 2 Then
                         ReplacePitcher = True
                     End If
                 End If

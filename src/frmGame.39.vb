@@ -238,7 +238,7 @@ Partial Public Class frmGame
                                 If Pitchers(LoopCtr) = 1 And Not CheckPitcherOveruse(TmSide, player) Then
                                     AutoFindPitcher = player
                                     Exit Function
-                                ElseIf HowtoUse = 2 And Pitchers(LoopCtr) <= 5 Then
+                                ElseIf HowtoUse = 2 And Pitchers(LoopCtr) <= 5 And Not CheckPitcherOveruse(TmSide, player) Then
                                     AutoFindPitcher = player
                                     Exit Function
                                 End If
@@ -278,7 +278,7 @@ Partial Public Class frmGame
                                 If Pitchers(LoopCtr) = 1 And Not CheckPitcherOveruse(TmSide, player) Then
                                     AutoFindPitcher = player
                                     Exit Function
-                                ElseIf HowtoUse = 2 And Pitchers(LoopCtr) <= 5 Then
+                                ElseIf HowtoUse = 2 And Pitchers(LoopCtr) <= 5 And Not CheckPitcherOveruse(TmSide, player) Then
                                     AutoFindPitcher = player
                                     Exit Function
                                 End If
@@ -372,7 +372,7 @@ Partial Public Class frmGame
 		
         ' The closer is taken here regardless of fatigue or overuse.
         For LoopCtr = 1 To 100
-            If Bullpen(LoopCtr) = player Then
+            If Bullpen(LoopCtr) = player And player <> 0 Then
                 AutoFindPitcher = player
                 Exit Function
             End If

@@ -285,7 +285,7 @@ Partial Public Class frmGame
                             If eR > 0 Then
                                 eR = 1
                                 PBPTypKey = "stolen base + error-1"
-                                PBPRunner1Sit = "Throw err"
+                                PBPRunner2Sit = "Throw err"
                             End If
                         Else
                             mvrnr(1) = 0

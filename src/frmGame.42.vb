@@ -139,7 +139,7 @@ Partial Public Class frmGame
                                 Balls = 4
 
                             End If 'walk at third as well as a caught stealing will end the inning
-                            If Outs = 3 And Strikes <> 3 Then
+                            If Outs = 3 And Strikes < 3 And Balls < 4 Then
                                 RunnerThirdOutOfInning = True
 
                             End If

@@ -157,9 +157,9 @@ Partial Public Class frmGame
                             M(3) = 1
                         Case Else
                             If Runners(2) = Hitter Then
-                                Runners(1) = 0
-                                PitcherRunners(1) = 0
-                                ErrorRunners(1) = 0
+                                Runners(3) = 0
+                                PitcherRunners(3) = 0
+                                ErrorRunners(3) = 0
                                 M(1) = 0
                                 M(2) = 0
                                 M(3) = 1
@@ -334,6 +334,9 @@ Partial Public Class frmGame
                             Runners(3) = Runners(2)
                             PitcherRunners(3) = PitcherRunners(2)
                             ErrorRunners(3) = ErrorRunners(2)
+                            Runners(2) = 0
+                            PitcherRunners(2) = 0
+                            ErrorRunners(2) = 0
                             M(1) = 0
                             M(2) = 1
                             M(3) = 1
@@ -352,6 +355,9 @@ Partial Public Class frmGame
                             Runners(2) = Runners(1)
                             PitcherRunners(2) = PitcherRunners(1)
                             ErrorRunners(2) = ErrorRunners(1)
+                            Runners(1) = 0
+                            PitcherRunners(1) = 0
+                            ErrorRunners(1) = 0
                             M(1) = 1
                             M(2) = 1
                             M(3) = 1

@@ -397,10 +397,12 @@ Partial Public Class frmGame
                 ' Result 1 moves every runner still on base one more base.
                 Case 1 'Error In Close Play
                     If SendRunner23 = False Then
-                        ' Code "01" sets no new codes, so the second pass reuses whatever codes
-                        ' the first pass left.
+                        ' Code "01" sends the runner on first one more base.
                         If Runners(1) <> 0 And Runners(2) = 0 And Runners(3) = 0 Then
                             shadowRunnersCode = "01"
+                            SendRunnersDPOccured(1) = 1
+                            SendRunnersDPOccured(2) = 0
+                            SendRunnersDPOccured(3) = 0
                         ElseIf Runners(1) = 0 And Runners(2) <> 0 And Runners(3) = 0 Then
                             shadowRunnersCode = "02"
                             SendRunnersDPOccured(1) = 0
@@ -622,17 +624,17 @@ Partial Public Class frmGame
         ' its width or height. lblH changes only its label here.
         Select Case sender.tag
             Case "U"
-                lblY.Text = (Val(lblY.Text) + 0.01).ToString
+                lblY.Text = (Val(lblY.Text) + 0.01).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Case "D"
-                lblY.Text = (Val(lblY.Text) - 0.01).ToString
+                lblY.Text = (Val(lblY.Text) - 0.01).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Case "L"
-                lblX.Text = (Val(lblX.Text) - 0.01).ToString
+                lblX.Text = (Val(lblX.Text) - 0.01).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Case "R"
-                lblX.Text = (Val(lblX.Text) + 0.01).ToString
+                lblX.Text = (Val(lblX.Text) + 0.01).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Case "HUp"
-                lblH.Text = (Val(lblH.Text) + 0.01).ToString
+                lblH.Text = (Val(lblH.Text) + 0.01).ToString(System.Globalization.CultureInfo.InvariantCulture)
             Case "HDn"
-                lblH.Text = (Val(lblH.Text) - 0.01).ToString
+                lblH.Text = (Val(lblH.Text) - 0.01).ToString(System.Globalization.CultureInfo.InvariantCulture)
         End Select
         ' The ball is centred on that point. Width 800, X 0.50 and ball width 20 give Left = 400 -
         ' 10 = 390.

@@ -310,7 +310,7 @@ Partial Public Class frmGame
                     MoveRunners(1) = 0
                     Runners(1) = 0
                     Fielding(Outs, 0) = 3
-                    Fielding(Outs, 1) = 2
+                    Fielding(Outs, 1) = 1
                 Else
                     Outs = Outs + 0
                     ShortDescription = "Runner gets back safely on pickoff attempt"
@@ -473,7 +473,7 @@ Partial Public Class frmGame
             Case 2
                 Outs = Outs + 1
                 MoveBatter = 0
-                MoveRunners(1) = 0
+                MoveRunners(2) = 0
                 Runners(2) = 0
                 ShortDescription = "Runner picked off second"
                 Fielding(Outs, 0) = 4

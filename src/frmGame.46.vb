@@ -433,7 +433,7 @@ Partial Public Class frmGame
             Case 12
                 'Fly ball caught by LF for the out
                 Outs += 1
-                MoveBatter = 1
+                MoveBatter = 0
                 MoveRunners(1) = 0
                 MoveRunners(3) = 0
                 ShortDescription = "Flyout, LF" & vbCrLf

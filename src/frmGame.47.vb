@@ -70,7 +70,7 @@ Partial Public Class frmGame
         ElseIf Injured = "ejected" Then
             ' ThisParameter decides lineup removal and the play-by-play text. ThisParameter2 is
             ' the status saved for the next game, so an ejection removes him now but stores "N".
-            ThisParameter = "G0" 'This will disappear the list next game
+            ThisParameter = "G" 'This will disappear the list next game
             ThisParameter2 = "N"
             PBPInjury += " has been ejected " & vbNewLine
         ElseIf InStr(Injured, "suspended") <> 0 Then

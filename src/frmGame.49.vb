@@ -583,9 +583,9 @@ Partial Public Class frmGame
             ' Each fielder slot is reset before it is updated from the lineup.
             ResetFielders(X, 0)
             If Possession = lblScoreBoardV.Text.Trim Then
-                UpdateFielders(X, VLineup)
-            Else
                 UpdateFielders(X, HLineup)
+            Else
+                UpdateFielders(X, VLineup)
             End If
         Next
 

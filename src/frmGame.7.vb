@@ -127,7 +127,7 @@ Partial Public Class frmGame
             GetStatGm(tm, x, statsz)
             ' Slot 70 counts outs. For example, 10 in slot 63 over 45 outs is 15 innings, giving
             ' 10 / 15 * 9 = "6.00", and the innings print as "15.0".
-            temp = temp + (Format((statsz(63) / (statsz(70) / 3)) * 9, "0.00"))
+            temp = temp + (Format(If(statsz(70) = 0, 0, (statsz(63) / (statsz(70) / 3)) * 9), "0.00"))
             temp = temp + " " + CStr(statsz(70) \ 3) + "." + CStr(statsz(70) Mod 3)
             temp = temp + " " + CStr(statsz(244) + statsz(344))
             temp = temp + " " + CStr(statsz(243) + statsz(343))
@@ -139,7 +139,7 @@ Partial Public Class frmGame
             ' The same 244 + 344 total printed above is added into the rate.
             A = A + (statsz(244) + statsz(344))
 
-            A = CSng(A / (statsz(70) / 3))
+            A = If(statsz(70) = 0, 0, CSng(A / (statsz(70) / 3)))
             temp = temp + " " + Format(A, "0.00")
         ElseIf statClick = 2 Then '------------------ Pitcher Game
             thePlay = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" + CStr(x) + "]/STATS")

@@ -33,6 +33,7 @@ Partial Public Class frmGame
         RunnerHold = 0
         tmp2 = ""
         FielderNumber = 0
+        If Possession.Trim = lblScoreBoardV.Text.Trim Then BatterLineup = HLineup Else BatterLineup = VLineup
 
         ' VB binds And tighter than Or, so this reads (UseAutoPlayGraphics = 1 And an
         ' AutoPlay/RunSched run) Or (any other program type). Interactive modes always update the

@@ -213,7 +213,7 @@ Partial Public Class frmGameOptions
         End If
 
         TurnOffChecked = True
-        Array.Clear(ListRosters, 0, 100)
+        Array.Clear(ListRosters, 0, ListRosters.Length)
 
         CheckEligibleNew(1, txtMedicalV, ListRosters)
         CheckEligibleNew(2, txtMedicalH, ListRosters)

@@ -37,6 +37,10 @@ Partial Public Class frmGameOptions
         PlayersActive = 0
 
         For Player = 1 To 100
+            ListRosters(VH, Player) = 0
+        Next
+
+        For Player = 1 To 100
 
             ' Val gives 0 for empty text, so blank roster slots are skipped.
             idnum = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Team & "]/PLAYERS/PLAYER[" & Player & "]").InnerText.Trim)
@@ -124,7 +128,7 @@ Partial Public Class frmGameOptions
 
         ' Sorts listroster ascending by each player's usage count in listcount, so the replacement
         ' loops below, which take the first match, try the least-used players first.
-        System.Array.Sort(listcount, listroster)
+        System.Array.Sort(listcount, listroster, 1, CInt(Dressed))
 
         ' A lineup player who is not on this team is pulled from whichever other team holds him
         ' and moved to this team. If that team is one of the two in this game, his entry in its
@@ -326,8 +330,8 @@ Partial Public Class frmGameOptions
         ' Lists players who are on the team but not dressed and whose status1 is neither N nor
         ' ZZZ. ZZZ players are only counted.
         For i = 1 To 100
-            ' The node text is converted to Short implicitly under Option Strict Off.
-            lastone = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & tm & "]/PLAYERS/PLAYER[" & i & "]").InnerText.Trim
+            ' Val gives 0 for empty text, so blank roster slots are skipped.
+            lastone = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & tm & "]/PLAYERS/PLAYER[" & i & "]").InnerText.Trim)
             If lastone <> 0 Then
                 inlineup = False
                 For x = 1 To Dressed
@@ -375,6 +379,10 @@ Partial Public Class frmGameOptions
                 pos += 1
                 ListRosters(rost, pos) = listroster(i)
             End If
+        Next
+
+        For i = pos + 1 To Dressed
+            ListRosters(rost, i) = 0
         Next
 
         stuff.SaveBBFile(xmlBB, BBFile)
@@ -525,10 +533,12 @@ Partial Public Class frmGameOptions
         Next
 
         For A = 11 To 19
-            If Lineup(A) <> 0 Then
-                Field(A - 10) = True
+            If Lineup(A) >= 1 And Lineup(A) <= 10 Then
+                Field(Lineup(A)) = True
             End If
         Next
+        ' With a DH batting, the pitcher in slot 10 covers P.
+        If Field(10) Then Field(1) = True
 
         For A = 1 To 9
             If Field(A) = False Then

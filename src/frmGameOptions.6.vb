@@ -498,16 +498,16 @@ Partial Public Class frmGameOptions
         Dim used(10) As Boolean
 
         ' VLineup still holds this slot's old position here, because the new index is stored only
-        ' by the DropDownPositions call below. Its lblPos label has to be blanked before that
+        ' by the DropDownPositions call below. Its lblFieldPos label has to be blanked before that
         ' call.
-        If VLineup(sender.tag + 10) = 2 Then lblPos2.Text = ""
-        If VLineup(sender.tag + 10) = 3 Then lblPos3.Text = ""
-        If VLineup(sender.tag + 10) = 4 Then lblPos4.Text = ""
-        If VLineup(sender.tag + 10) = 5 Then lblPos5.Text = ""
-        If VLineup(sender.tag + 10) = 6 Then lblPos6.Text = ""
-        If VLineup(sender.tag + 10) = 7 Then lblPos7.Text = ""
-        If VLineup(sender.tag + 10) = 8 Then lblPos8.Text = ""
-        If VLineup(sender.tag + 10) = 9 Then lblPos9.Text = ""
+        If VLineup(sender.tag + 10) = 2 Then lblFieldPos2.Text = ""
+        If VLineup(sender.tag + 10) = 3 Then lblFieldPos3.Text = ""
+        If VLineup(sender.tag + 10) = 4 Then lblFieldPos4.Text = ""
+        If VLineup(sender.tag + 10) = 5 Then lblFieldPos5.Text = ""
+        If VLineup(sender.tag + 10) = 6 Then lblFieldPos6.Text = ""
+        If VLineup(sender.tag + 10) = 7 Then lblFieldPos7.Text = ""
+        If VLineup(sender.tag + 10) = 8 Then lblFieldPos8.Text = ""
+        If VLineup(sender.tag + 10) = 9 Then lblFieldPos9.Text = ""
 
         ' All highlights are reset first, so a position that is no longer duplicated goes back to
         ' normal colours.

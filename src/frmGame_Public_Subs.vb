@@ -230,7 +230,7 @@ Partial Public Class frmGame
             PBPorig = ""
         End If
 
-        If count = 0 Then Return PBPorig
+        If count = 0 OrElse found(1, 0) = 0 Then Return PBPorig
 
         ' Weighted pick. RandomPick runs from 1 to the total weight. With weights 3, 1 and 2
         ' (total 6), picks 1-3 choose the first match, 4 the second, and 5-6 the third. A match

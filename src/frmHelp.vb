@@ -27,6 +27,7 @@ Public Class frmHelp
     Private Sub btnHelpNext_Click(sender As Object, e As EventArgs) Handles btnHelpNext.Click
         HelpTopic += 1
         ShowHelp()
+        If txtNumber.Text <> HelpTopic.ToString Then HelpTopic -= 1
     End Sub
 
     Private Sub btnHelpPrev_Click(sender As Object, e As EventArgs) Handles btnHelpPrev.Click
@@ -63,7 +64,7 @@ Public Class frmHelp
 
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         Dim X As Integer
-        X = InputBox("Enter New Help File Record Number", "Record Number")
+        If Not Integer.TryParse(InputBox("Enter New Help File Record Number", "Record Number"), X) Then Exit Sub
 
         Dim XMLNode As XmlElement
         Dim XMLNodeTmp As XmlElement
@@ -97,6 +98,7 @@ Public Class frmHelp
         xmlHelp.Save(HelpFile)
 
         'show new topic
+        HelpTopic = X
         ShowHelp()
 
     End Sub
@@ -135,11 +137,13 @@ Public Class frmHelp
         ' picture is cleared.
         picFile &= xNode.Attributes("pic").InnerText.Trim
 
+        Dim oldImage As Image = picHelp.Image
         If IO.File.Exists(picFile) Then
             picHelp.Image = Image.FromFile(picFile)
         Else
             picHelp.Image = Nothing
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 End Class

@@ -231,7 +231,7 @@ Partial Public Class frmLineups
                 Next
 
                 ' lastname padded(12)+1+numbers I+com=lastname
-                p = Mid(Stuff.ExtractLastName(j), 1, 13) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
+                p = Mid(Stuff.ExtractLastName(j), 1, 12) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
 
                 ' The name prefix is the name plus spaces up to 14 characters. For example, a
                 ' 6-letter name gets 8 spaces, so the numbers start at column 15.

@@ -187,8 +187,10 @@ Partial Public Class frmLineups
         '**** clear out the attribute *****
         xLineup = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/LINEUPS/LINEUP[" & LineupCurrentRecord & "]/SLOT[" & sender.TAG & "]")
         ' Only the in-memory XML is cleared here. The file is not saved until SaveLineup.
-        xLineup.InnerText = "0"
-        xLineup.SetAttribute("pos", "0")
+        If xLineup IsNot Nothing Then
+            xLineup.InnerText = "0"
+            xLineup.SetAttribute("pos", "0")
+        End If
 
 
         Lineup(Val(sender.tag)) = 0
@@ -316,6 +318,7 @@ Partial Public Class frmLineups
         Dim h As New frmHelp
 
         h.ShowDialog()
+        h.Dispose()
     End Sub
 
     Private Sub List1_DrawItem(ByVal sender As Object, ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles List1.DrawItem

@@ -102,6 +102,11 @@ Partial Public Class frmLineups
                 Slotsv(i) = 0
             Next i
 
+            ReDim ReorderV(10, 100)
+            ReDim PresetV(10, 100)
+            ReDim ReorderH(10, 100)
+            ReDim PresetH(10, 100)
+
             REM we are going to loop through the players of the team and find the
             REM player stats from the database
             For i = 1 To 100

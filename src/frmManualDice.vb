@@ -94,6 +94,7 @@ Public Class frmManualDice
     ''' </summary>
     Private Sub picManual10a_Click(sender As System.Object, e As System.EventArgs) Handles picManual10a.Click
         Dim dx As Int16 = stuff.GenRandomInt(0, 9)
+        Dim oldImg As Image = picManual10a.Image
         Select Case dx
             Case 0
                 picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
@@ -116,6 +117,7 @@ Public Class frmManualDice
             Case 9
                 picManual10a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10grn-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot picManual10a.Image Then oldImg.Dispose()
         ' Selecting the item fires cboManual10a_SelectedIndexChanged, which puts the value into
         ' txtD10a, where Note reads it.
         cboManual10a.Text = dx.ToString
@@ -123,6 +125,7 @@ Public Class frmManualDice
 
     Private Sub picManual10b_Click(sender As Object, e As EventArgs) Handles picManual10b.Click
         Dim dx As Int16 = stuff.GenRandomInt(0, 9)
+        Dim oldImg As Image = picManual10b.Image
         Select Case dx
             Case 0
                 picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-0.png".Replace("\", IO.Path.DirectorySeparatorChar))
@@ -145,6 +148,7 @@ Public Class frmManualDice
             Case 9
                 picManual10b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d10wht-9.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot picManual10b.Image Then oldImg.Dispose()
         cboManual10b.Text = dx.ToString
     End Sub
 
@@ -152,6 +156,7 @@ Public Class frmManualDice
         ' Faces run 1 to 20 and image names are padded to two digits, so a roll of 7 loads
         ' d20blk-07.png.
         Dim dx As Int16 = stuff.GenRandomInt(1, 20)
+        Dim oldImg As Image = picManual20.Image
         Select Case dx
             Case 1
                 picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-01.png".Replace("\", IO.Path.DirectorySeparatorChar))
@@ -194,6 +199,7 @@ Public Class frmManualDice
             Case 20
                 picManual20.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d20blk-20.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot picManual20.Image Then oldImg.Dispose()
         cboManual20.Text = dx.ToString
     End Sub
 
@@ -202,6 +208,7 @@ Public Class frmManualDice
     ''' </summary>
     Private Sub picManual6a_Click(sender As Object, e As EventArgs) Handles picManual6a.Click
         Dim dx As Int16 = stuff.GenRandomInt(1, 6)
+        Dim oldImg As Image = picManual6a.Image
         Select Case dx
             Case 1
                 picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
@@ -216,11 +223,13 @@ Public Class frmManualDice
             Case 6
                 picManual6a.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot picManual6a.Image Then oldImg.Dispose()
         cboManual6a.Text = dx.ToString
     End Sub
 
     Private Sub picManual6b_Click(sender As Object, e As EventArgs) Handles picManual6b.Click
         Dim dx As Int16 = stuff.GenRandomInt(1, 6)
+        Dim oldImg As Image = picManual6b.Image
         Select Case dx
             Case 1
                 picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w1.png".Replace("\", IO.Path.DirectorySeparatorChar))
@@ -235,6 +244,7 @@ Public Class frmManualDice
             Case 6
                 picManual6b.Image = Drawing.Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot picManual6b.Image Then oldImg.Dispose()
         cboManual6b.Text = dx.ToString
     End Sub
 

@@ -72,7 +72,12 @@ Partial Public Class frmMeld
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             xmlBBnew = OpenFileDialog1.FileName     'get name of new BB file to create
             ' MeldPlayerLast is taken from this first load, before UpdateBBFile runs.
-            xmlMeld.Load(xmlBBnew)
+            Try
+                xmlMeld.Load(xmlBBnew)
+            Catch ex As Exception
+                MsgBox("Issue loading file")
+                Exit Sub
+            End Try
 
             MeldPlayerCurrent = 1                        'meld player index
 
@@ -112,6 +117,7 @@ Partial Public Class frmMeld
             ' Division 1, team 1 are shown first whenever a target file is opened.
             MeldDivisionCurrent = 1
             MeldTeamCurrent = 1
+            MeldTeamIndex = 0
             ShowLeague()
             ShowMeldPlayers()
 
@@ -136,6 +142,14 @@ Partial Public Class frmMeld
             xmlnode = xmlMeld.SelectSingleNode("/LEAGUEDATA/LEAGUE")
             xmlnode.SetAttribute("name", txtMeldOrganizationName.Text.Trim)
             xmlnode.SetAttribute("initials", txtMeldOrganizationInitials.Text.Trim)
+
+            'capture the selected team too, unless its name was blanked (removal needs confirmation)
+            If MeldTeamCurrent > 0 AndAlso (txtTeamName.Text.Trim <> "" Or TeamNames(MeldTeamCurrent) = "") Then
+                xmlnode = xmlMeld.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & CInt(MeldTeamCurrent) & "]/TEAMNAME")
+                xmlnode.InnerText = RemoveInvalidXMLCharacters(txtTeamName.Text)
+                xmlnode = xmlMeld.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & CInt(MeldTeamCurrent) & "]/TEAMINITIALS")
+                xmlnode.InnerText = RemoveInvalidXMLCharacters(txtTeamInitials.Text)
+            End If
 
             SaveMeldFile()
 
@@ -334,9 +348,12 @@ Partial Public Class frmMeld
                     xmlnode.InnerText = txtTeamInitials.Text
 
                     SaveMeldFile()
+                Else
+                    txtTeamName.Text = TeamNames(MeldTeamCurrent)
                 End If
             Else
                 MeldTeamNames(MeldTeamCurrent) = txtTeamName.Text.Trim
+                TeamNames(MeldTeamCurrent) = txtTeamName.Text.Trim
                 TeamInitials(MeldTeamCurrent) = txtTeamInitials.Text.Trim
                 Dim xmlnode As XmlElement
                 xmlnode = xmlMeld.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & CInt(MeldTeamCurrent) & "]/TEAMNAME")

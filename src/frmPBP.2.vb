@@ -131,8 +131,8 @@ Partial Public Class frmPBP
         PopulateCboKeywordSynonym()
     End Sub
     ''' <summary>
-    ''' Loads DESCRIPTION[PBPCurrent] into the controls. If a required attribute is missing, the Try
-    ''' stops and the fields not reached keep the previous record's values.
+    ''' Loads DESCRIPTION[PBPCurrent] into the controls. A missing attribute reads as "", so every
+    ''' field is refreshed from this record.
     ''' </summary>
     Sub ShowPBP()
         'display the contents of a PBP record
@@ -163,18 +163,17 @@ Partial Public Class frmPBP
         numDifficulty.Maximum = 20
 
         Try
-            ' Attributes("...") gives Nothing for a missing attribute, so typ, frq, lane, depth,
-            ' rn and outs must exist or the Try stops here; the GetAttribute calls below return ""
-            ' instead.
+            ' GetAttribute returns "" for a missing attribute, so every field below is refreshed.
             txtPBPDescription.Text = xmlPBPdesc.InnerText.Trim
-            cboPBPPlayType.Text = xmlPBPdesc.Attributes("typ").InnerText.Trim
-            ' Val turns non-numeric text into 0; a value outside numPBPFrq's Minimum/Maximum
-            ' throws and ends the Try.
-            numPBPFrq.Value = Val(xmlPBPdesc.Attributes("frq").InnerText)
-            cboPBPLane.Text = xmlPBPdesc.Attributes("lane").InnerText.Trim
-            cboPBPDepth.Text = xmlPBPdesc.Attributes("depth").InnerText.Trim
-            cboPBPResultNumber.Text = xmlPBPdesc.Attributes("rn").InnerText.Trim
-            cboPBPOuts.Text = xmlPBPdesc.Attributes("outs").InnerText.Trim
+            cboPBPPlayType.Text = xmlPBPdesc.GetAttribute("typ").Trim
+            ' Val turns non-numeric text into 0; the value is held within the box's
+            ' Minimum/Maximum.
+            numPBPFrq.Value = Math.Min(numPBPFrq.Maximum, Math.Max(numPBPFrq.Minimum, CDec(Val(xmlPBPdesc.GetAttribute("frq")))))
+            numDifficulty.Value = Math.Min(numDifficulty.Maximum, Math.Max(numDifficulty.Minimum, CDec(Val(xmlPBPdesc.GetAttribute("dif")))))
+            cboPBPLane.Text = xmlPBPdesc.GetAttribute("lane").Trim
+            cboPBPDepth.Text = xmlPBPdesc.GetAttribute("depth").Trim
+            cboPBPResultNumber.Text = xmlPBPdesc.GetAttribute("rn").Trim
+            cboPBPOuts.Text = xmlPBPdesc.GetAttribute("outs").Trim
 
             cboInfield.Text = xmlPBPdesc.GetAttribute("inf").Trim
             cboContactPlay.Text = xmlPBPdesc.GetAttribute("con").Trim
@@ -212,7 +211,7 @@ Partial Public Class frmPBP
             End If
 
             ' sit is a three-character code. "Any" and any other value select rdoSitAny.
-            Select Case xmlPBPdesc.Attributes("sit").InnerText
+            Select Case xmlPBPdesc.GetAttribute("sit")
                 Case "000"
                     rdoSit000.Checked = True
                 Case "100"
@@ -281,7 +280,7 @@ Partial Public Class frmPBP
         xmlPBPdesc.SetAttribute("lane", cboPBPLane.Text.Trim)
         xmlPBPdesc.SetAttribute("depth", cboPBPDepth.Text.Trim)
         xmlPBPdesc.SetAttribute("rn", cboPBPResultNumber.Text.Trim)
-        ' dif comes from whatever numDifficulty holds; ShowPBP never loads it from the record.
+        ' dif comes from numDifficulty, which ShowPBP loads from the record.
         xmlPBPdesc.SetAttribute("dif", numDifficulty.Value.ToString)
         xmlPBPdesc.SetAttribute("sit", sit.Trim)
         xmlPBPdesc.SetAttribute("frq", numPBPFrq.Value.ToString)
@@ -309,6 +308,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
 
@@ -425,7 +425,7 @@ Partial Public Class frmPBP
         'create a new pbp description record
         xmlDescriptionsParent = xmlPBP.SelectSingleNode("/PBP/DESCRIPTIONS")
         xmlDescription = xmlPBP.CreateElement("DESCRIPTION")
-        ' typ, frq, lane, depth, rn and outs must be present for ShowPBP to load the record; def,
+        ' typ, frq, lane, depth, rn and outs get starting values here; def,
         ' thr, win and spc read as "" when absent, and out1-out3 are filled with "NA" on first
         ' display.
         xmlDescription.SetAttribute("typ", "none")
@@ -626,14 +626,14 @@ Partial Public Class frmPBP
     Private Sub CutToolStripButton_Click(sender As Object, e As EventArgs) Handles CutToolStripButton.Click
         'this sub will cut the selected text from the PBP description to the clipboard
         Clipboard.Clear()
-        Clipboard.SetText(txtPBPDescription.SelectedText)
+        If txtPBPDescription.SelectedText <> "" Then Clipboard.SetText(txtPBPDescription.SelectedText)
         txtPBPDescription.SelectedText = ""
     End Sub
 
     Private Sub CopyToolStripButton_Click(sender As Object, e As EventArgs) Handles CopyToolStripButton.Click
         'this sub will copy the selected text from the PBP description to the clipboard
         Clipboard.Clear()
-        Clipboard.SetText(txtPBPDescription.SelectedText)
+        If txtPBPDescription.SelectedText <> "" Then Clipboard.SetText(txtPBPDescription.SelectedText)
     End Sub
 
     Private Sub PasteToolStripButton_Click(sender As Object, e As EventArgs) Handles PasteToolStripButton.Click

@@ -30,7 +30,6 @@ Partial Public Class frmPBP
                     ' way, and sit uses "Any" or blank.
                     If xmlPBP.SelectSingleNode("/PBP/DESCRIPTIONS/DESCRIPTION[" & ctr & "]").Attributes("rn").InnerText.Trim = cboLookPBPRN.Text.Trim Or cboLookPBPRN.Text.Trim = "none" Or cboLookPBPRN.Text.Trim = "" Then
                         If xmlPBP.SelectSingleNode("/PBP/DESCRIPTIONS/DESCRIPTION[" & ctr & "]").Attributes("typ").InnerText.Trim = cboLookPBPTyp.Text.Trim Or cboLookPBPTyp.Text.Trim = "none" Or cboLookPBPTyp.Text.Trim = "" Then
-                            PBPCurrent = ctr
                             If cboLookPBPSit.Text = xmlPBP.SelectSingleNode("/PBP/DESCRIPTIONS/DESCRIPTION[" & ctr & "]").Attributes("sit").InnerText.Trim Or cboLookPBPSit.Text = "Any" Or cboLookPBPSit.Text = "" Then
                                 PBPCurrent = ctr
                                 Exit Do
@@ -349,7 +348,11 @@ Partial Public Class frmPBP
         HScrollBar2.Maximum = PBPLast
         ShowPBP()
         rtfPBP.Clear()
-        tbLblInfo.Text = "Cloned Successfully"
+        If ctr2 = 25 Then
+            tbLblInfo.Text = "Error saving pbp.xml file"
+        Else
+            tbLblInfo.Text = "Cloned Successfully"
+        End If
     End Sub
     Private Sub btnPBPReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPBPReplace.Click
         '----This routine finds the next record that contains the search string

@@ -29,10 +29,10 @@ Partial Public Class frmPlayerEditor
         Dim Counter, BBKCalc As Short
 
         Dim quickIP As Short
-        quickIP = CShort(Int(Me.txtIP.Text))
+        quickIP = CShort(Int(Val(Me.txtIP.Text)))
 
         Dim quickIPrmdr As Single
-        quickIPrmdr = CSng(Val(txtIP.Text) - Int(txtIP.Text))
+        quickIPrmdr = CSng(Val(txtIP.Text) - Int(Val(txtIP.Text)))
 
         BBKCalc = 0
         LeagueIP = 0
@@ -88,7 +88,7 @@ Partial Public Class frmPlayerEditor
         End If
 ' This is where the GoTo in the four grade loops comes back in. Everything below is recomputed
 ' from LeftBB, RightBB and the two grade steps, so only those steps carry over between runs. Each
-' jump needs its step to be 6 or less before raising it, which limits how many reruns a side can
+' jump needs its step to be below 6 before raising it, which limits how many reruns a side can
 ' have.
 RERUNPITCHERCALC:
         LeftAvg = ((Val(Me.txtPLeftHits.Text) + Val(Me.txtPLeftBB.Text)) / LeftBB)
@@ -596,7 +596,7 @@ RERUNPITCHERCALC:
                     ' If the grade is at 10 and the pitcher share is under 55, the grade step goes
                     ' up and the whole calculation starts again from the label, which gives a
                     ' larger pitcher share. Otherwise the loop stops with the grade at 10.
-                    If BallsHitGrade <= 6 And LeftDefence(0) < 55 Then
+                    If BallsHitGrade < 6 And LeftDefence(0) < 55 Then
                         BallsHitGrade += 1
                         GoTo RERUNPITCHERCALC
                     Else
@@ -621,7 +621,7 @@ RERUNPITCHERCALC:
                 Else
                     txtPBLeftB.Text = CStr(CDbl(TildaParser(xFieldStats.InnerText.Trim, 0, 8)) * LeftBB / (LeftBB + RightBB))
                 End If
-                PassBallProp = Val(txtPBLeft.Text) / TgLftPct
+                PassBallProp = Val(txtPBLeftB.Text) / TgLftPct
                 PassBallProp = PassBallProp - 0.01
                 PassBallProp = PassBallProp - (250.0# / 72000.0#)
                 PassBallProp = PassBallProp * 72000
@@ -644,13 +644,13 @@ RERUNPITCHERCALC:
             tBALC = (Val(txtPHBP.Text) * (Val(txtPLeftAB.Text) / (Val(txtPLeftAB.Text) + Val(txtPRightAB.Text))))
             tBALC = tBALC / LeftBB * 100 * 20 * 36 / (LeftDefence(0) * (Val(txtVsLBrkGrade.Text) + TgLeft(3) + 5))
             If tBALC < 0 Then tBALC = 0
-            tBASC = ((Val(txtPLeftSO.Text) / LeftBB) - (LeftDefence(0) / 100) * (15 - (Val(txtVsLBrkGrade.Text) + TgLeft(3))) / 20 * 8 / 36) * 100 / LeftDefence(0) * 20 / (Val(txtVsLBrkGrade.Text) + TgLeft(3) + 5) * (36 - Val(Me.txtWPLeft.Text))
+            tBASC = ((Val(txtPLeftSO.Text) / LeftBB) - (LeftDefence(0) / 100) * (15 - (Val(txtVsLBrkGrade.Text) + TgLeft(3))) / 20 * 8 / 36) * 100 / LeftDefence(0) * 20 / (Val(txtVsLBrkGrade.Text) + TgLeft(3) + 5) * (36 - Val(Me.txtWPLeftB.Text))
             If tBASC < 0 Then tBASC = 0
-            If Int(tBAC + 0.5) + Int(tBALC + 0.5) + Int(tBASC + 0.5) + Val(Me.txtWPLeftB.Text) + Val(Me.txtPBLeftB.Text) > 36 And Counter <= 3 Then
+            If Int(tBAC + 0.5) + Int(tBALC + 0.5) + Int(tBASC + 0.5) + Val(Me.txtWPLeftB.Text) > 36 + Val(Me.txtPBLeftB.Text) And Counter <= 3 Then
                 txtVsLBrkGrade.Text = (Val(txtVsLBrkGrade.Text) + 1).ToString
                 If Val(txtVsLBrkGrade.Text) > 10 Then
                     txtVsLBrkGrade.Text = CStr(10)
-                    If BallsHitGrade <= 6 And LeftDefence(0) < 55 Then
+                    If BallsHitGrade < 6 And LeftDefence(0) < 55 Then
                         BallsHitGrade += 1
                         GoTo RERUNPITCHERCALC
                     Else
@@ -663,7 +663,7 @@ RERUNPITCHERCALC:
         Do
             Counter += 1
             Me.txtWPRight.Text = CStr(Val(txtPWP.Text) * (RightBB / (LeftBB + RightBB)))
-            Me.txtWPRight.Text = CStr(Val(txtWPRight.Text) * 100.0# * 20.0# * 36.0# / (TgRtPct * LeftDefence(0) * (Val(txtVsRFastGrade.Text) + TgLeft(3) + 5)))
+            Me.txtWPRight.Text = CStr(Val(txtWPRight.Text) * 100.0# * 20.0# * 36.0# / (TgRtPct * RightDefence(0) * (Val(txtVsRFastGrade.Text) + TgLeft(3) + 5)))
             Me.txtWPRight.Text = CStr(Int(Val(txtWPRight.Text) * 0.8 + 0.5))
             Me.txtWPRight.Text = CStr(Int(Val(txtWPRight.Text) * numModWP.Value + 0.5))
             If Val(txtWPRight.Text) < 0 Then txtWPRight.Text = CStr(0)
@@ -703,7 +703,7 @@ RERUNPITCHERCALC:
                 txtVsRFastGrade.Text = (Val(txtVsRFastGrade.Text) + 1).ToString
                 If Val(txtVsRFastGrade.Text) > 10 Then
                     txtVsRFastGrade.Text = CStr(10)
-                    If HitEvenPitch <= 6 And RightDefence(0) < 55 Then
+                    If HitEvenPitch < 6 And RightDefence(0) < 55 Then
                         HitEvenPitch += 1
                         GoTo RERUNPITCHERCALC
                     Else
@@ -717,13 +717,13 @@ RERUNPITCHERCALC:
         Do
             Counter += 1
             Me.txtWPRightB.Text = CStr(Val(txtPWP.Text) * (RightBB / (LeftBB + RightBB)))
-            Me.txtWPRightB.Text = CStr(Val(txtWPRightB.Text) * 100.0# * 20.0# * 36.0# / (TgRtPct * LeftDefence(0) * (Val(txtVsRBrkGrade.Text) + TgLeft(3) + 5)))
+            Me.txtWPRightB.Text = CStr(Val(txtWPRightB.Text) * 100.0# * 20.0# * 36.0# / (TgRtPct * RightDefence(0) * (Val(txtVsRBrkGrade.Text) + TgLeft(3) + 5)))
             Me.txtWPRightB.Text = CStr(Int(Val(txtWPRightB.Text) * 1.2 + 0.5))
             Me.txtWPRightB.Text = CStr(Int(Val(txtWPRightB.Text) * numModWP.Value + 0.5))
             If Val(txtWPRightB.Text) < 0 Then txtWPRightB.Text = CStr(0)
 
             If BBWalk = True Then
-                If Val(TildaParser(xPitchingStatsRHB.InnerText.Trim, 0, 30)) + Val(TildaParser(xPitchingStatsRHB.InnerText.Trim, 0, 30)) > 0 Then
+                If Val(TildaParser(xPitchingStatsLHB.InnerText.Trim, 0, 30)) + Val(TildaParser(xPitchingStatsRHB.InnerText.Trim, 0, 30)) > 0 Then
                     txtPBRightB.Text = TildaParser(xPitchingStatsRHB.InnerText.Trim, 0, 30)
                 Else
                     txtPBRightB.Text = CStr(CDbl(TildaParser(xFieldStats.InnerText.Trim, 0, 8)) * RightBB / (LeftBB + RightBB))
@@ -751,13 +751,13 @@ RERUNPITCHERCALC:
             BALC = (Val(txtPHBP.Text) * (Val(txtPRightAB.Text) / (Val(txtPLeftAB.Text) + Val(txtPRightAB.Text))))
             BALC = BALC / RightBB * 100 * 20 * 36 / (RightDefence(0) * (Val(txtVsRBrkGrade.Text) + TgLeft(3) + 5))
             If BALC < 0 Then BALC = 0
-            BASC = ((Val(txtPRightSO.Text) / RightBB) - (RightDefence(0) / 100) * (15 - (Val(txtVsRBrkGrade.Text) + TgLeft(3))) / 20 * 8 / 36) * 100 / RightDefence(0) * 20 / (Val(txtVsRBrkGrade.Text) + TgLeft(3) + 5) * (36 - Val(Me.txtWPRight.Text))
+            BASC = ((Val(txtPRightSO.Text) / RightBB) - (RightDefence(0) / 100) * (15 - (Val(txtVsRBrkGrade.Text) + TgLeft(3))) / 20 * 8 / 36) * 100 / RightDefence(0) * 20 / (Val(txtVsRBrkGrade.Text) + TgLeft(3) + 5) * (36 - Val(Me.txtWPRightB.Text))
             If BASC < 0 Then BASC = 0
-            If Int(BAC + 0.5) + Int(BALC + 0.5) + Int(BASC + 0.5) + Val(Me.txtWPRightB.Text) + Val(Me.txtPBRightB.Text) > 36 And Counter <= 3 Then
+            If Int(BAC + 0.5) + Int(BALC + 0.5) + Int(BASC + 0.5) + Val(Me.txtWPRightB.Text) > 36 + Val(Me.txtPBRightB.Text) And Counter <= 3 Then
                 txtVsRBrkGrade.Text = (Val(txtVsRBrkGrade.Text) + 1).ToString
                 If Val(txtVsRBrkGrade.Text) > 10 Then
                     txtVsRBrkGrade.Text = CStr(10)
-                    If HitEvenPitch <= 6 And RightDefence(0) < 55 Then
+                    If HitEvenPitch < 6 And RightDefence(0) < 55 Then
                         HitEvenPitch += 1
                         GoTo RERUNPITCHERCALC
                     Else
@@ -845,9 +845,9 @@ RERUNPITCHERCALC:
         txtBBLB.Text = Int(tBAC + 0.5).ToString
         txtBBRight.Text = Int(BFC + 0.5).ToString
         txtBBRB.Text = Int(BAC + 0.5).ToString
-        Me.txtHBPLeft.Text = Int(tBLC).ToString
+        Me.txtHBPLeft.Text = Int(tBLC + 0.5).ToString
         txtHBPLB.Text = Int(tBALC + 0.5).ToString
-        Me.txtHBPRight.Text = Int(BLC).ToString
+        Me.txtHBPRight.Text = Int(BLC + 0.5).ToString
         txtHBPRB.Text = Int(BALC + 0.5).ToString
         txtSOLeft.Text = Int(tBSC + 0.5).ToString
         txtSOLB.Text = Int(tBASC + 0.5).ToString

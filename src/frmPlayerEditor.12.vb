@@ -222,7 +222,7 @@ Partial Public Class frmPlayerEditor
             Dist(1) = Int(((Val(txtPGIDP.Text) / tA - pS) / (pS / 5) + 3) + 0.5)
         Else
             pS = GDPperGDPOpp
-            Dist(1) = Int(((Val(txtPGIDP.Text) / (Val(txtPLeftAB.Text) + Val(txtPLeftBB.Text) + Val(txtPRightAB.Text) + Val(txtPRightBB.Text)) - pS) / (pS / 5) + 3) + 0.5)
+            Dist(1) = Int(((Val(txtPGIDP.Text) / (Val(txtPLeftAB.Text) + Val(txtPRightAB.Text)) - pS) / (pS / 5) + 3) + 0.5)
         End If
         If Dist(1) > 0 Then
             Placer(66, Dist(1), "VsL Brk", 76, VsLBrk)

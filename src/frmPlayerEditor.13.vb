@@ -145,6 +145,12 @@ Partial Public Class frmPlayerEditor
                     End With
                     BufBatPnP2 = BufBatPnP2 * (0.95 - (600 / BufBatPnP2) / 100)
                     BufBatPnP = BufBatPnP * (1.05 + (600 / BufBatPnP) / 100)
+                    With txtRightAB
+                        .Text = .Text * (1 - (600 / BufBatPnP2) / 100)
+                    End With
+                    With txtLeftAB
+                        .Text = .Text * (1 + (600 / BufBatPnP) / 100)
+                    End With
                 Case "B"
                     BufBatPnP = BufBatPnP
                     BufBatPnP2 = BufBatPnP2

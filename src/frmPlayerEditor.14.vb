@@ -50,7 +50,7 @@ Partial Public Class frmPlayerEditor
 
         ' Averages the total over owned teams, then scales by 100/300. One team totalling -4515
         ' gives -1505.
-        LgFenceFactor = (BallParkHR_Adjustment / Teams_Owned) / 300 * 100
+        If Teams_Owned > 0 Then LgFenceFactor = (BallParkHR_Adjustment / Teams_Owned) / 300 * 100
         LgFenceFactor = CSng(LgFenceFactor)
 
         For a = 0 To 10

@@ -26,7 +26,7 @@ Partial Public Class frmPlayerEditor
         Dim PPRP(1) As Single
         Dim IFDist(9) As Single
         Dim hitvar(4) As Short
-        Dim onePosOnly As Boolean = False
+        Dim onePosOnly As Short = 0
         Dim DHChart(12) As Short
         Dim PHChart(12) As Short
         Dim IFChartL(12) As Short
@@ -128,7 +128,7 @@ Partial Public Class frmPlayerEditor
         If batterClutch > 5 Then batterClutch = 5
         If batterClutch < -5 Then batterClutch = -5
 
-        If FindPos(PlayerCurrentRecord, "1") > 0 And paLeft + paRight < 100 Then
+        If FindPos(PlayerCurrentRecord, "1") > 0 And Val(txtLeftAB.Text) + Val(txtRightAB.Text) + Val(txtLeftBB.Text) + Val(txtRightBB.Text) - Val(txtIBB.Text) + Val(txtHBP.Text) < 100 Then
             batterClutch = -5 'no clutch for non-pitchers that have inngs, otherwise they play nothing but clutch in LO
         End If
 
@@ -145,7 +145,7 @@ Partial Public Class frmPlayerEditor
 
         '-----------------------------------------------------
         If txtRightAB.Text = "xxx" Then
-            onePosOnly = True
+            onePosOnly = 1
 
             'save the splits for latter use
             pLine(1) = txtLeftHits.Text
@@ -196,7 +196,7 @@ Partial Public Class frmPlayerEditor
 
         ElseIf Val(pitchNode.Attributes("IP").InnerText.Trim) > 3 And chkIgnorePitcher.Checked = False Then
 
-            onePosOnly = True
+            onePosOnly = 2
 
             'save the splits for latter use
             pLine(1) = txtLeftHits.Text
@@ -1000,7 +1000,7 @@ Partial Public Class frmPlayerEditor
         'BEGIN     grades of infield - infield cards
         Call Placer(10, Int(Val(txtSILeftIF.Text) + 0.5), "VsIFL", 0, IFChartL)
         Call Placer(10, Int(Val(txtSIRightIF.Text) + 0.5), "VsIFR", 0, IFChartR)
-        IFDist(0) = 36 - Val(txtSILeftIF.Text) : If IFDist(0) < 0 Then IFDist(0) = 0
+        IFDist(2) = 36 - Val(txtSILeftIF.Text) : If IFDist(2) < 0 Then IFDist(2) = 0
 
         'set the DPs
         Call Placer(60, IFDist(1), "VsIFL", 70, IFChartL)
@@ -1017,11 +1017,11 @@ Partial Public Class frmPlayerEditor
             If IFChartR(i) = 0 Then IFChartR(i) = 70
         Next
 
-        Call Placer(50, Int(IFDist(0) / 4 + 0.5), "VsIFL", 70, IFChartL)
+        Call Placer(50, Int(IFDist(2) / 4 + 0.5), "VsIFL", 70, IFChartL)
         Call Placer(50, Int(IFDist(0) / 4 + 0.5), "VsIFR", 70, IFChartR)
-        Call Placer(80, Int(IFDist(0) / 4 + 0.5), "VsIFL", 70, IFChartL)
+        Call Placer(80, Int(IFDist(2) / 4 + 0.5), "VsIFL", 70, IFChartL)
         Call Placer(80, Int(IFDist(0) / 4 + 0.5), "VsIFR", 70, IFChartR)
-        Call Placer(90, Int(IFDist(0) / 4 + 0.5), "VsIFL", 70, IFChartL)
+        Call Placer(90, Int(IFDist(2) / 4 + 0.5), "VsIFL", 70, IFChartL)
         Call Placer(90, Int(IFDist(0) / 4 + 0.5), "VsIFR", 70, IFChartR)
 
         For i = 2 To 12 'if any open put No Play Pick up out

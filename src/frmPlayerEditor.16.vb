@@ -332,7 +332,7 @@ ContinueSecond:
                 If C(i) = s Then C(i) = Nothing
             Next i
             TotalB = 0
-            For i = 7 To 11 Step 1
+            For i = 7 To 12 Step 1
                 Select Case i
                     Case 2, 12
                         D = 1
@@ -943,6 +943,8 @@ ContinueSecond:
                 Next A
             Else 'no TeamInitials found
                 MsgBox("This player does not have a team designation.")
+                ProgressBar1.Value = 0
+                Cursor = Cursors.Default
                 Exit Sub
             End If
 
@@ -950,6 +952,8 @@ ContinueSecond:
             'player's team is not indexed then this sub is exited
             If TeamNumber = 0 Then
                 MsgBox("Place all players on their original teams in the Team Management module.")
+                ProgressBar1.Value = 0
+                Cursor = Cursors.Default
                 Exit Sub
             End If
 

@@ -267,13 +267,12 @@ Partial Public Class frmPlayerEditor
                 If Val(testXE.GetAttribute("IP").Trim) >= PitcherMin Or Val(testXE.GetAttribute("GS").Trim) >= PitcherGSMin Or _
                 Val(testXE.GetAttribute("G").Trim) >= PitcherGmsMin Then
 
-                    ' In this check and the four pitching-limit checks below, sWho is assigned
-                    ' rather than appended. Only the last failing one survives, and the per-index
-                    ' labels are then appended to it.
+                    ' In this check and the four pitching-limit checks below, sWho is appended
+                    ' to, so every failing one is listed, and the per-index labels follow them.
                     If FindPos(i0, "2") <> 0 And FindPos(i0, "3") <> 0 And FindPos(i0, "4") <> 0 And _
                     FindPos(i0, "5") <> 0 And FindPos(i0, "6") <> 0 And FindPos(i0, "7") <> 0 And FindPos(i0, "8") <> 0 And FindPos(i0, "9") <> 0 Then
                         iMistake = True
-                        sWho = "P & Pos"
+                        sWho = sWho & "P & Pos"
                     End If
                     testXE = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & i0 & "]/PITCH")
 
@@ -282,20 +281,20 @@ Partial Public Class frmPlayerEditor
                     ' attribute reads as 0 and passes.
                     If Val(testXE.GetAttribute("enduranceRelief")) > 15 Then
                         iMistake = True
-                        sWho = "P eRel"
+                        sWho = sWho & "P eRel"
                     End If
                     If Val(testXE.GetAttribute("enduranceStart")) > 35 Then
                         iMistake = True
-                        sWho = "P eStrt"
+                        sWho = sWho & "P eStrt"
                     End If
 
                     If Val(testXE.GetAttribute("pitchCountRelief")) > 60 Then
                         iMistake = True
-                        sWho = "P pRel"
+                        sWho = sWho & "P pRel"
                     End If
                     If Val(testXE.GetAttribute("pitchCountStart")) > 150 Then
                         iMistake = True
-                        sWho = "P pStrt"
+                        sWho = sWho & "P pStrt"
                     End If
 
                     For i1 = 0 To 12
@@ -439,7 +438,7 @@ Partial Public Class frmPlayerEditor
 
         ' After a full pass with no hit, iIndex is PlayerLast + 1, so the display goes back to
         ' record 1.
-        If iIndex >= PlayerLast Then PlayerCurrentRecord = 1
+        If iIndex > PlayerLast Then PlayerCurrentRecord = 1
 
         ShowPlayer(PlayerCurrentRecord)
 

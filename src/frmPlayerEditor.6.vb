@@ -204,6 +204,25 @@ Partial Public Class frmPlayerEditor
         txtFieldedHits.Clear()
         txtRange.Clear()
 
+        txtBA.Clear()
+        txtSlg.Clear()
+        txtOBP.Clear()
+        txtOBPS.Clear()
+        txtHXBTopp.Clear()
+        txtHXBT.Clear()
+        txtXBTPct.Clear()
+        txtSprintSpeed.Clear()
+        txtFanGraphUBR.Clear()
+        txtFanGraphSPD.Clear()
+        txtGDOpportunities.Clear()
+        txtSFOpportunities.Clear()
+        txtSIP.Clear()
+        txtPPB.Clear()
+        txtPGIDP.Clear()
+        txtPGDOpportunities.Clear()
+        txtBBKL.Clear()
+        txtBBKR.Clear()
+
     End Sub
 
     ''' <summary>
@@ -271,10 +290,14 @@ Partial Public Class frmPlayerEditor
 
         ' ERA is earned runs (field 12) over true innings times 9, for example 10 earned runs in
         ' 45 innings gives 10 / 45 * 9 = 2.00.
-        txtPERA.Text = Format(Val(TildaParser(vsLHNode.InnerText.Trim, 0, 12)) / IPX * 9, "0.00")
-        ' This writes the rounded ERA back into the loaded XML, so merely showing a pitcher
-        ' changes the document that gets saved.
-        StatsNode.SetAttribute("ERA", txtPERA.Text.Trim)
+        If IPX > 0 Then
+            txtPERA.Text = Format(Val(TildaParser(vsLHNode.InnerText.Trim, 0, 12)) / IPX * 9, "0.00")
+            ' This writes the rounded ERA back into the loaded XML, so merely showing a pitcher
+            ' changes the document that gets saved.
+            StatsNode.SetAttribute("ERA", txtPERA.Text.Trim)
+        Else
+            txtPERA.Text = "-"
+        End If
         ' Walks, wins, saves, pitch ratings and the other pitcher totals are read only from the
         ' vs-left string; the vs-right string supplies only its batting line.
         txtPIBB.Text = TildaParser(vsLHNode.InnerText.Trim, 0, 11)
@@ -356,7 +379,11 @@ Partial Public Class frmPlayerEditor
 
         ' Hits and at-bats are summed across both splits before dividing, so 60/240 and 40/160
         ' give 100/400 = .250, and the ".000" format drops the leading zero.
-        txtBA.Text = Format((Val(TildaParser(StatsNodeL.InnerText.Trim, 0, 1)) + Val(TildaParser(StatsNodeR.InnerText.Trim, 0, 1))) / (Val(TildaParser(StatsNodeL.InnerText.Trim, 0, 5)) + Val(TildaParser(StatsNodeR.InnerText.Trim, 0, 5))), ".000")
+        If (Val(TildaParser(StatsNodeL.InnerText.Trim, 0, 5)) + Val(TildaParser(StatsNodeR.InnerText.Trim, 0, 5))) > 0 Then
+            txtBA.Text = Format((Val(TildaParser(StatsNodeL.InnerText.Trim, 0, 1)) + Val(TildaParser(StatsNodeR.InnerText.Trim, 0, 1))) / (Val(TildaParser(StatsNodeL.InnerText.Trim, 0, 5)) + Val(TildaParser(StatsNodeR.InnerText.Trim, 0, 5))), ".000")
+        Else
+            txtBA.Text = "-"
+        End If
 
         ' Hits already count every extra-base hit once, so doubles add 1, triples 2 and homers 3
         ' to reach total bases; 100 H, 20 2B, 5 3B and 15 HR in 400 AB give 175 / 400 = .438.

@@ -125,12 +125,12 @@ Partial Public Class frmPlayerEditor
                 ' If the file-list lookup throws, the user is told and nothing is shown.
                 If ImportBBFile <> "" Then ImportBBFile = ImportFileList(ImportFileCurrent)
             Catch ex As Exception
-                MsgBox("Error occurred opening import file " & ImportFileList(ImportFileCurrent))
+                MsgBox("Error occurred opening import file " & ImportBBFile)
                 Exit Sub
             End Try
             GroupBox4.Text = "Tango " & xmlBBImport.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & p & "]").Attributes("last").InnerText.Trim & " " & lblImportSeason.Text
             xTangoHit = xmlBBImport.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & p & "]/HIT/STATSvsLHP")
-            xTangoHitRHP = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & p & "]/HIT/STATSvsRHP")
+            xTangoHitRHP = xmlBBImport.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & p & "]/HIT/STATSvsRHP")
         Else
             GroupBox4.Text = "Tango " & ExtractLastName(PlayerCurrentRecord) & " " & txtSeason.Text
             xTangoHit = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & p & "]/HIT/STATSvsLHP")

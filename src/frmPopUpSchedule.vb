@@ -48,6 +48,7 @@ Public Class frmPopUpSchedule
                     Exit For
                 End If
             Next
+            Me.Cursor = Cursors.Default
         Else
             For j = 1 To 50
                 Try
@@ -77,7 +78,9 @@ Public Class frmPopUpSchedule
         ' The first day whose THISDATE equals the picked date becomes the current record; with no
         ' match it stays unchanged.
         For i = 1 To 365
-            xDate = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & i & "]").Attributes("THISDATE").InnerText.Trim
+            Dim dayNode As XmlNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & i & "]")
+            If dayNode Is Nothing Then Exit For
+            xDate = dayNode.Attributes("THISDATE").InnerText.Trim
             If CDate(xDate) = StartDate Then
                 SchedCurrentRecord = i
                 Exit For

@@ -284,7 +284,7 @@ Partial Public Class frmRotation
 
                 Case 4 '9th starter
                     For I = 1 To 100
-                        If Pitchers(I) = StartIndex And StartIndex <> 0 Then
+                        If Pitchers(I) = StartIndex And StartIndex <> 0 And CreateRo(12) <> StartIndex Then
                             If IPAll(I) > 0.49382716049382713 * SpL Then
                                 If IPAll(I) / Saves(I) >= 3 Then
                                     CreateRo(13) = StartIndex

@@ -146,22 +146,28 @@ Partial Public Class frmSchedule
     End Sub
 
     ''' <summary>
-    ''' List item i-1 is written to GAME[i]. This relies on the list holding one entry per GAME, in
-    ''' document order. Only the in-memory xmlBB changes, and nothing here saves the file.
+    ''' List items are written, in order, to the GAME entries whose VIS and HOM are both non-zero,
+    ''' matching the games ShowSched lists. Only the in-memory xmlBB changes, and nothing here saves the file.
     ''' </summary>
     Private Sub SaveSchedGameStatus()
         ' With an empty list, no PLAY attribute is touched.
         If lstSched2.Items.Count = 0 Then Exit Sub
         Dim i As Short
+        Dim j As Short = 0
         Dim sNode As XmlElement
 
         'Capture current play status
-        For i = 1 To lstSched2.Items.Count
+        For i = 1 To 50
+            If j >= lstSched2.Items.Count Then Exit For
             sNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & BrileNex.SchedString & "/TODAY[" & SkedCurrent & "]/GAME[" & i & "]")
-            If lstSched2.Items().Item(i - 1).Checked = True Then
-                sNode.SetAttribute("PLAY", "1")
-            Else
-                sNode.SetAttribute("PLAY", "0")
+            If sNode Is Nothing Then Exit For
+            If Val(sNode.GetAttribute("VIS")) <> 0 And Val(sNode.GetAttribute("HOM")) <> 0 Then
+                If lstSched2.Items().Item(j).Checked = True Then
+                    sNode.SetAttribute("PLAY", "1")
+                Else
+                    sNode.SetAttribute("PLAY", "0")
+                End If
+                j += 1
             End If
         Next
     End Sub
@@ -292,6 +298,7 @@ Partial Public Class frmSchedule
     Private Sub rdoUseAsPlayedSched_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoUseOriginalSched.CheckedChanged, rdoUseAsPlayedSched.CheckedChanged
         Dim s As String = Application.StartupPath & "\Pics\Help\Check.png"
 
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         If sender.checked = True Then
             If File.Exists(s) Then
                 ' The check image is shown only if the file exists. Without it the button simply

@@ -217,6 +217,7 @@ Partial Public Class frmSchedule
     ''' </summary>
     Private Sub ImportSchedule()
         Dim SchedList(200) As String
+        Dim FieldValue As String = ""
         Dim Counter, Counter2, GameNo As Int16
         Dim HolderNode, GameNode As XmlElement
         Dim strMessage As String
@@ -251,6 +252,7 @@ Partial Public Class frmSchedule
             Cursor = Cursors.Default
             Exit Sub
         End Try
+        Try
         For Counter2 = 0 To 20
             vLineup += "0~"
         Next
@@ -295,13 +297,15 @@ Partial Public Class frmSchedule
             ' The wrap keeps ProgressBar1.Value within its maximum.
             If Ticket > Records Then Ticket = 1
             For Counter = 1 To StatsCount
-                Input(CInt(SSNum), SchedList(SchedNumber(Counter)))
+                Input(CInt(SSNum), FieldValue)
+                If SchedNumber(Counter) <= UBound(SchedList) Then SchedList(SchedNumber(Counter)) = FieldValue
             Next Counter
             ProgressBar1.Value = Ticket
             If (Ticket <> 1) Then
                 ' The date field is read as yyyymmdd: characters 1-4 are the year, 5-6 the month
                 ' and 7-8 the day.
                 NewDate = "#" & Mid(SchedList(1), 5, 2) & "/" & Mid(SchedList(1), 7, 2) & "/" & Mid(SchedList(1), 1, 4) & "#"
+                SchedCurrentRecord = 0
                 For Counter = 1 To 365
                     ' Is date in record today XML the same date as the game date?
                     ListDate = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[" & Counter & "]").Attributes("THISDATE").InnerText.Trim
@@ -332,7 +336,7 @@ Partial Public Class frmSchedule
                 ' that slot number.
                 For Counter = 1 To 50
                     GameNode = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[" & SchedCurrentRecord & "]/GAME[" & Counter & "]")
-                    If (GameNode Is Nothing) And (Not (HomNo = 0)) And (Not (GameNo = 0)) Then
+                    If (GameNode Is Nothing) And (Not (HomNo = 0)) And (Not (GameNo = 0)) And (Not (SchedCurrentRecord = 0)) Then
                         'we can add new game to schedule
                         HolderNode = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[" & SchedCurrentRecord & "]")
                         HolderNode.AppendChild(xmlBB.CreateElement("GAME"))
@@ -372,6 +376,9 @@ Partial Public Class frmSchedule
                 Next Counter
             End If
         Loop
+        Finally
+            FileClose(SSNum)
+        End Try
         HolderNode = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/FIRSTGAME")
         HolderNode.InnerText = MasterRecord.ToString
         SaveBBFile(xmlBB, BBFile)

@@ -230,7 +230,7 @@ Partial Public Class frmSchedule
                         OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, ad(GameDayIndex), ch(GameDayIndex))
                         OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, bd(GameDayIndex), bh(GameDayIndex))
                         OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, ba(GameDayIndex), ah(GameDayIndex))
-                        OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, ca(GameDayIndex), ah(GameDayIndex))
+                        OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, ca(GameDayIndex), da(GameDayIndex))
                         OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, bh(GameDayIndex), aa(GameDayIndex))
                         OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, ch(GameDayIndex), ah(GameDayIndex))
                         OrganizeSeriesDiv(ctDay, System.Convert.ToInt16(numSeriesLengthDiv.Value), dday + ctDay, dh(GameDayIndex), da(GameDayIndex))

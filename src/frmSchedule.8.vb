@@ -192,9 +192,8 @@ Partial Public Class frmSchedule
                 ' When the kind was skipped, team1 and team2 are 0 here, so CDTtotal must accept
                 ' column 0.
                 Dim series1 As Int16 = CDTtotal(season, team1)
-                ' series2 is only tested for being above zero. The number of slots paired comes
-                ' from series1 alone, so both divisions of a pair are read as if they had series1
-                ' slots.
+                ' The number of slots paired comes from the larger of series1 and series2, so the
+                ' smaller division's slots past its count are read as blank slots.
                 Dim series2 As Int16 = CDTtotal(season, team2)
                 ' This catches the kinds left at 0 above. A pair whose counts are not both
                 ' positive gets no series in this pass.
@@ -208,8 +207,8 @@ Partial Public Class frmSchedule
                         team2 = team2 + 4
                     End If
                     'direction is whether we build forward or backward
-                    Select Case series1
-                        ' series1 selects the pattern. Every case makes series1 squared calls per
+                    Select Case Math.Max(series1, series2)
+                        ' The larger count selects the pattern. Every case makes its count squared calls per
                         ' pass: 4 for two teams, 9 for three, up to 100 for ten. A count of 1, or
                         ' any value outside 2 to 10, matches no case, so that pair gets nothing
                         ' even though the test above passed.

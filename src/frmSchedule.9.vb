@@ -217,7 +217,7 @@ Partial Public Class frmSchedule
                 ' has its later positions left out, and with fewer teams its missing positions are
                 ' passed as 0. Counts outside 2 to 10 match no case and add no series, so a
                 ' one-team division gets none.
-                If ABNT1 > 0 And ABNT2 > 0 Then
+                If ANS1 > 0 And ANS2 > 0 Then
                     ' Every case follows one round pattern for n = ABNT1 teams. There are n rounds
                     ' of n calls, and round r pairs league 1 position k with league 2 position k +
                     ' r, wrapping past n back to 1. Each round uses every position of both

@@ -117,7 +117,7 @@ Partial Public Class frmSettings
         xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelaySchedule").InnerText = Me.numPBPDelaySchedule.Value
         ' The size comes from lblFont, which the font button sets. If no font was chosen, the
         ' label's current size is written back.
-        xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = Me.lblFont.Font.Size
+        xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = Me.lblFont.Font.Size.ToString(System.Globalization.CultureInfo.InvariantCulture)
         If rdoPBPHighlightYes.Checked Then
             xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPHighlight").InnerText = 1
         Else
@@ -136,7 +136,7 @@ Partial Public Class frmSettings
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' A font choice is saved to the user file right away, without pressing Save.
         If FontDialog1.ShowDialog = DialogResult.OK Then
-            xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = FontDialog1.Font.Size
+            xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = FontDialog1.Font.Size.ToString(System.Globalization.CultureInfo.InvariantCulture)
             xmlUser.Save(UserFile)
             ' Only the size is kept. The label is rebuilt in Microsoft Sans Serif, so the chosen
             ' family and style are dropped. The size is read back with Val from the saved text.

@@ -80,9 +80,10 @@ Partial Public Class frmStats
             Print(fnReader, TextBox1.Text)
             FileClose(fnReader)
         Catch ex As System.Exception
-            TextBox1.Text = ex.Message
+            MsgBox(ex.Message)
+            Exit Sub
         End Try
-        ' The editor is hidden whether or not the save succeeded.
+        ' The editor is hidden once the save succeeds.
         TextBox1.SendToBack()
     End Sub
     Private Sub mnuSSHide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSSHide.Click

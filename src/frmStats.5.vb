@@ -6,7 +6,7 @@ Partial Public Class frmStats
         ' Index -1 means nothing is selected, and +1 turns it into a 1-based XPath position.
         xSelect = cboPlayer.SelectedIndex + 1
         If xSelect < 1 Then Exit Sub
-        PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & xSelect & "]").InnerText.Trim)
+        PlayerCurrentRecord = PlayerListRecord(xSelect)
         ' A PLAYER slot of 0 is empty.
         If PlayerCurrentRecord = 0 Then Exit Sub
         ShowIndBatter(PlayerCurrentRecord, TeamInitials(TeamCurrentRecord))
@@ -26,6 +26,19 @@ Partial Public Class frmStats
             cboFielder.Items.Add(ExtractFirstName(xPlayer) & " " & ExtractLastName(xPlayer))
         Next iCount
     End Sub
+    ''' <summary>
+    ''' Returns the record number of the nth entry built by PopulatePlayerList, or 0 if there is none.
+    ''' </summary>
+    Private Function PlayerListRecord(ByVal xEntry As Short) As Short
+        Dim iCount As Integer, xPlayer As Short
+        For iCount = 1 To 100
+            xPlayer = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & iCount & "]").InnerText.Trim)
+            If xPlayer = 0 Then Continue For
+            xEntry = xEntry - 1
+            If xEntry = 0 Then Return xPlayer
+        Next iCount
+        Return 0
+    End Function
     ''' <summary>
     ''' The pitcher box holds only a subset of the team, so its index cannot address the PLAYER
     ''' list. PitcherList(n) keeps the record number of the nth entry, starting at 1.
@@ -59,7 +72,7 @@ Partial Public Class frmStats
         Dim xPosition As Short, xNewPos As Short, xSelect As Short
         xSelect = cboFielder.SelectedIndex + 1
         If xSelect < 1 Then Exit Sub
-        PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & xSelect & "]").InnerText.Trim)
+        PlayerCurrentRecord = PlayerListRecord(xSelect)
         If PlayerCurrentRecord = 0 Then
             ' An entry whose text equals the team name stands for the whole team. It shows team
             ' fielding under position 10 and turns editing off.
@@ -139,7 +152,7 @@ Partial Public Class frmStats
         ReDim StatB2(400)
         xSelect = cboPlayer.SelectedIndex + 1
         If xSelect < 1 Then Exit Sub
-        PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & xSelect & "]").InnerText.Trim)
+        PlayerCurrentRecord = PlayerListRecord(xSelect)
         If PlayerCurrentRecord = 0 Then Exit Sub
         ' AllowEdit is cleared after every add and set again only by picking a player. A second
         ' click would add the same figures twice, so it needs a fresh selection or the checkbox.

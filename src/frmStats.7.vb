@@ -132,7 +132,7 @@ Partial Public Class frmStats
 
                         LgStats = LgStats & Td(Format(CDbl(ar(1) + ar(2) + (ar(3) * 2) + (ar(4) * 3)) / CDbl(ar(5)), ".000"), 0)
 
-                        f = CSng(CDbl(ar(1) + ar(8) + (ar(10) * 2) + ar(4) * 3) / CDbl(ar(5) + ar(8) + ar(10) + ar(12)))
+                        f = CSng(CDbl(ar(1) + ar(8) + ar(10)) / CDbl(ar(5) + ar(8) + ar(10) + ar(12)))
                         f += CDbl(ar(1) + ar(2) + (ar(3) * 2) + (ar(4) * 3)) / CDbl(ar(5))
                         LgStats = LgStats & Td(Format(f, ".000"), 0)
 
@@ -273,8 +273,10 @@ Partial Public Class frmStats
                 ' Setting i to -1 marks success and ends the loop.
                 i = -1
             Catch deb
-                If i > 1000 Then MsgBox("Program cannot load tmp.htm file at this time.")
-                Exit Do
+                If i > 1000 Then
+                    MsgBox("Program cannot load tmp.htm file at this time.")
+                    Exit Do
+                End If
             End Try
         Loop Until i > 1000 Or i = -1
         TabControl1.SelectedTab = TabControl1.TabPages(0)

@@ -275,8 +275,10 @@ Partial Public Class frmStats
                 WebBrowser1.BringToFront()
                 Team = -1
             Catch ex As Exception ' General Catch
-                If Team > 1000 Then MsgBox("Program cannot load tmp.htm file at this time.")
-                Exit Do
+                If Team > 1000 Then
+                    MsgBox("Program cannot load tmp.htm file at this time.")
+                    Exit Do
+                End If
             End Try
         Loop Until Team > 1000 Or Team = -1
         TabControl1.SelectedTab = TabControl1.TabPages(0)
@@ -404,8 +406,10 @@ Partial Public Class frmStats
                 WebBrowser1.BringToFront()
                 Team = -1
             Catch ex As Exception ' General Catch
-                If Team > 1000 Then MsgBox("Program cannot load tmp.htm file at this time.")
-                Exit Do
+                If Team > 1000 Then
+                    MsgBox("Program cannot load tmp.htm file at this time.")
+                    Exit Do
+                End If
             End Try
         Loop Until Team > 1000 Or Team = -1
         TabControl1.SelectedTab = TabControl1.TabPages(0)

@@ -107,6 +107,10 @@ Partial Public Class frmStats
 
         ToolStripProgressBar1.Value = 0
 
+        If TeamCurrentRecord = 0 Then
+            TeamCurrentRecord = Home
+        End If
+
         ' Team positions run from 1 to 80, both in the league file and in TeamNames.
         For t = 1 To 80
 
@@ -122,14 +126,9 @@ Partial Public Class frmStats
             lstTeamsExtracted.Items.Add(TeamNames(t))
         Next
 
-        ' These boxes are filled before the Home fallback below. When TeamCurrentRecord is 0 they
-        ' show blank.
+        ' These boxes are filled after the Home fallback above.
         tbCboTeams.Text = TeamDesc(0)
         tbTxtTeamName.Text = TeamDesc(0)
-
-        If TeamCurrentRecord = 0 Then
-            TeamCurrentRecord = Home
-        End If
 
         ' The lists are filled after TeamCurrentRecord has been given a team.
         Call PopulatePlayerList()

@@ -23,7 +23,7 @@ Partial Module stuff
             Select Case sGVers
                 Case "0.0"
                     xmlRoot.AppendChild(xmlStats.CreateElement("GAMEDATE"))
-                    xmlRoot.ChildNodes(0).InnerText = sGDate
+                    xmlRoot.LastChild.InnerText = sGDate
                     SaveStats()
 
                     xmlRoot = xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE")

@@ -78,10 +78,10 @@ Partial Module stuff
             If CurrentRecordNum <> 1 Then
                 ' s(1) is read as yyyymmdd, e.g. "20240415" becomes 04/15/2024.
                 Dim dd As Date = CDate("#" & Mid(s(1), 5, 2) & "/" & Mid(s(1), 7, 2) & "/" & Mid(s(1), 1, 4) & "#")
+                SchedCurrentRecord = 0
                 For Counter = 1 To 365
                     If xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[" & Counter & "]").Attributes.GetNamedItem("THISDATE").InnerText.Trim = dd Then
-                        ' If no day matches, SchedCurrentRecord keeps its value from the previous
-                        ' record.
+                        ' If no day matches, SchedCurrentRecord stays 0 and the game is not added.
                         SchedCurrentRecord = Counter
                         Exit For
                     End If
@@ -121,6 +121,7 @@ Partial Module stuff
                     ' The loop only runs past 50 when all 50 slots are taken.
                     If Counter > 50 Then
                         MsgBox("There are no more slots open for games on this day.")
+                        FileClose(SSNum)
                         Exit Sub
                     End If
                 End If

@@ -51,6 +51,7 @@ Partial Module stuff
             ' The ranking is built only when the group has wild-card spots, so ldrwc1 or ldrwc2 is
             ' only read under the same WildCard > 0 test.
             If (DivNum = 0 And WildCard1 > 0) Or (DivNum = 1 And WildCard2 > 0) Then
+                Array.Clear(outarray2, 0, outarray2.Length)
                 For WildCardDivTeam As Int16 = 1 To 40
                     ' Wild-card group 0 is teams 1 to 40 and group 1 is teams 41 to 80. These
                     ' match divisions 0 to 3 and 4 to 7 at ten teams each, which is why the table

@@ -30,6 +30,7 @@ Partial Module stuff
         Dim iTmRec2() As Integer
         Dim RecInt As Integer
         Dim LastPlay As Short
+        Dim AtBats As Integer
         Dim Avg As Single
         Dim PA As Integer
         Dim ar() As Integer
@@ -281,9 +282,10 @@ Partial Module stuff
 
                             ' VB's / gives a floating-point result, so nothing is truncated.
                             ' Format ".000" drops the leading zero, so 0.3127 prints as .313.
+                            AtBats = iTm1(40) - iTm1(44) - iTm1(45) - iTm1(60) - iTm1(36) + iTm1(140) - iTm1(144) - iTm1(145) - iTm1(160) - iTm1(136)
                             tls4 = tls4 & "<TD>" _
-                                            & Format((iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) + iTm1(25) + iTm1(27) + iTm1(28) + iTm1(29) + iTm1(37) + iTm1(38) + iTm1(39) + iTm1(47) + iTm1(48) + iTm1(49) _
-                                            + iTm1(111) + iTm1(112) + iTm1(113) + iTm1(114) + iTm1(115) + iTm1(116) + iTm1(117) + iTm1(118) + iTm1(119) + iTm1(123) + iTm1(125) + iTm1(127) + iTm1(128) + iTm1(129) + iTm1(137) + iTm1(138) + iTm1(139) + iTm1(147) + iTm1(148) + iTm1(149)) / (iTm1(40) - iTm1(44) - iTm1(45) - iTm1(60) - iTm1(36) + iTm1(140) - iTm1(144) - iTm1(145) - iTm1(160) - iTm1(136)), ".000") _
+                                            & Format(IIf(AtBats = 0, 0, (iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) + iTm1(25) + iTm1(27) + iTm1(28) + iTm1(29) + iTm1(37) + iTm1(38) + iTm1(39) + iTm1(47) + iTm1(48) + iTm1(49) _
+                                            + iTm1(111) + iTm1(112) + iTm1(113) + iTm1(114) + iTm1(115) + iTm1(116) + iTm1(117) + iTm1(118) + iTm1(119) + iTm1(123) + iTm1(125) + iTm1(127) + iTm1(128) + iTm1(129) + iTm1(137) + iTm1(138) + iTm1(139) + iTm1(147) + iTm1(148) + iTm1(149)) / (iTm1(40) - iTm1(44) - iTm1(45) - iTm1(60) - iTm1(36) + iTm1(140) - iTm1(144) - iTm1(145) - iTm1(160) - iTm1(136))), ".000") _
                                             & "</TD>"
 
                             ' OBP divides by slots 40+140, which is AB plus BB, HBP, SH and SF.
@@ -295,8 +297,8 @@ Partial Module stuff
 
 
                             tls4 = tls4 & "<TD>" _
-                                        & Format((iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) * 2 + iTm1(25) * 2 + iTm1(27) * 2 + iTm1(28) * 2 + iTm1(29) * 2 + iTm1(37) * 3 + iTm1(38) * 3 + iTm1(39) * 3 + iTm1(47) * 4 + iTm1(48) * 4 + iTm1(49) * 4 _
-                                        + iTm1(111) + iTm1(112) + iTm1(113) + iTm1(114) + iTm1(115) + iTm1(116) + iTm1(117) + iTm1(118) + iTm1(119) + iTm1(123) * 2 + iTm1(125) * 2 + iTm1(127) * 2 + iTm1(128) * 2 + iTm1(129) * 2 + iTm1(137) * 3 + iTm1(138) * 3 + iTm1(139) * 3 + iTm1(147) * 4 + iTm1(148) * 4 + iTm1(149) * 4) / (iTm1(40) - iTm1(44) - iTm1(45) - iTm1(60) - iTm1(36) + iTm1(140) - iTm1(144) - iTm1(145) - iTm1(160) - iTm1(136)), ".000") _
+                                        & Format(IIf(AtBats = 0, 0, (iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) * 2 + iTm1(25) * 2 + iTm1(27) * 2 + iTm1(28) * 2 + iTm1(29) * 2 + iTm1(37) * 3 + iTm1(38) * 3 + iTm1(39) * 3 + iTm1(47) * 4 + iTm1(48) * 4 + iTm1(49) * 4 _
+                                        + iTm1(111) + iTm1(112) + iTm1(113) + iTm1(114) + iTm1(115) + iTm1(116) + iTm1(117) + iTm1(118) + iTm1(119) + iTm1(123) * 2 + iTm1(125) * 2 + iTm1(127) * 2 + iTm1(128) * 2 + iTm1(129) * 2 + iTm1(137) * 3 + iTm1(138) * 3 + iTm1(139) * 3 + iTm1(147) * 4 + iTm1(148) * 4 + iTm1(149) * 4) / (iTm1(40) - iTm1(44) - iTm1(45) - iTm1(60) - iTm1(36) + iTm1(140) - iTm1(144) - iTm1(145) - iTm1(160) - iTm1(136))), ".000") _
                                         & "</TD>"
 
                             ' OPS is built from the unrounded OBP and SLG, so it is rounded only
@@ -305,7 +307,7 @@ Partial Module stuff
                             p2 = (iTm1(44) + iTm1(144) + iTm1(45) + iTm1(145) + iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) + iTm1(25) + iTm1(27) + iTm1(28) + iTm1(29) + iTm1(37) + iTm1(38) + iTm1(39) + iTm1(47) + iTm1(48) + iTm1(49) _
                                         + iTm1(111) + iTm1(112) + iTm1(113) + iTm1(114) + iTm1(115) + iTm1(116) + iTm1(117) + iTm1(118) + iTm1(119) + iTm1(123) + iTm1(125) + iTm1(127) + iTm1(128) + iTm1(129) + iTm1(137) + iTm1(138) + iTm1(139) + iTm1(147) + iTm1(148) + iTm1(149)) / (iTm1(40) + iTm1(140))
 
-                            p2 = p2 + ((iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) * 2 + iTm1(25) * 2 + iTm1(27) * 2 + iTm1(28) * 2 + iTm1(29) * 2 + iTm1(37) * 3 + iTm1(38) * 3 + iTm1(39) * 3 + iTm1(47) * 4 + iTm1(48) * 4 + iTm1(49) * 4 _
+                            p2 = p2 + IIf(AtBats = 0, 0, (iTm1(11) + iTm1(12) + iTm1(13) + iTm1(14) + iTm1(15) + iTm1(16) + iTm1(17) + iTm1(18) + iTm1(19) + iTm1(23) * 2 + iTm1(25) * 2 + iTm1(27) * 2 + iTm1(28) * 2 + iTm1(29) * 2 + iTm1(37) * 3 + iTm1(38) * 3 + iTm1(39) * 3 + iTm1(47) * 4 + iTm1(48) * 4 + iTm1(49) * 4 _
                                         + iTm1(111) + iTm1(112) + iTm1(113) + iTm1(114) + iTm1(115) + iTm1(116) + iTm1(117) + iTm1(118) + iTm1(119) + iTm1(123) * 2 + iTm1(125) * 2 + iTm1(127) * 2 + iTm1(128) * 2 + iTm1(129) * 2 + iTm1(137) * 3 + iTm1(138) * 3 + iTm1(139) * 3 + iTm1(147) * 4 + iTm1(148) * 4 + iTm1(149) * 4) / (iTm1(40) - iTm1(44) - iTm1(45) - iTm1(60) - iTm1(36) + iTm1(140) - iTm1(144) - iTm1(145) - iTm1(160) - iTm1(136)))
 
                             tls4 = tls4 & "<TD>" _
@@ -325,7 +327,7 @@ Partial Module stuff
         tls4 = tls4 & "  <tr>"
         tls4 = tls4 & TdCHighlightB("&nbsp;", "highlightgray", 27)
         tls4 = tls4 & "  </tr>" & vbCrLf
-        tls4 = tls4 & " <tfoot>"
+        tls4 = tls4 & " </tfoot>"
 
         tls4 = tls4 & "</table>" & vbCrLf
 
@@ -645,7 +647,7 @@ Partial Module stuff
                 tls4 = tls4 & "  <tr>"
                 tls4 = tls4 & TdCHighlightB("&nbsp;", "highlightgray", 26)
                 tls4 = tls4 & "  </tr>" & vbCrLf
-                tls4 = tls4 & " <tfoot>"
+                tls4 = tls4 & " </tfoot>"
 
                 tls4 = tls4 & "</table>" & vbCrLf
 

@@ -208,7 +208,7 @@ Partial Module stuff
 
         html = html & " <tfoot class='BIG'>"
         html = html & "  <tr>"
-        html = html & TdCHighlightB("&nbsp;", "highlightgray", 27)
+        html = html & TdCHighlightB("&nbsp;", "highlightgray", 28)
         html = html & "  </tr>" & vbCrLf
         html = html & " <tfoot>"
 
@@ -374,7 +374,7 @@ Partial Module stuff
                         ' Rows with a zero or missing IP attribute are skipped, which also keeps
                         ' the WHIP division below nonzero.
                         If Val(xmlt.GetAttribute("IP").Trim()) Then
-                            If chk3.Checked Or (Not chk3.Checked) Then
+                            If (Not chk3.Checked) Or (chk3.Checked And Val(xmlt.GetAttribute("IP").Trim()) >= pn(i)) Then
                                 html = html & "  <TR>"
                                 html = html & TdLeft(xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & SN & "]").Attributes("last").InnerText.Trim() + ", " + Mid(xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & SN & "]").Attributes("first").InnerText.Trim(), 1, 1) + ".", 3)
                                 html = html & "<TD>" + TeamInitials(i) + "</TD>"
@@ -404,10 +404,11 @@ Partial Module stuff
                                 ' (H + BB + HB) / (HTT(5) + BB + HB). For example, with 40, 10 and
                                 ' 2 over a base of 150, the result is 52 / 162 = 0.321.
                                 html = html & "<TD>" + Format((HTT(1) + HTT(8) + HTT(10)) / (OBA + HTT(8) + HTT(10)), "0.000") + "</TD>"
-                                ' Val reads the IP text as a decimal, so "45.2" divides as 45.2.
-                                ip = Val(xmlt.GetAttribute("IP").Trim())
-                                ' WHIP here is HTT(5) plus walks, divided by the stored IP.
-                                tpa = (HTT(5) + HTT(8))
+                                ' The digit after the point in the IP text counts outs, so "45.2" divides as 45 2/3.
+                                ip = Int(Val(xmlt.GetAttribute("IP").Trim()))
+                                ip = ip + Math.Round((Val(xmlt.GetAttribute("IP").Trim()) - ip) * 10) / 3
+                                ' WHIP here is hits plus walks, divided by the innings.
+                                tpa = (HTT(1) + HTT(8))
                                 html = html & "<TD>" + Format(tpa / ip, "0.00") + "</TD>"
                                 ' ERA is the stored figure reformatted, not recomputed from ER.
                                 html = html & "<TD>" + Format(Val(xmlt.GetAttribute("ERA").Trim()), "0.00") + "</TD>"

@@ -65,9 +65,6 @@ Partial Module stuff
         PB.Maximum = 200
 
         ' The sortable class is what sorttable.js looks for to make the columns clickable.
-        HTML = HTML & "<table class='sortable' width='95%'>" & vbNewLine
-        HTML = HTML & "<thead>" & vbNewLine
-        HTML = HTML & "<tr>" & vbNewLine
 
         'col header
 
@@ -214,13 +211,13 @@ Partial Module stuff
                                     ' OBP puts walks, HBP and hits over AB(240) itself, not over
                                     ' the reduced at-bat count. For example, (3 + 1 + 7) / 30 =
                                     ' .367.
-                                    a = Format((AB(244) + AB(245) + AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) + AB(225) + AB(227) + AB(228) + AB(229) + AB(237) + AB(238) + AB(239) + AB(247) + AB(248) + AB(249)) / AB(240), ".000")
+                                    a = Format((AB(244) + AB(245) + AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) + AB(225) + AB(227) + AB(228) + AB(229) + AB(233) + AB(235) + AB(237) + AB(238) + AB(239) + AB(247) + AB(248) + AB(249)) / AB(240), ".000")
 
                                     HTML = HTML & "<TD>" & a & "</TD>"
                                     ' SLG weights bases 1, 2, 3 and 4 over the same at bats as
                                     ' AVG. For example, 4 singles, 2 doubles and 1 HR give (4 + 4
                                     ' + 4) / 24 = .500.
-                                    a = Format((AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) * 2 + AB(225) * 2 + AB(227) * 2 + AB(228) * 2 + AB(229) * 2 + AB(237) * 3 + AB(238) * 3 + AB(239) * 3 + AB(247) * 4 + AB(248) * 4 + AB(249) * 4) / (AB(240) - AB(244) - AB(245) - AB(260) - AB(236)), ".000")
+                                    a = Format((AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) * 2 + AB(225) * 2 + AB(227) * 2 + AB(228) * 2 + AB(229) * 2 + AB(233) * 3 + AB(235) * 3 + AB(237) * 3 + AB(238) * 3 + AB(239) * 3 + AB(247) * 4 + AB(248) * 4 + AB(249) * 4) / (AB(240) - AB(244) - AB(245) - AB(260) - AB(236)), ".000")
                                     HTML = HTML & "<TD>" & a & "</TD>"
                                     HTML = HTML & "  </TR>" & vbNewLine
 
@@ -253,10 +250,10 @@ Partial Module stuff
                                     'avg
                                     HTML = HTML & "<TD>" & a & "</TD>"
 
-                                    a = Format((AB(344) + AB(345) + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) + AB(325) + AB(327) + AB(328) + AB(329) + AB(337) + AB(338) + AB(339) + AB(347) + AB(348) + AB(349)) / AB(340), ".000")
+                                    a = Format((AB(344) + AB(345) + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) + AB(325) + AB(327) + AB(328) + AB(329) + AB(333) + AB(335) + AB(337) + AB(338) + AB(339) + AB(347) + AB(348) + AB(349)) / AB(340), ".000")
 
                                     HTML = HTML & "<TD>" & a & "</TD>"
-                                    a = Format((AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) * 2 + AB(325) * 2 + AB(327) * 2 + AB(328) * 2 + AB(329) * 2 + AB(337) * 3 + AB(338) * 3 + AB(339) * 3 + AB(347) * 4 + AB(348) * 4 + AB(349) * 4) / (AB(340) - AB(344) - AB(345) - AB(360) - AB(336)), ".000")
+                                    a = Format((AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) * 2 + AB(325) * 2 + AB(327) * 2 + AB(328) * 2 + AB(329) * 2 + AB(333) * 3 + AB(335) * 3 + AB(337) * 3 + AB(338) * 3 + AB(339) * 3 + AB(347) * 4 + AB(348) * 4 + AB(349) * 4) / (AB(340) - AB(344) - AB(345) - AB(360) - AB(336)), ".000")
                                     HTML = HTML & "<TD>" & a & "</TD>"
 
                                     HTML = HTML & "  </TR>" & vbNewLine
@@ -304,11 +301,11 @@ Partial Module stuff
 
                                     ' The combined OBP denominator is AB(240) + AB(340), matching
                                     ' the per-split OBP rows.
-                                    a = Format((AB(244) + AB(245) + AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) + AB(225) + AB(227) + AB(228) + AB(229) + AB(237) + AB(238) + AB(239) + AB(247) + AB(248) + AB(249) + AB(344) + AB(345) + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) + AB(325) + AB(327) + AB(328) + AB(329) + AB(337) + AB(338) + AB(339) + AB(347) + AB(348) + AB(349)) / (AB(240) + AB(340)), ".000")
+                                    a = Format((AB(244) + AB(245) + AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) + AB(225) + AB(227) + AB(228) + AB(229) + AB(233) + AB(235) + AB(237) + AB(238) + AB(239) + AB(247) + AB(248) + AB(249) + AB(344) + AB(345) + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) + AB(325) + AB(327) + AB(328) + AB(329) + AB(333) + AB(335) + AB(337) + AB(338) + AB(339) + AB(347) + AB(348) + AB(349)) / (AB(240) + AB(340)), ".000")
 
                                     HTML = HTML & TdCHighlightB(a, "whitesmoke", 0)
 
-                                    a = Format((AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) * 2 + AB(225) * 2 + AB(227) * 2 + AB(228) * 2 + AB(229) * 2 + AB(237) * 3 + AB(238) * 3 + AB(239) * 3 + AB(247) * 4 + AB(248) * 4 + AB(249) * 4 + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) * 2 + AB(325) * 2 + AB(327) * 2 + AB(328) * 2 + AB(329) * 2 + AB(337) * 3 + AB(338) * 3 + AB(339) * 3 + AB(347) * 4 + AB(348) * 4 + AB(349) * 4) / (AB(240) - AB(244) - AB(245) - AB(260) - AB(236) + AB(340) - AB(344) - AB(345) - AB(360) - AB(336)), ".000")
+                                    a = Format((AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) * 2 + AB(225) * 2 + AB(227) * 2 + AB(228) * 2 + AB(229) * 2 + AB(233) * 3 + AB(235) * 3 + AB(237) * 3 + AB(238) * 3 + AB(239) * 3 + AB(247) * 4 + AB(248) * 4 + AB(249) * 4 + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) * 2 + AB(325) * 2 + AB(327) * 2 + AB(328) * 2 + AB(329) * 2 + AB(333) * 3 + AB(335) * 3 + AB(337) * 3 + AB(338) * 3 + AB(339) * 3 + AB(347) * 4 + AB(348) * 4 + AB(349) * 4) / (AB(240) - AB(244) - AB(245) - AB(260) - AB(236) + AB(340) - AB(344) - AB(345) - AB(360) - AB(336)), ".000")
 
 
                                     HTML = HTML & TdCHighlightB(a, "whitesmoke", 0)
@@ -363,11 +360,11 @@ Partial Module stuff
                                     'avg
                                     HTML = HTML & "<TD>" & a & "</TD>"
 
-                                    a = Format((AB(244) + AB(245) + AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) + AB(225) + AB(227) + AB(228) + AB(229) + AB(237) + AB(238) + AB(239) + AB(247) + AB(248) + AB(249)) / AB(240), ".000")
+                                    a = Format((AB(244) + AB(245) + AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) + AB(225) + AB(227) + AB(228) + AB(229) + AB(233) + AB(235) + AB(237) + AB(238) + AB(239) + AB(247) + AB(248) + AB(249)) / AB(240), ".000")
 
                                     HTML = HTML & "<TD>" & a & "</TD>"
 
-                                    a = Format((AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) * 2 + AB(225) * 2 + AB(227) * 2 + AB(228) * 2 + AB(229) * 2 + AB(237) * 3 + AB(238) * 3 + AB(239) * 3 + AB(247) * 4 + AB(248) * 4 + AB(249) * 4) / (AB(240) - AB(244) - AB(245) - AB(260) - AB(236)), ".000")
+                                    a = Format((AB(211) + AB(212) + AB(213) + AB(214) + AB(215) + AB(216) + AB(217) + AB(218) + AB(219) + AB(223) * 2 + AB(225) * 2 + AB(227) * 2 + AB(228) * 2 + AB(229) * 2 + AB(233) * 3 + AB(235) * 3 + AB(237) * 3 + AB(238) * 3 + AB(239) * 3 + AB(247) * 4 + AB(248) * 4 + AB(249) * 4) / (AB(240) - AB(244) - AB(245) - AB(260) - AB(236)), ".000")
 
                                     HTML = HTML & "<TD>" & a & "</TD>"
 
@@ -406,10 +403,10 @@ Partial Module stuff
                                     'avg
                                     HTML = HTML & "<TD>" & a & "</TD>"
 
-                                    a = Format((AB(344) + AB(345) + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) + AB(325) + AB(327) + AB(328) + AB(329) + AB(337) + AB(338) + AB(339) + AB(347) + AB(348) + AB(349)) / AB(340), ".000")
+                                    a = Format((AB(344) + AB(345) + AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) + AB(325) + AB(327) + AB(328) + AB(329) + AB(333) + AB(335) + AB(337) + AB(338) + AB(339) + AB(347) + AB(348) + AB(349)) / AB(340), ".000")
 
                                     HTML = HTML & "<TD>" & a & "</TD>"
-                                    a = Format((AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) * 2 + AB(325) * 2 + AB(327) * 2 + AB(328) * 2 + AB(329) * 2 + AB(337) * 3 + AB(338) * 3 + AB(339) * 3 + AB(347) * 4 + AB(348) * 4 + AB(349) * 4) / (AB(340) - AB(344) - AB(345) - AB(360) - AB(336)), ".000")
+                                    a = Format((AB(311) + AB(312) + AB(313) + AB(314) + AB(315) + AB(316) + AB(317) + AB(318) + AB(319) + AB(323) * 2 + AB(325) * 2 + AB(327) * 2 + AB(328) * 2 + AB(329) * 2 + AB(333) * 3 + AB(335) * 3 + AB(337) * 3 + AB(338) * 3 + AB(339) * 3 + AB(347) * 4 + AB(348) * 4 + AB(349) * 4) / (AB(340) - AB(344) - AB(345) - AB(360) - AB(336)), ".000")
                                     HTML = HTML & "<TD>" & a & "</TD>"
                                     HTML = HTML & "  </TR>" & vbNewLine
                                 End If
@@ -431,7 +428,7 @@ Partial Module stuff
         HTML = HTML & TdCHighlightB("&nbsp;", "highlightgray", 23)
         HTML = HTML & "  </tr>" & vbNewLine
 
-        HTML = HTML & " <tfoot>"
+        HTML = HTML & " </tfoot>"
 
         HTML = HTML & "</table>" & vbNewLine
 

@@ -207,7 +207,7 @@ Partial Module stuff
                     htmlout = htmlout & TdCHighlightB(Format(((Val(TildaParser(xn5.InnerText.Trim(), 0, 1)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 1))) / (Val(TildaParser(xn5.InnerText.Trim(), 0, 5)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 5)))), ".000"), "whitesmoke", 1)
                     ' Despite its name, sumOBP holds slugging, total bases over AB, and it fills
                     ' the SLG column. Example: 27 total bases in 80 AB gives .338.
-                    sumOBP = (Val(TildaParser(xn5.InnerText.Trim(), 0, 1)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 1)) + Val(TildaParser(xn5.InnerText.Trim(), 0, 2)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 2)) + Val(TildaParser(xn5.InnerText.Trim(), 0, 3)) * 2 + Val(TildaParser(xn6.InnerText.Trim(), 0, 3)) * 2 + Val(TildaParser(xn5.InnerText.Trim(), 0, 4)) * 3 + Val(TildaParser(xn6.InnerText.Trim(), 0, 4) * 3)) / (Val(TildaParser(xn5.InnerText.Trim(), 0, 5)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 5)))
+                    sumOBP = (Val(TildaParser(xn5.InnerText.Trim(), 0, 1)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 1)) + Val(TildaParser(xn5.InnerText.Trim(), 0, 2)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 2)) + Val(TildaParser(xn5.InnerText.Trim(), 0, 3)) * 2 + Val(TildaParser(xn6.InnerText.Trim(), 0, 3)) * 2 + Val(TildaParser(xn5.InnerText.Trim(), 0, 4)) * 3 + Val(TildaParser(xn6.InnerText.Trim(), 0, 4)) * 3) / (Val(TildaParser(xn5.InnerText.Trim(), 0, 5)) + Val(TildaParser(xn6.InnerText.Trim(), 0, 5)))
                     ' Despite its name, sumDB holds on-base percentage, (H + BB + HBP) / (AB + BB
                     ' + HBP + SF), and it fills the OBP column. Example: 16 H, 8 BB, 1 HBP, 80 AB
                     ' and 2 SF give 25/91 = .275.

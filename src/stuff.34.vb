@@ -358,7 +358,7 @@ Partial Module stuff
         gnit = 0
 
         ' gnit is reused as an attempt counter, with -1 meaning the write succeeded. After 11
-        ' failed attempts the loop gives up without reporting anything.
+        ' failed attempts the loop gives up and shows the last error.
         Do
             gnit = gnit + 1
             Try
@@ -376,8 +376,13 @@ Partial Module stuff
                 gnit = -1
             Catch E2
                 gnit = gnit
+                System.Threading.Thread.Sleep(100)
             End Try
         Loop Until gnit = -1 Or gnit > 10
+
+        If gnit <> -1 Then
+            MsgBox("Could not write " & Application.StartupPath & "\tmp.htm: " & e2.Message, MsgBoxStyle.Exclamation)
+        End If
 
         pb.Value = 0
 

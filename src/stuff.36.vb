@@ -399,9 +399,9 @@ Partial Module stuff
                                     HTML4 += "</tr>"
                                 Next
                             Next
-                        End If
 
-                        HTML4 += "</table>" & vbCrLf
+                            HTML4 += "</table>" & vbCrLf
+                        End If
                     End If
                 Next
             End If

@@ -139,14 +139,14 @@ Partial Module stuff
         ' The game is skipped unless at least one of its two teams is selected in Tm. If the
         ' team read failed, HV and HT stay 0.
         If Tm(HV) = False And Tm(HT) = False Then Exit Sub
-        TmGames(HV) += 1
-        TmGames(HT) += 1
 
         If xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE").Attributes("name").InnerText.Trim <>
         xmlStats.SelectSingleNode("/STATSDATA/LEAGUENAME").InnerText.Trim Then
             MsgBox("This game was not played with league " & xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE").Attributes("name").InnerText.Trim & " teams.")
             Exit Sub
         End If
+        TmGames(HV) += 1
+        TmGames(HT) += 1
 
         i = 0
         StatsFile = GameStatsFile

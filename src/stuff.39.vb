@@ -89,7 +89,7 @@ Partial Module stuff
                 ' attempts, and the report is not shown.
                 i = -1
             Catch ex As Exception
-                i = i
+                If i > 10 Then MessageBox.Show(ex.Message)
             End Try
             'Critical file processing: need to make sure that the file can be written before progress on
         Loop Until i = -1 Or i > 10

@@ -122,7 +122,7 @@ Partial Module stuff
 
         HTMLpage = _
 HTMLpage & _
-"<H4 ALIGN=""right"">" & VisInit_u & " " & TmpScrRunMtc(0).ToString.Trim & " at " & HmInit_u & " " & TmpScrRunMtc(1).ToString.Trim & _
+"<H4 ALIGN=""right"">" & VisInit_u & " " & TmpScrRunMtc(0).ToString.Trim & " at " & HmInit_u & " " & TmpScrRunMtc(1).ToString.Trim & " " & _
 xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCrLf
 
         ' grab all play events into their respective holding areas
@@ -397,6 +397,9 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
                 Select Case inn
                     Case 0
                         Array.Copy(CurPn, CurTm, 1000)
+                        For j8 = 1 To 1000
+                            RsTxt(j8) = StrtTxt
+                        Next
                     Case 1
                         Array.Copy(CurNm, CurTm, 1000)
                         Array.Copy(CurPn, RsTxt, 1000)
@@ -646,11 +649,11 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
                                 Case 0
                                     ' The presence and non-empty text of sendRunnerSafeOut are
                                     ' tested on this play. The runner and his safe or out text are
-                                    ' read from the previous play's MATCHUPWINNER.
+                                    ' read from this play's MATCHUPWINNER as well.
                                     If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut") IsNot Nothing Then
                                         If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut").InnerText.Trim <> "" Then
-                                            IntCrsChk = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/MATCHUPWINNER").Attributes("sendRunner").InnerText.Trim)
-                                            SltA_u = "Run-" & ExtractLastName(IntCrsChk) & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut").InnerText.Trim
+                                            IntCrsChk = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/MATCHUPWINNER").Attributes("sendRunner").InnerText.Trim)
+                                            SltA_u = "Run-" & ExtractLastName(IntCrsChk) & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut").InnerText.Trim
                                             SltA_u = SltA_u & " vs " & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/MATCHUPWINNER").Attributes("matchup").InnerText.Trim
                                         Else
                                             SltA_u = SltA_u

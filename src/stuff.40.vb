@@ -279,8 +279,8 @@ Partial Module stuff
 
                     'WHIP
                     tpi = PlayerStats2(nn, 70) / 3
-                    ' Baserunners for WHIP: columns 44 and 30 plus the same hit columns as H.
-                    tpapa = PlayerStats2(nn, 44) + PlayerStats2(nn, 30) + PlayerStats2(nn, 11) + PlayerStats2(nn, 12) + PlayerStats2(nn, 13) + PlayerStats2(nn, 14) + PlayerStats2(nn, 15) + PlayerStats2(nn, 16) + PlayerStats2(nn, 17) + PlayerStats2(nn, 18) + PlayerStats2(nn, 19) + PlayerStats2(nn, 23) + PlayerStats2(nn, 25) + PlayerStats2(nn, 27) + PlayerStats2(nn, 28) + PlayerStats2(nn, 29) + PlayerStats2(nn, 33) + PlayerStats2(nn, 35) + PlayerStats2(nn, 37) + PlayerStats2(nn, 38) + PlayerStats2(nn, 39) + PlayerStats2(nn, 47) + PlayerStats2(nn, 48) + PlayerStats2(nn, 49)
+                    ' Baserunners for WHIP: column 44 plus the same hit columns as H.
+                    tpapa = PlayerStats2(nn, 44) + PlayerStats2(nn, 11) + PlayerStats2(nn, 12) + PlayerStats2(nn, 13) + PlayerStats2(nn, 14) + PlayerStats2(nn, 15) + PlayerStats2(nn, 16) + PlayerStats2(nn, 17) + PlayerStats2(nn, 18) + PlayerStats2(nn, 19) + PlayerStats2(nn, 23) + PlayerStats2(nn, 25) + PlayerStats2(nn, 27) + PlayerStats2(nn, 28) + PlayerStats2(nn, 29) + PlayerStats2(nn, 33) + PlayerStats2(nn, 35) + PlayerStats2(nn, 37) + PlayerStats2(nn, 38) + PlayerStats2(nn, 39) + PlayerStats2(nn, 47) + PlayerStats2(nn, 48) + PlayerStats2(nn, 49)
                     ' Innings here is the true fraction from line above (20 outs = 6.667). For
                     ' example, 30 baserunners over 60 outs gives 30 / 20 = 1.50. ERA below is ER /
                     ' innings * 9; for example, 5 ER over 60 outs gives 5 / 20 * 9 = 2.25.
@@ -327,7 +327,7 @@ Partial Module stuff
             fi = fi & TdCHighlightB(Format((PTA(11) + PTA(12) + PTA(13) + PTA(14) + PTA(15) + PTA(16) + PTA(17) + PTA(18) + PTA(19) + PTA(23) + PTA(25) + PTA(27) + PTA(28) + PTA(29) + PTA(33) + PTA(35) + PTA(37) + PTA(38) + PTA(39) + PTA(47) + PTA(48) + PTA(49)) / tpa, "0.000"), "highlightgray")
 
             tpi = PTA(70) / 3
-            tpapa = PTA(44) + PTA(30) + PTA(11) + PTA(12) + PTA(13) + PTA(14) + PTA(15) + PTA(16) + PTA(17) + PTA(18) + PTA(19) + PTA(23) + PTA(25) + PTA(27) + PTA(28) + PTA(29) + PTA(33) + PTA(35) + PTA(37) + PTA(38) + PTA(39) + PTA(47) + PTA(48) + PTA(49)
+            tpapa = PTA(44) + PTA(11) + PTA(12) + PTA(13) + PTA(14) + PTA(15) + PTA(16) + PTA(17) + PTA(18) + PTA(19) + PTA(23) + PTA(25) + PTA(27) + PTA(28) + PTA(29) + PTA(33) + PTA(35) + PTA(37) + PTA(38) + PTA(39) + PTA(47) + PTA(48) + PTA(49)
             fi = fi & TdCHighlightB(Format(tpapa / tpi, "0.00"), "highlightgray")
 
             ' Team ERA comes from the summed earned runs and summed outs, not from averaging the

@@ -202,6 +202,7 @@ Partial Module stuff
         LineBuf = LineBuf & CSV("d10z")
         LineBuf = LineBuf & CSV("d20z")
         LineBuf = LineBuf & CSV("d6z")
+        LineBuf = LineBuf & CSV("Sent Runners")
 
         'FIELDING
         ' (1)batter (2)pitcher (3)od (4)dd
@@ -567,7 +568,7 @@ Partial Module stuff
                                             ' sendRunner. The safe/out text and the matchup come
                                             ' from the current record.
                                             errors = CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/MATCHUPWINNER").Attributes("sendRunner").InnerText.Trim))
-                                            outPitchbyPitch = "RN-" & ExtractLastName(errors) & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut").InnerText.Trim
+                                            outPitchbyPitch = "RN-" & ExtractLastName(errors) & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows) & "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut").InnerText.Trim
                                             outPitchbyPitch &= " vs " & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows) & "]/MATCHUPWINNER").Attributes("matchup").InnerText.Trim
                                         Else
                                             outPitchbyPitch &= ""

@@ -585,12 +585,12 @@ Partial Module stuff
                     teamStats2(LineupTeamIndex, LastPlay) += teamStats3(LastPlay)
                 Next
 
-                ' Slot k produces output when either team has a k-th pitcher. The visitor side
-                ' opens the row and the home side closes it.
+                ' Slot k produces output when either team has a k-th pitcher. Each side opens
+                ' and closes its own row.
                 If player(1, LineupEntryCNT) <> 0 Or player(2, LineupEntryCNT) <> 0 Then
-                    If LineupTeamIndex = 1 Then boxText(LineupTeamIndex) += "<tr>" & vbCrLf
+                    boxText(LineupTeamIndex) += "<tr>" & vbCrLf
                     If ArrayNumber <> 0 Then boxText(LineupTeamIndex) += XLSPitcherStatsConstructorMini(LineupTeamIndex, ArrayNumber, Won, caughtstealing, Lost, bbt, teamStats3)
-                    If LineupTeamIndex = 2 Then boxText(LineupTeamIndex) += "</tr>" & vbCrLf
+                    boxText(LineupTeamIndex) += "</tr>" & vbCrLf
                 End If
 
             Next LineupTeamIndex

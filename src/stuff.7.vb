@@ -277,7 +277,6 @@ Partial Module stuff
                 PlayerStats(0) += (Td(plactivity2(31).ToString, 0))
                 PlayerStats(0) += (Td((plactivity2(11) + plactivity2(12) + plactivity2(13) + plactivity2(14) + plactivity2(15) + plactivity2(16) + plactivity2(17) + plactivity2(18) + plactivity2(19) + plactivity2(23) + plactivity2(25) + plactivity2(27) + plactivity2(28) + plactivity2(29) + plactivity2(33) + plactivity2(35) + plactivity2(37) + plactivity2(38) + plactivity2(39) + plactivity2(47) + plactivity2(48) + plactivity2(49)).ToString, 0))
                 tli(1) = plactivity2(10)
-                PlayerStats(0) += (Td(plactivity2(10).ToString, 0)) & "</tr>" & vbNewLine
                 ' Example: 8 hits, index 44 of 3, an E figure of 1, 4 runs and index 61 of 1 give
                 ' 8 + 3 + 1 - 4 - 1 = 7. Runs here come from FindScore, not from the count in
                 ' index 31.
@@ -290,12 +289,14 @@ Partial Module stuff
                 ' always prints.
                 ExtraStats(1, 10) = ygot(0)
             Else
+                PlayerStats(0) += (Td(plactivity2(10).ToString, 0)) & "</tr>" & vbNewLine
                 PlayerStats(0) += ("<tr>" & vbNewLine & ThLeft(HTeams, 3, 0, "left"))
                 For j = 1 To Innings
                     PlayerStats(0) += (Td(TildaParser(xmlStats.SelectSingleNode("/STATSDATA/SCORE/HOM").InnerText.Trim, 50, j), 0))
                 Next
                 PlayerStats(0) += (Td(plactivity2(31).ToString, 0))
                 PlayerStats(0) += (Td((plactivity2(11) + plactivity2(12) + plactivity2(13) + plactivity2(14) + plactivity2(15) + plactivity2(16) + plactivity2(17) + plactivity2(18) + plactivity2(19) + plactivity2(23) + plactivity2(25) + plactivity2(27) + plactivity2(28) + plactivity2(29) + plactivity2(33) + plactivity2(35) + plactivity2(37) + plactivity2(38) + plactivity2(39) + plactivity2(47) + plactivity2(48) + plactivity2(49)).ToString, 0))
+                tli(0) = plactivity2(10)
                 PlayerStats(0) += (Td(tli(1).ToString, 0))
                 ygot(1) = (plactivity2(11) + plactivity2(12) + plactivity2(13) + plactivity2(14) + plactivity2(15) + plactivity2(16) + plactivity2(17) + plactivity2(18) + plactivity2(19) + plactivity2(23) + plactivity2(25) + plactivity2(27) + plactivity2(28) + plactivity2(29) + plactivity2(33) + plactivity2(35) + plactivity2(37) + plactivity2(38) + plactivity2(39) + plactivity2(47) + plactivity2(48) + plactivity2(49))
                 ygot(1) += plactivity2(44)

@@ -196,9 +196,9 @@ Partial Module stuff
                                     Next
                                 End If
                                 If y = 0 Then C(p, 100 + s) += 1 'For AB If Out
-                                ' When field 0 equals s, C(p, 90 + s) is raised here as well as by
-                                ' the nonzero check above.
-                                If y = 0 Then C(p, 90 + s) += 1 'For AB If Out
+                                ' When field 0 equals s and both are zero, C(p, 90 + s) is raised
+                                ' here, since the nonzero check above does not raise it.
+                                If y = 0 And s = 0 Then C(p, 90 + s) += 1 'For AB If Out
                                 If y >= 1 And y <= 9 Then C(p, 200 + s) += 1 'Offense for TH and RH so AB-H, AB-2B, AB-3B, or H
                                 If y = 10 Then
                                     C(p, 300 + s) += 1

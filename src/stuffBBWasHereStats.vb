@@ -32,7 +32,9 @@ Partial Module stuff
                 ndE = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]/TOTAL")
                 ndE.InnerText = MyStringStats
             End If
-            Renamed = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]").Attributes("team").InnerText.Trim
+            ndE2 = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]")
+            Renamed = "0"
+            If ndE2.HasAttribute("team") Then Renamed = ndE2.GetAttribute("team").Trim
             ' A team of "0" or an empty ThisTeam skips the per-team block. Only TOTAL is written
             ' and Statz2 is ignored.
             If Not (Renamed = "0") And Not (ThisTeam = "") Then 'this stuff is for doing the for team stats here.  (by team statistics for each team the player has played for).  
@@ -146,8 +148,10 @@ Partial Module stuff
             Total = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/TEAMDATA/TEAM[" & p & "]/STATS").InnerText.Trim
         Else
             ndE = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]")
+            Renamed = "0"
             If ndE.HasAttribute("team") = True Then
                 Renamed = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]").Attributes("team").InnerText.Trim
+            End If
                 ndE = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]/TOTAL")
                 If ndE Is Nothing Then
                     ndE = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & p & "]")
@@ -189,7 +193,6 @@ Partial Module stuff
                         End If
                     End If
                 End If
-            End If
         End If
         tempi = 0
         Finished = -1

@@ -746,7 +746,7 @@ Partial Module stuff
                                             xmlStats.SelectSingleNode(
                                                 "/STATSDATA/PLAYDATA[" & playid & "]/SCORERS3").InnerText.Trim())),
                                     GuestColor, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS3").InnerText.Trim()) Then
+                ElseIf playid > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS3").InnerText.Trim()) Then
                     HTMLTable = HTMLTable &
                                 TdCHighlightB(
                                     ExtractLastName(
@@ -767,7 +767,7 @@ Partial Module stuff
                                             xmlStats.SelectSingleNode(
                                                 "/STATSDATA/PLAYDATA[" & playid & "]/SCORERS2").InnerText.Trim())),
                                     GuestColor, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS2").InnerText.Trim()) Then
+                ElseIf playid > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS2").InnerText.Trim()) Then
                     HTMLTable = HTMLTable &
                                 TdCHighlightB(
                                     ExtractLastName(
@@ -788,7 +788,7 @@ Partial Module stuff
                                             xmlStats.SelectSingleNode(
                                                 "/STATSDATA/PLAYDATA[" & playid & "]/SCORERS1").InnerText.Trim())),
                                     GuestColor, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS1").InnerText.Trim()) Then
+                ElseIf playid > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS1").InnerText.Trim()) Then
                     HTMLTable = HTMLTable &
                                 TdCHighlightB(
                                     ExtractLastName(
@@ -809,7 +809,7 @@ Partial Module stuff
                                             xmlStats.SelectSingleNode(
                                                 "/STATSDATA/PLAYDATA[" & playid & "]/SCORERS0").InnerText.Trim())),
                                     GuestColor, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS0").InnerText.Trim()) Then
+                ElseIf playid > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/SCORERS0").InnerText.Trim()) Then
                     HTMLTable = HTMLTable &
                                 TdCHighlightB(
                                     ExtractLastName(
@@ -841,12 +841,17 @@ Partial Module stuff
                             outs = Val(TildaParser(PrevPlay(playid), 70, 34))
                             Select Case outs
                                 Case 0
-                                    ' The attribute is checked on this play. The runner and the
+                                    ' The attribute is checked on this play, and the runner
+                                    ' attributes on the previous one. The runner and the
                                     ' safe/out text are read from the previous play's
                                     ' MATCHUPWINNER node, and the matchup from this one.
                                     If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/MATCHUPWINNER").
                                         Attributes(
-                                            "sendRunnerSafeOut") IsNot Nothing Then
+                                            "sendRunnerSafeOut") IsNot Nothing AndAlso playid > 1 AndAlso
+                                        xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/MATCHUPWINNER").
+                                        Attributes("sendRunner") IsNot Nothing AndAlso
+                                        xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid - 1 & "]/MATCHUPWINNER").
+                                        Attributes("sendRunnerSafeOut") IsNot Nothing Then
                                         If _
                                             xmlStats.SelectSingleNode(
                                                 "/STATSDATA/PLAYDATA[" & playid & "]/MATCHUPWINNER").Attributes(

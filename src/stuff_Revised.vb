@@ -101,13 +101,13 @@ Partial Module stuff
 				intermed &= Th("RBI", 0, 0)
 				intermed &= Th("BB", 0, 0)
 				intermed &= Th("IBB", 0, 0)
-				intermed &= Th("SO", 0, 0)
 				intermed &= Th("HBP", 0, 0)
 				intermed &= Th("SH", 0, 0)
 				intermed &= Th("SF", 0, 0)
 				intermed &= Th("GDP", 0, 0)
 				intermed &= Th("SB", 0, 0)
 				intermed &= Th("CS", 0, 0)
+				intermed &= Th("LOB", 0, 0)
 				intermed &= Th("Avg", 0, 0)
 				intermed &= Th("OBP", 0, 0)
 				intermed &= Th("SLG", 0, 0)
@@ -130,13 +130,13 @@ Partial Module stuff
 				intermed &= "<TH>RBI</TH>" & vbCrLf
 				intermed &= "<TH>BB</TH>" & vbCrLf
 				intermed &= "<TH>IBB</TH>" & vbCrLf
-				intermed &= "<TH>SO</TH>" & vbCrLf
 				intermed &= "<TH>HBP</TH>" & vbCrLf
 				intermed &= "<TH>SH</TH>" & vbCrLf
 				intermed &= "<TH>SF</TH>" & vbCrLf
 				intermed &= "<TH>GDP</TH>" & vbCrLf
 				intermed &= "<TH>SB</TH>" & vbCrLf
 				intermed &= "<TH>CS</TH>" & vbCrLf
+				intermed &= "<TH>LOB</TH>" & vbCrLf
 				intermed &= "<TH>Avg</TH>" & vbCrLf
 				intermed &= "<TH>OBP</TH>" & vbCrLf
 				intermed &= "<TH>SLG</TH>" & vbCrLf
@@ -269,7 +269,7 @@ Partial Module stuff
 									w1(27) + w1(28) + w1(29) + w1(37) + (w1(38)) + (w1(39)) + w1(47) + w1(48) + _
 									w1(49)) / (w1(40) - w1(44) - w1(45) - w1(60) - w1(36)), ".000") & "</TD>"
 						'OBP
-						intermed &= "<TD>" & Format(((w1(44) + w1(45)) + w1(11) + w1(12) + w1(13) + _
+						intermed &= "<TD>" & Format(((w1(44) + w1(43)) + w1(11) + w1(12) + w1(13) + _
 									w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
 									w1(27) + w1(28) + w1(29) + w1(37) + w1(38) + w1(39) + w1(47) + w1(48) + _
 								w1(49)) / w1(40), ".000") & "</TD>"
@@ -279,7 +279,7 @@ Partial Module stuff
 									w1(25) * 2 + w1(27) * 2 + w1(28) * 2 + w1(29) * 2 + w1(37) * 3 + w1(38) * 3 + _
 											w1(39) * 3 + w1(47) * 4 + w1(48) * 4 + w1(49) * 4) / (w1(40) - w1(44) - w1(45) - w1(60) - w1(36)), ".000") & "</TD>"
 						'ops
-						t1PerGameGame = ((w1(44) + w1(45)) + w1(11) + w1(12) + w1(13) + _
+						t1PerGameGame = ((w1(44) + w1(43)) + w1(11) + w1(12) + w1(13) + _
 									w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
 									w1(27) + w1(28) + w1(29) + w1(37) + w1(38) + w1(39) + w1(47) + w1(48) + _
 									w1(49)) / w1(40)
@@ -348,7 +348,7 @@ Partial Module stuff
 									w1(127) + w1(128) + w1(129) + w1(137) + w1(138) + w1(139) + w1(147) + w1(148) + _
 									w1(149)) / (w1(140) - w1(144) - w1(145) - w1(160) - w1(136)), ".000") & "</TD>"
 						'OBP
-						intermed &= "<TD>" & Format(((w1(144) + w1(145)) + w1(111) + w1(112) + w1(113) + _
+						intermed &= "<TD>" & Format(((w1(144) + w1(143)) + w1(111) + w1(112) + w1(113) + _
 									w1(114) + w1(115) + w1(116) + w1(117) + w1(118) + w1(119) + w1(123) + w1(125) + _
 									w1(127) + w1(128) + w1(129) + w1(137) + w1(138) + w1(139) + w1(147) + w1(148) + _
 								w1(149)) / w1(140), ".000") & "</TD>"
@@ -358,7 +358,7 @@ Partial Module stuff
 									w1(125) * 2 + w1(127) * 2 + w1(128) * 2 + w1(129) * 2 + w1(137) * 3 + w1(138) * 3 + _
 											w1(139) * 3 + w1(147) * 4 + w1(148) * 4 + w1(149) * 4) / (w1(140) - w1(144) - w1(145) - w1(160) - w1(136)), ".000") & "</TD>"
 						'ops
-						t1PerGameGame = ((w1(144) + w1(145)) + w1(111) + w1(112) + w1(113) + _
+						t1PerGameGame = ((w1(144) + w1(143)) + w1(111) + w1(112) + w1(113) + _
 									w1(114) + w1(115) + w1(116) + w1(117) + w1(118) + w1(119) + w1(123) + w1(125) + _
 									w1(127) + w1(128) + w1(129) + w1(137) + w1(138) + w1(139) + w1(147) + w1(148) + _
 									w1(149)) / w1(140)
@@ -425,7 +425,7 @@ Partial Module stuff
 									w1(27) + w1(28) + w1(29) + w1(37) + (w1(38)) + (w1(39)) + w1(47) + w1(48) + _
 									w1(49)) / (w1(40) - w1(44) - w1(45) - w1(60) - w1(36)), ".000") & "</TD>"
 						'OBP
-						intermed &= "<TD>" & Format(((w1(44) + w1(45)) + w1(11) + w1(12) + w1(13) + _
+						intermed &= "<TD>" & Format(((w1(44) + w1(43)) + w1(11) + w1(12) + w1(13) + _
 									w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
 									w1(27) + w1(28) + w1(29) + w1(37) + w1(38) + w1(39) + w1(47) + w1(48) + _
 								w1(49)) / w1(40), ".000") & "</TD>"
@@ -435,7 +435,7 @@ Partial Module stuff
 									w1(25) * 2 + w1(27) * 2 + w1(28) * 2 + w1(29) * 2 + w1(37) * 3 + w1(38) * 3 + _
 											w1(39) * 3 + w1(47) * 4 + w1(48) * 4 + w1(49) * 4) / (w1(40) - w1(44) - w1(45) - w1(60) - w1(36)), ".000") & "</TD>"
 						'ops
-						t1PerGameGame = ((w1(44) + w1(45)) + w1(11) + w1(12) + w1(13) + _
+						t1PerGameGame = ((w1(44) + w1(43)) + w1(11) + w1(12) + w1(13) + _
 									w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
 									w1(27) + w1(28) + w1(29) + w1(37) + w1(38) + w1(39) + w1(47) + w1(48) + _
 									w1(49)) / w1(40)
@@ -497,7 +497,7 @@ Partial Module stuff
 									w1(127) + w1(128) + w1(129) + w1(137) + w1(138) + w1(139) + w1(147) + w1(148) + _
 									w1(149)) / (w1(140) - w1(144) - w1(145) - w1(160) - w1(136)), ".000") & "</TD>"
 						'OBP
-						intermed &= "<TD>" & Format(((w1(144) + w1(145)) + w1(111) + w1(112) + w1(113) + _
+						intermed &= "<TD>" & Format(((w1(144) + w1(143)) + w1(111) + w1(112) + w1(113) + _
 									w1(114) + w1(115) + w1(116) + w1(117) + w1(118) + w1(119) + w1(123) + w1(125) + _
 									w1(127) + w1(128) + w1(129) + w1(137) + w1(138) + w1(139) + w1(147) + w1(148) + _
 								w1(149)) / w1(140), ".000") & "</TD>"
@@ -507,7 +507,7 @@ Partial Module stuff
 									w1(125) * 2 + w1(127) * 2 + w1(128) * 2 + w1(129) * 2 + w1(137) * 3 + w1(138) * 3 + _
 											w1(139) * 3 + w1(147) * 4 + w1(148) * 4 + w1(149) * 4) / (w1(140) - w1(144) - w1(145) - w1(160) - w1(136)), ".000") & "</TD>"
 						'ops
-						t1PerGameGame = ((w1(144) + w1(145)) + w1(111) + w1(112) + w1(113) + _
+						t1PerGameGame = ((w1(144) + w1(143)) + w1(111) + w1(112) + w1(113) + _
 									w1(114) + w1(115) + w1(116) + w1(117) + w1(118) + w1(119) + w1(123) + w1(125) + _
 									w1(127) + w1(128) + w1(129) + w1(137) + w1(138) + w1(139) + w1(147) + w1(148) + _
 									w1(149)) / w1(140)
@@ -529,7 +529,7 @@ Partial Module stuff
 						'AB
 						intermed &= TdCHighlightB((w1(40) - w1(44) - w1(45) - w1(60) - w1(36) + w1(140) - w1(144) - w1(145) - w1(160) - w1(136)).ToString, "whitesmoke", 0)
 						'R
-						intermed &= TdCHighlightB(w1(31).ToString, "whitesmoke", 0)
+						intermed &= TdCHighlightB((w1(31) + w1(131)).ToString, "whitesmoke", 0)
 						'H
 						intermed &= TdCHighlightB((w1(11) + w1(12) + w1(13) + w1(14) + w1(15) + w1(16) + w1(17) + _
 										  w1(18) + w1(19) + w1(23) + w1(25) + w1(27) + w1(28) + w1(29) + _
@@ -573,9 +573,9 @@ Partial Module stuff
 						'SB
 						intermed &= TdCHighlightB((w1(61) + w1(161)).ToString, "whitesmoke", 0)
 						'CS
-						intermed &= TdCHighlightB((w1(26) + w1(32)).ToString, "whitesmoke", 0)
+						intermed &= TdCHighlightB((w1(26) + w1(32) + w1(126) + w1(132)).ToString, "whitesmoke", 0)
 						'LOB
-						intermed &= TdCHighlightB((w1(34)).ToString, "whitesmoke", 0)
+						intermed &= TdCHighlightB((w1(34) + w1(134)).ToString, "whitesmoke", 0)
 						'AVG
 						intermed &= TdCHighlightB(Format((w1(11) + w1(12) + w1(13) + _
 									  w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
@@ -586,7 +586,7 @@ Partial Module stuff
 									  (w1(40) - w1(44) - w1(45) - w1(60) - w1(36) + w1(140) - w1(144) - w1(145) - _
 									  w1(160) - w1(136)), ".000"), "whitesmoke", 0)
 						'OBP
-						intermed &= TdCHighlightB(Format(((w1(44) + w1(144) + w1(45) + w1(145)) + w1(11) + w1(12) + w1(13) + _
+						intermed &= TdCHighlightB(Format(((w1(44) + w1(144) + w1(43) + w1(143)) + w1(11) + w1(12) + w1(13) + _
 									  w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
 									  w1(27) + w1(28) + w1(29) + w1(37) + w1(38) + w1(39) + w1(47) + w1(48) + _
 									  w1(49) + w1(111) + w1(112) + w1(113) + w1(114) + w1(115) + w1(116) + _
@@ -604,7 +604,7 @@ Partial Module stuff
 									  w1(148) * 4 + w1(149) * 4) / (w1(40) - w1(44) - w1(45) - w1(60) - w1(36) + _
 									  w1(140) - w1(144) - w1(145) - w1(160) - w1(136)), ".000"), "whitesmoke", 0)
 						'ops
-						t1PerGameGame = ((w1(44) + w1(144) + w1(45) + w1(145)) + w1(11) + w1(12) + w1(13) + _
+						t1PerGameGame = ((w1(44) + w1(144) + w1(43) + w1(143)) + w1(11) + w1(12) + w1(13) + _
 									  w1(14) + w1(15) + w1(16) + w1(17) + w1(18) + w1(19) + w1(23) + w1(25) + _
 									  w1(27) + w1(28) + w1(29) + w1(37) + w1(38) + w1(39) + w1(47) + w1(48) + _
 									  w1(49) + w1(111) + w1(112) + w1(113) + w1(114) + w1(115) + w1(116) + _

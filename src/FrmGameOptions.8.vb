@@ -33,7 +33,7 @@ Partial Public Class frmGameOptions
         If FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' The size is saved at once, and the label is rebuilt from the stored text. Only the
             ' size is kept, and the font family stays fixed.
-            xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = FontDialog1.Font.Size
+            xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = FontDialog1.Font.Size.ToString(System.Globalization.CultureInfo.InvariantCulture)
             xmlUser.Save(UserFile)
             Me.lblFont.Font = New Font("Microsoft Sans Serif", Val(xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText.Trim))
         End If

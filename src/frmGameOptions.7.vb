@@ -417,7 +417,7 @@ Partial Public Class frmGameOptions
         xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelayAutoPlay").InnerText = numPBPDelayAutoPlay.Value
         xmlUser.SelectSingleNode("/USER/SETTINGS/PBPDelaySchedule").InnerText = numPBPDelaySchedule.Value
         ' The chosen play-by-play font size is read back from the sample label's font.
-        xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = lblFont.Font.Size
+        xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPFont").InnerText = lblFont.Font.Size.ToString(System.Globalization.CultureInfo.InvariantCulture)
         If rdoPBPHighlightYes.Checked = True Then xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPHighlight").InnerText = 1 Else xmlUser.SelectSingleNode("/USER/SETTINGS/SizePBPHighlight").InnerText = 0
 
         ' Nothing above reaches disk until this save; an exception earlier leaves the file

@@ -258,7 +258,7 @@ Partial Public Class frmLineups
                 End If
 
                 ' lastname padded(12)+1+numbers I+com=lastname
-                p = Mid(Stuff.ExtractLastName(j), 1, 13) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
+                p = Mid(Stuff.ExtractLastName(j), 1, 12) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
 
                 lstPitching.Items.Add(p)
 
@@ -281,7 +281,7 @@ Partial Public Class frmLineups
                 '                                   11 sp     bav            6  ab            2             3         3            3            7          7          8          9
                 p = p & Space(3) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 5) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 5))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 2) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 2))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 3) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 3))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 4) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 4))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 7) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 7))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 13)
 
-                p = Mid(Stuff.ExtractLastName(j), 1, 13) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
+                p = Mid(Stuff.ExtractLastName(j), 1, 12) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
 
                 lstHittingL.Items.Add(p)
 
@@ -296,7 +296,7 @@ Partial Public Class frmLineups
 
                 '                                   12 sp     bav            6  ab            2             3         3            3            7          7          8          9
                 p = p & Space(3) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 5) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 5))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 2) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 2))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 3) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 3))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 4) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 4))) & Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 7) & Space(4 - Len(Stuff.TildaParser(XMLElement.InnerText.Trim, 0, 7))) & Stuff.TildaParser(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & j & "]/HIT/STATSvsLHP").InnerText.Trim, 0, 14)
-                p = Mid(Stuff.ExtractLastName(j), 1, 13) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
+                p = Mid(Stuff.ExtractLastName(j), 1, 12) & Space(14 - Len(Mid(Stuff.ExtractLastName(j), 1, 12))) & p
 
                 lstHittingR.Items.Add(p)
 

@@ -16,6 +16,7 @@ Partial Public Class frmGameOptions
 
         Mysource = Application.StartupPath & "\Pics\Help\Check.png"
 
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         If sender.checked = True Then
             If IO.File.Exists(Mysource) Then
                 sender.BackgroundImage = Image.FromFile(Mysource.Replace("\", IO.Path.DirectorySeparatorChar))
@@ -50,6 +51,7 @@ Partial Public Class frmGameOptions
         'Check to see if control is checked 
 
         Mysource = Application.StartupPath & "\Pics\Help\Check.png"
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         If sender.checked = True Then
             If IO.File.Exists(Mysource) Then
                 sender.BackgroundImage = Image.FromFile(Mysource.Replace("\", IO.Path.DirectorySeparatorChar))
@@ -74,6 +76,7 @@ Partial Public Class frmGameOptions
         'Check to see if control is checked 
 
         Mysource = Application.StartupPath & "\Pics\Help\Check.png"
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         If sender.checked = True Then
             If IO.File.Exists(Mysource) Then
                 sender.BackgroundImage = Image.FromFile(Mysource.Replace("\", IO.Path.DirectorySeparatorChar))

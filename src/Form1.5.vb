@@ -285,6 +285,7 @@ Partial Public Class Form1
         HelpTopic = 1
         Dim hlp As New frmHelp
         hlp.ShowDialog()
+        hlp.Dispose()
     End Sub
 
     Private Sub btnShowBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnShowBox.Click

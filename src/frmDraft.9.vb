@@ -13,6 +13,7 @@ Partial Public Class frmDraft
         HelpTopic = 101
         Dim frmHelp As New frmHelp
         frmHelp.ShowDialog()
+        frmHelp.Dispose()
 
     End Sub
 

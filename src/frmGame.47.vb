@@ -368,6 +368,7 @@ Partial Public Class frmGame
         HelpTopic = 301
         Dim frm As New frmHelp
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub tbBtnRotations_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbBtnRotations.Click

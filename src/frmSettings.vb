@@ -149,6 +149,7 @@ Partial Public Class frmSettings
         Helptopic = 501
         Dim h As New frmHelp
         h.ShowDialog()
+        h.Dispose()
     End Sub
 
     Private Sub btnSaveSettings3_Click(sender As Object, e As EventArgs) Handles btnSaveSettings3.Click

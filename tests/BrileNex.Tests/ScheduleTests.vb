@@ -855,4 +855,13 @@ Public Class ScheduleTests
         Assert.Contains("Bearp", hom)
     End Sub
 
+    <Fact>
+    Public Sub AutoRotationPutsNoPitcherInBothSlots12And13()
+        RosterLeague()
+        Dim f As frmRotation = Open(New frmRotation)
+        f.AutoCreateRotationToolStripMenuItem.PerformClick()
+        Dim x As XmlDocument = Saved()
+        Assert.NotEqual(x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/ROTATION/PITCHER[12]").InnerText, x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/ROTATION/PITCHER[13]").InnerText)
+    End Sub
+
 End Class

@@ -412,7 +412,7 @@ Partial Module stuff
         tmpBody = tmpBody & TdCHighlightB(Pitching(&H0).ToString, "highlightgray", 0) 'po
         tmpBody = tmpBody & TdCHighlightB(Pitching(&H1).ToString, "highlightgray", 0) 'a
         tmpBody = tmpBody & TdCHighlightB(Pitching(&HA).ToString, "highlightgray", 0) 'e
-        tmpBody = tmpBody & TdCHighlightB(Format((Pitching(&H0) + Pitching(&H1)) / (Pitching(&H0) + Pitching(&H1) + Pitching(&HA)), ".000"), "highlightgray", 0)
+        tmpBody = tmpBody & TdCHighlightB(Format((Pitching(&H0) + Pitching(&H1)) / Math.Max(1, Pitching(&H0) + Pitching(&H1) + Pitching(&HA)), ".000"), "highlightgray", 0)
         tmpBody = tmpBody & TdCHighlightB(Pitching(&H2A), "highlightgray", 0) 'pb
         tmpBody = tmpBody & TdCHighlightB("&nbsp;", "highlightgray", 16)
         tmpBody = tmpBody & "  </tr>" & vbCrLf

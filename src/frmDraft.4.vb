@@ -410,7 +410,7 @@ Partial Public Class frmDraft
                         If ActiveRoster(j) = "Y" Then Exit For
                     Next Pos
                     For Pos = 1 To 20
-                        If Pos <= 5 Or Pos >= 10 Then
+                        If ActiveRoster(j) = "N" And (Pos <= 5 Or Pos >= 10) Then
                             If PlayerID = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & Tm & "]/ROTATION/PITCHER[" & Pos & "]").InnerText.Trim) Then
                                 ActiveRoster(j) = "Y"
                                 ActiveTotal = ActiveTotal + 1

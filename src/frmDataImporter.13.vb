@@ -123,7 +123,7 @@ Partial Public Class frmDataImporter
                     'StatsRaw(750) = The players pitch_ID/hit_ID.
                     'StatsRaw(0001) = Player's lastname.
                     '-When player is found; exit for loop.
-                    If StatsRaw(750) = playerNode.GetAttribute("bref") Or UCase(StatsRaw(1)) = UCase(playerNode.GetAttribute("last").Trim()) And UCase(StatsRaw(2)) = UCase(playerNode.GetAttribute("first").Trim()) Then
+                    If (StatsRaw(750) <> "0" And StatsRaw(750) = playerNode.GetAttribute("bref")) Or UCase(StatsRaw(1)) = UCase(playerNode.GetAttribute("last").Trim()) And UCase(StatsRaw(2)) = UCase(playerNode.GetAttribute("first").Trim()) Then
                         p = x
                         Exit For
                     End If

@@ -1051,4 +1051,16 @@ Public Class ImporterTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub BRefPitchWithoutBrefIdsCreditsEachPlayerByName()
+        Dim f = ShowImporter()
+        Try
+            OpenCsv(f, "brefnoid.csv", "LAST,FIRST,BREF P-W", "x,x,TRUE", "Roe,Rick,15", "Doe,John,7")
+            f.tbBtnLahmanPitch.PerformClick()
+            Assert.Equal({"15", "7"}, {Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/STATS", "W"), Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/STATS", "W")})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

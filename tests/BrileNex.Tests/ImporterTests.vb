@@ -1063,4 +1063,21 @@ Public Class ImporterTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub MeldDivisionSwitchKeepsTheEditedTeamName()
+        OpenLeague()
+        [Global].LeagueCurrentRecord = 1
+        Dim meld = NewMeldFile()
+        Dim f As New frmMeld
+        Try
+            f.Show()
+            OpenMeld(f, meld)
+            f.txtTeamName.Text = "Aces"
+            f.btnMeldDiv2.PerformClick()
+            Assert.Equal("Aces", Saved(meld, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/TEAMNAME"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class

@@ -663,12 +663,13 @@ Partial Public Class frmGame
             'Add the Fielder Shallow or Deep, pitcher is NOT an alarm so it lets the Defensive Realignment program to correct any mistakes in postion.  Sometimes
             ' you can position a closer guy to a Left or Rightfielder spot as opposed to me assuming you fixing a missed need to plug someone in.
         ElseIf e.Y <= sender.Height * 0.33 Then
-            ' Both blocks below run on each click, so depth changes twice and the clamps decide
-            ' the result. Outfielders (7 and up) step 6, 7, 10. An infielder (6 and under, the
-            ' pitcher included) at 1 goes to 5, then 6.
+            ' The first block runs only for outfielders and the second for every fielder, so an
+            ' outfielder's depth can change twice and the clamps decide the result. Outfielders
+            ' (7 and up) step 6, 7, 10. An infielder (6 and under, the pitcher included) steps
+            ' 1, 2, 5, 6.
             If fielder >= 7S And (FielderDepth(fielder) = 7S Or FielderDepth(fielder) = 8S Or FielderDepth(fielder) = 9S) Then
                 FielderDepth(fielder) = 10S
-            Else
+            ElseIf fielder >= 7S Then
                 FielderDepth(fielder) += 1S
             End If
 
@@ -685,11 +686,10 @@ Partial Public Class frmGame
 
         ElseIf e.Y >= sender.Height * 0.67 Then
 
-            ' Outfielders step down 10, 7, 6. An infielder at 6 goes to 2, then 1, and one at 5
-            ' goes straight to 1.
+            ' Outfielders step down 10, 7, 6. An infielder steps down 6, 5, 2, 1.
             If fielder >= 7S And (FielderDepth(fielder) = 7S Or FielderDepth(fielder) = 8S Or FielderDepth(fielder) = 9S) Then
                 FielderDepth(fielder) = 6S
-            Else
+            ElseIf fielder >= 7S Then
                 FielderDepth(fielder) -= 1S
             End If
 

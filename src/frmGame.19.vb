@@ -67,6 +67,12 @@ Partial Public Class frmGame
                 dZRoll(5) = d6bZ
             End If
 
+            Dim oldD10aZ As Image = picD10aZ.Image
+            Dim oldD10bZ As Image = picD10bZ.Image
+            Dim oldD20Z As Image = picD20Z.Image
+            Dim oldD6aZ As Image = picD6aZ.Image
+            Dim oldD6bZ As Image = picD6bZ.Image
+
             ToolTip1.SetToolTip(picD10aZ, d10aZ.ToString)
 
             Select Case d10aZ
@@ -195,6 +201,11 @@ Partial Public Class frmGame
                 Case 6
                     picD6bZ.Image = Image.FromFile(Application.StartupPath & "\Pics\Dice\d6w6.png".Replace("\", IO.Path.DirectorySeparatorChar))
             End Select
+            If oldD10aZ IsNot Nothing AndAlso oldD10aZ IsNot picD10aZ.Image Then oldD10aZ.Dispose()
+            If oldD10bZ IsNot Nothing AndAlso oldD10bZ IsNot picD10bZ.Image Then oldD10bZ.Dispose()
+            If oldD20Z IsNot Nothing AndAlso oldD20Z IsNot picD20Z.Image Then oldD20Z.Dispose()
+            If oldD6aZ IsNot Nothing AndAlso oldD6aZ IsNot picD6aZ.Image Then oldD6aZ.Dispose()
+            If oldD6bZ IsNot Nothing AndAlso oldD6bZ IsNot picD6bZ.Image Then oldD6bZ.Dispose()
 
         End If
         d20Z = d20Z

@@ -167,6 +167,7 @@ Partial Public Class frmGameOptions
                 ' The loops over ListRosters leave ID1 past Dressed. It is zeroed here because the
                 ' transfers region counts from it to print its header only once.
                 ID1 = 0
+                pos = lnup(i + 10)
 
                 For x = 1 To Dressed
                     ' Position 10 accepts any player who cannot play position 1. Other positions

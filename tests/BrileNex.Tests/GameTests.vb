@@ -1028,4 +1028,20 @@ Public Class GameTests
             CloseBoard(f)
         End Try
     End Sub
+    ' The schedule's eligibility check takes a player out for games off the dressed list, and the
+    ' packed list keeps no old entry in its last slots.
+    <Fact>
+    Public Sub PlayerOutForGamesIsNotLeftDressed()
+        NewLeague()
+        PickGame("SCHEDULE", "NORMAL", "Human")
+        [Global].xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[25]").Attributes("status1").Value = "G3"
+        Using f As New frmGame
+            Dim lr = CType(Field(f, "ListRosters"), Short(,))
+            For k = 1 To 25 : lr(1, k) = CShort(k) : Next
+            GetType(frmGame).GetMethod("CheckEligibleSched", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {CShort(1), [Global].VLineup})
+            For k = 1 To 25
+                Assert.NotEqual(CShort(25), lr(1, k))
+            Next
+        End Using
+    End Sub
 End Class

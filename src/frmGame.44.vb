@@ -447,6 +447,9 @@ Partial Public Class frmGame
                     If SendRunner23 = False Then
                         If Runners(1) <> 0 And Runners(2) = 0 And Runners(3) = 0 Then
                             shadowRunnersCode = "01"
+                            SendRunnersDPOccured(1) = 2
+                            SendRunnersDPOccured(2) = 0
+                            SendRunnersDPOccured(3) = 0
                         ElseIf Runners(1) = 0 And Runners(2) <> 0 And Runners(3) = 0 Then
                             shadowRunnersCode = "02"
                             SendRunnersDPOccured(1) = 0

@@ -1064,7 +1064,7 @@ Partial Public Class frmGame
                             Fielding(Outs, 0) = 4
                             Fielding(Outs, 1) = 6
                             Fielding(Outs + 1, 0) = 3
-                            Fielding(Outs + 1, 1) = 6
+                            Fielding(Outs + 1, 1) = 4
                             Fielding(Outs + 1, 61) = 1
                     End Select
 

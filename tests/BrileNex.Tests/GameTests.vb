@@ -1028,6 +1028,7 @@ Public Class GameTests
             CloseBoard(f)
         End Try
     End Sub
+
     ' The schedule's eligibility check takes a player out for games off the dressed list, and the
     ' packed list keeps no old entry in its last slots.
     <Fact>
@@ -1043,5 +1044,30 @@ Public Class GameTests
                 Assert.NotEqual(CShort(25), lr(1, k))
             Next
         End Using
+    End Sub
+
+    ' With a runner on third, the infield in and no contact play, a 63 is a 3-unassisted
+    ' putout of the batter: the out is added and the runner holds.
+    <Fact>
+    Public Sub GroundoutToFirstWithInfieldInAddsTheOut()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Dim f As frmGame = OpenBoard()
+        Try
+            f.btnBegin.PerformClick()
+            f.Runners(1) = 0 : f.Runners(2) = 0 : f.Runners(3) = 11
+            CType(Field(f, "FielderDepth"), Short())(3) = 1
+            SetField(f, "Outs", CShort(0))
+            SetField(f, "Balls", CShort(0))
+            SetField(f, "Strikes", CShort(0))
+            SetField(f, "ResultNumber", CShort(63))
+            SetField(f, "Defender", CShort(3))
+            SetField(f, "OPlay", "")
+            f.FindResult001()
+            Assert.Equal(CShort(1), Field(f, "Outs"))
+            Assert.Equal(11S, f.Runners(3))
+        Finally
+            CloseBoard(f)
+        End Try
     End Sub
 End Class

@@ -14,14 +14,14 @@ Partial Public Class frmGameOptions
 
         ' Blanks the label of the position this slot held before the change; positions without a
         ' label here (0, 1 and 10) are left alone.
-        If HLineup(sender.tag + 10) = 2 Then lblPos2.Text = ""
-        If HLineup(sender.tag + 10) = 3 Then lblPos3.Text = ""
-        If HLineup(sender.tag + 10) = 4 Then lblPos4.Text = ""
-        If HLineup(sender.tag + 10) = 5 Then lblPos5.Text = ""
-        If HLineup(sender.tag + 10) = 6 Then lblPos6.Text = ""
-        If HLineup(sender.tag + 10) = 7 Then lblPos7.Text = ""
-        If HLineup(sender.tag + 10) = 8 Then lblPos8.Text = ""
-        If HLineup(sender.tag + 10) = 9 Then lblPos9.Text = ""
+        If HLineup(sender.tag + 10) = 2 Then lblFieldPos2.Text = ""
+        If HLineup(sender.tag + 10) = 3 Then lblFieldPos3.Text = ""
+        If HLineup(sender.tag + 10) = 4 Then lblFieldPos4.Text = ""
+        If HLineup(sender.tag + 10) = 5 Then lblFieldPos5.Text = ""
+        If HLineup(sender.tag + 10) = 6 Then lblFieldPos6.Text = ""
+        If HLineup(sender.tag + 10) = 7 Then lblFieldPos7.Text = ""
+        If HLineup(sender.tag + 10) = 8 Then lblFieldPos8.Text = ""
+        If HLineup(sender.tag + 10) = 9 Then lblFieldPos9.Text = ""
 
         ' All labels are reset before the scan below, so only duplicates that still exist end up
         ' highlighted.

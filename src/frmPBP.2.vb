@@ -93,6 +93,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
         'redisplay the updated KEY record
@@ -124,6 +125,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
         'redisplay the updated KEY record
@@ -451,6 +453,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
 
@@ -486,6 +489,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
         'redisplay the updated KEY record
@@ -514,6 +518,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
         'redisplay the updated KEY record
@@ -544,6 +549,7 @@ Partial Public Class frmPBP
                 SaveCount = -1
             Catch ex As Exception
                 SaveCount = SaveCount + 1
+                If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
             End Try
         Loop Until SaveCount = -1 Or SaveCount = 25
 
@@ -666,6 +672,7 @@ Partial Public Class frmPBP
                     SaveCount = -1
                 Catch ex As Exception
                     SaveCount = SaveCount + 1
+                    If SaveCount = 25 Then MsgBox("Error saving pbp.xml file " & vbCrLf & ex.Message)
                 End Try
             Loop Until SaveCount = -1 Or SaveCount = 25
             'redisplay the updated KEY record

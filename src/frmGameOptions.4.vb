@@ -527,7 +527,7 @@ Partial Public Class frmGameOptions
         For i = 1 To 100
             ' PLAYER slots 1–100 must all exist. A slot holding 0 is empty and is skipped, and the
             ' list follows the file order.
-            PNo = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & CStr(Tm) & "]/PLAYERS/PLAYER[" & CStr(i) & "]").InnerText.Trim
+            PNo = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & CStr(Tm) & "]/PLAYERS/PLAYER[" & CStr(i) & "]").InnerText.Trim)
             If PNo <> 0 Then
                 StatString = ExtractFirstName(PNo) & " " & ExtractLastName(PNo) & vbCrLf & "   " & ExtractStats(PNo)
                 If Tm = Visitor Then

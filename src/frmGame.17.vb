@@ -41,7 +41,7 @@ Partial Public Class frmGame
         Next
         ' Array.Sort moves each player together with his usage key, so both arrays stay paired.
         ' Example: keys {3,1,2} with players {A,B,C} give players {B,C,A}.
-        Array.Sort(FieldNumSort, PlayerListSort)
+        Array.Sort(FieldNumSort, PlayerListSort, 1, CInt(Dressed))
 
         ' lnup(1 To 10) holds player numbers by batting slot, and lnup(j + 10) holds the fielding
         ' position of slot j.

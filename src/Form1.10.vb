@@ -415,12 +415,18 @@ Partial Public Class Form1
         Dim i As Short
         Dim sNode As XmlElement
 
-        For i = 1 To lstSched2.Items.Count
+        Dim j As Short = 0
+        For i = 1 To 50
+            If j >= lstSched2.Items.Count Then Exit For
             sNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & i & "]")
-            If lstSched2.Items().Item(i - 1).Checked = True Then
-                sNode.SetAttribute("PLAY", "1")
-            Else
-                sNode.SetAttribute("PLAY", "0")
+            If sNode Is Nothing Then Exit For
+            If Val(sNode.GetAttribute("VIS")) <> 0 And Val(sNode.GetAttribute("HOM")) <> 0 Then
+                If lstSched2.Items().Item(j).Checked = True Then
+                    sNode.SetAttribute("PLAY", "1")
+                Else
+                    sNode.SetAttribute("PLAY", "0")
+                End If
+                j += 1
             End If
         Next
     End Sub

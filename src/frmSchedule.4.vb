@@ -103,6 +103,7 @@ Partial Public Class frmSchedule
                 ' StatsLine(700) holds YYYYMMDD. It is rebuilt as month/day/year before
                 ' conversion.
                 LegalDate = CDate("#" & Mid(StatsLine(700), 5, 2) & "/" & Mid(StatsLine(700), 7, 2) & "/" & Mid(StatsLine(700), 1, 4) & "#")
+                SchedCurrentRecord = 0
                 For i = 1 To 365
                     tThisGame = CDate(xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATAB/TODAY[" & CStr(i) & "]").Attributes("THISDATE").InnerText.Trim)
                     If tThisGame = LegalDate Then
@@ -127,7 +128,7 @@ Partial Public Class frmSchedule
                 ' puts it at position i because slots 1 to i-1 already exist.
                 For i = 1 To 50
                     xmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATAB/TODAY[" & SchedCurrentRecord & "]/GAME[" & i & "]")
-                    If xmlElement Is Nothing And tAway <> 0 And tHome <> 0 Then
+                    If xmlElement Is Nothing And tAway <> 0 And tHome <> 0 And SchedCurrentRecord <> 0 Then
                         xmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATAB/TODAY[" & SchedCurrentRecord & "]")
                         xmlElement.AppendChild(xmlBB.CreateElement("GAME"))
 
@@ -187,6 +188,7 @@ Partial Public Class frmSchedule
                 Next i
             End If
         Loop
+        FileClose(SSNum)
         xmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATAB/FIRSTGAME")
         xmlElement.InnerText = FirstRecordFound.ToString
 

@@ -225,7 +225,7 @@ Partial Public Class frmSchedule
                     ' once. For n = 3 the rounds are 1-1, 2-2, 3-3, then 1-2, 2-3, 3-1, then 1-3,
                     ' 2-1, 3-2. Reordering the calls inside a block breaks the grouping into
                     ' rounds.
-                    Select Case ABNT1
+                    Select Case Math.Max(ABNT1, ABNT2)
                         Case 2
                             ' Odd passes put the league 1 team first in every call. They are not
                             ' checked against NumberOfSeries, so every odd timesThru adds the full

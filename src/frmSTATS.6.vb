@@ -16,7 +16,7 @@ Partial Public Class frmStats
         If FielderIndex < 1 Then Exit Sub
         ' The PLAYER node for this team and combo position must exist, or reading InnerText fails
         ' on a null node.
-        PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & FielderIndex & "]").InnerText.Trim)
+        PlayerCurrentRecord = PlayerListRecord(FielderIndex)
         If PlayerCurrentRecord < 1 And PosIndex <> 10 Then Exit Sub
 
         If PosIndex < 1 Then Exit Sub
@@ -77,7 +77,7 @@ Partial Public Class frmStats
         Dim TeamStats(400) As Integer
 
         If FielderIndex < 1 Then Exit Sub
-        PlayerCurrentRecord = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & FielderIndex & "]").InnerText.Trim)
+        PlayerCurrentRecord = PlayerListRecord(FielderIndex)
 
         If PlayerCurrentRecord < 1 And PosIndex <> 10 Then Exit Sub
         If PosIndex < 1 Then Exit Sub

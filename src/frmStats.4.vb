@@ -225,7 +225,7 @@ Partial Public Class frmStats
         If x < 1 Then Exit Sub
         ' x is the 1-based roster slot, and the PLAYER node text is the player record number. Val
         ' gives 0 for empty or non-numeric text, and 0 stops the save.
-        PlayerCurrentRecord = CShort(Val(xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & TeamCurrentRecord & "]/PLAYERS/PLAYER[" & x & "]").InnerText.Trim()))
+        PlayerCurrentRecord = PlayerListRecord(x)
         If PlayerCurrentRecord = 0 Then Exit Sub
         stuff.GetStat(False, PlayerCurrentRecord, tmpPitchArray, tmpHitArray, TeamInitials(CInt(TeamCurrentRecord)))
 

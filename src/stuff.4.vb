@@ -567,7 +567,7 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
                 ' fall back to the prior play when this play has none
                 If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS3").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS3").InnerText.Trim)), hb, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS3").InnerText.Trim) <> 0 Then
+                ElseIf i1 > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS3").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS3").InnerText.Trim)), hb, 0)
                 Else
                     HTMLpage = HTMLpage & TdCHighlightB("&nbsp;", hb, 0)                        ' OOPS
@@ -577,7 +577,7 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
                 ' their numbers, ending with SCORERS0 in Score 4.
                 If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS2").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS2").InnerText.Trim)), hb, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS2").InnerText.Trim) <> 0 Then
+                ElseIf i1 > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS2").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS2").InnerText.Trim)), hb, 0)
                 Else
                     HTMLpage = HTMLpage & TdCHighlightB("&nbsp;", hb, 0)                        ' OOPS
@@ -585,7 +585,7 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
 
                 If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS1").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS1").InnerText.Trim)), hb, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS1").InnerText.Trim) <> 0 Then
+                ElseIf i1 > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS1").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS1").InnerText.Trim)), hb, 0)
                 Else
                     HTMLpage = HTMLpage & TdCHighlightB("&nbsp;", hb, 0)                        ' OOPS
@@ -593,7 +593,7 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
 
                 If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS0").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/SCORERS0").InnerText.Trim)), hb, 0)
-                ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS0").InnerText.Trim) <> 0 Then
+                ElseIf i1 > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS0").InnerText.Trim) <> 0 Then
                     HTMLpage = HTMLpage & TdCHighlightB(ExtractLastName(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/SCORERS0").InnerText.Trim)), hb, 0)
                 Else
                     HTMLpage = HTMLpage & TdCHighlightB("&nbsp;", hb, 0)                        ' OOPS

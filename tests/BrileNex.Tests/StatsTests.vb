@@ -554,4 +554,28 @@ Public Class StatsTests
         End Using
     End Sub
 
+    ' Hitting editor, Add: with an empty roster slot before them, the figures go to the player
+    ' picked in the list and to no one else.
+    <Fact>
+    Public Sub AddedBattingGoesToThePickedPlayerPastAnEmptySlot()
+        NewLeague(Folder())
+        TeamCurrentRecord = 1
+        xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[1]").InnerText = "0"
+
+        Using f As New frmStats
+            f.GetType().GetMethod("PopulatePlayerList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, Nothing)
+            f.cboPlayer.SelectedIndex = 1
+            Assert.Equal("F3 L3", f.cboPlayer.Text)
+            f.chkAllowMultipleEdits.Checked = True
+            f.rdoAddToLeft.Checked = True
+            f.txtAddAB.Text = "4"
+            Invoke(f, "btnAddtoStats_Click")
+        End Using
+
+        Dim saved As New XmlDocument
+        saved.Load(BBFile)
+        Assert.Equal("4", saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[3]/TOTAL").InnerText.Split("~"c)(80))
+        Assert.Equal("0", saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[2]/TOTAL").InnerText.Split("~"c)(80))
+    End Sub
+
 End Class

@@ -210,7 +210,7 @@ Partial Module stuff
         html = html & "  <tr>"
         html = html & TdCHighlightB("&nbsp;", "highlightgray", 28)
         html = html & "  </tr>" & vbCrLf
-        html = html & " <tfoot>"
+        html = html & " </tfoot>"
 
         html = html & "</table>" & vbCrLf
 
@@ -424,7 +424,7 @@ Partial Module stuff
                 ' Spans 25 columns: 3 for the name plus the 22 headers after it.
                 html = html & TdCHighlightB("&nbsp;", "highlightgray", 25)
                 html = html & "  </tr>" & vbCrLf
-                html = html & " <tfoot>"
+                html = html & " </tfoot>"
                 html = html & "</table>" & vbCrLf
                 ' Forces each team's table onto its own printed page.
                 html = html & "<p style=""page-break-after: always;"">&nbsp;</p>"

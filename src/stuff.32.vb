@@ -160,7 +160,7 @@ Partial Module stuff
             str = str & "  <tr>"
             str = str & TdCHighlightB("&nbsp;", "highlightgray", 26)
             str = str & "  </tr>" & vbCrLf
-            str = str & " <tfoot>"
+            str = str & " </tfoot>"
             str = str & "</table>" & vbCrLf
         Next Position
 

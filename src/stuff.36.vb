@@ -142,7 +142,7 @@ Partial Module stuff
         HTML4 += "  <tr>"
         HTML4 += TdCHighlightB("&nbsp;", "highlightgray", 5)
         HTML4 += "  </tr>" & vbCrLf
-        HTML4 += " <tfoot>"
+        HTML4 += " </tfoot>"
         HTML4 += "</table>" & vbCrLf
         'End of output
 
@@ -577,7 +577,7 @@ Partial Module stuff
         HTML4 += "  <tr>"
         HTML4 += TdCHighlightB("&nbsp;", "highlightgray", 5)
         HTML4 += "  </tr>" & vbCrLf
-        HTML4 += " <tfoot>"
+        HTML4 += " </tfoot>"
         HTML4 += "</table>" & vbCrLf
         'End of output
 

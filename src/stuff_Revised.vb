@@ -638,7 +638,7 @@ Partial Module stuff
 		intermed = intermed & "  <tr>"
 		intermed = intermed & TdCHighlightB("&nbsp;", "highlightgray", 27)
 		intermed = intermed & "  </tr>" & vbCrLf
-		intermed = intermed & " <tfoot>"
+		intermed = intermed & " </tfoot>"
 		intermed = intermed & "</table>" & vbCrLf
 		' The saved page is taken from tb.Text, so the text box content and the file are always
 		' the same.

@@ -64,9 +64,6 @@ Partial Module stuff
         pb.Maximum = 200
 
 
-        html = html & "<table class='sortable' width='95%'>" & vbCrLf
-        html = html & "<thead>" & vbCrLf
-        html = html & "<tr>" & vbCrLf
         html = html & "<p>" & vbCrLf
         html = html & "<table class='sortable' width='95%'>" & vbCrLf
         html = html & "<thead>" & vbCrLf
@@ -312,9 +309,6 @@ Partial Module stuff
             If Tm(i) Then
                 ' Writes the team's name above its table.
                 html = html & TeamNames(i) & "<br>"
-                html = html & "<table class='sortable' width='95%'>" & vbCrLf
-                html = html & "<thead>" & vbCrLf
-                html = html & "<tr>" & vbCrLf
                 html = html & "<p>" & vbCrLf
                 html = html & "<table class='sortable' width='95%'>" & vbCrLf
                 html = html & "<thead>" & vbCrLf

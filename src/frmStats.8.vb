@@ -190,7 +190,7 @@ Partial Public Class frmStats
                 LeagueIP = Totals(70) / 3
                 ' Summed over both 2xx and 3xx slots, then divided by innings (outs / 3) for the
                 ' whip cell. For example, 4374 outs gives 1458.0 innings.
-                LeagueRuns = Totals(244) + Totals(344) + Totals(230) + Totals(330) + Totals(211) + Totals(212) + Totals(213) + Totals(214) + Totals(215) + Totals(216) + Totals(217) + Totals(218) + Totals(219) + Totals(223) + Totals(225) + Totals(227) + Totals(228) + Totals(229) + Totals(233) + Totals(235) + Totals(237) + Totals(238) + Totals(239) _
+                LeagueRuns = Totals(244) + Totals(344) + Totals(211) + Totals(212) + Totals(213) + Totals(214) + Totals(215) + Totals(216) + Totals(217) + Totals(218) + Totals(219) + Totals(223) + Totals(225) + Totals(227) + Totals(228) + Totals(229) + Totals(233) + Totals(235) + Totals(237) + Totals(238) + Totals(239) _
                     + Totals(247) + Totals(248) + Totals(249) + Totals(311) + Totals(312) + Totals(313) + Totals(314) + Totals(315) + Totals(316) + Totals(317) + Totals(318) + Totals(319) + Totals(323) + Totals(325) + Totals(327) + Totals(328) + Totals(329) + Totals(333) + Totals(335) + Totals(337) + Totals(338) + Totals(339) + Totals(347) + Totals(348) + Totals(349)
                 t += TdCHighlightB(Format(LeagueRuns / LeagueIP, "0.00"), "whitesmoke", 0) 'whip
                 t += TdCHighlightB(Format(Totals(63) / (Totals(70) / 3) * 9, "0.00"), "whitesmoke", 0) 'era

@@ -186,10 +186,9 @@ Partial Module stuff
 
                                 html = html & "<TD>" + Format((Fld(211) + Fld(212) + Fld(213) + Fld(214) + Fld(215) + Fld(216) + Fld(217) + Fld(218) + Fld(219) + Fld(223) + Fld(225) + Fld(227) + Fld(228) + Fld(229) + Fld(233) + Fld(235) + Fld(237) + Fld(238) + Fld(239) + Fld(247) + Fld(248) + Fld(249) + Fld(311) + Fld(312) + Fld(313) + Fld(314) + Fld(315) + Fld(316) + Fld(317) + Fld(318) + Fld(319) + Fld(323) + Fld(325) + Fld(327) + Fld(328) + Fld(329) + Fld(333) + Fld(335) + Fld(337) + Fld(338) + Fld(339) + Fld(347) + Fld(348) + Fld(349)) / obaDen, "0.000") + "</TD>"
                                 ip = Fld(70) / 3
-                                ' Walks (244/344) plus the 230/330 column plus hits, all from both
-                                ' blocks. For example, 10 + 2 + 40 over 45 IP gives a WHIP of
-                                ' 1.16.
-                                tpa = Fld(244) + Fld(344) + Fld(230) + Fld(330) + Fld(211) + Fld(212) + Fld(213) + Fld(214) + Fld(215) + Fld(216) + Fld(217) + Fld(218) + Fld(219) + Fld(223) + Fld(225) + Fld(227) + Fld(228) + Fld(229) + Fld(233) + Fld(235) + Fld(237) + Fld(238) + Fld(239) + Fld(247) + Fld(248) + Fld(249) + Fld(311) + Fld(312) + Fld(313) + Fld(314) + Fld(315) + Fld(316) + Fld(317) + Fld(318) + Fld(319) + Fld(323) + Fld(325) + Fld(327) + Fld(328) + Fld(329) + Fld(333) + Fld(335) + Fld(337) + Fld(338) + Fld(339) + Fld(347) + Fld(348) + Fld(349)
+                                ' Walks (244/344) plus hits, all from both blocks. For example,
+                                ' 10 + 40 over 45 IP gives a WHIP of 1.11.
+                                tpa = Fld(244) + Fld(344) + Fld(211) + Fld(212) + Fld(213) + Fld(214) + Fld(215) + Fld(216) + Fld(217) + Fld(218) + Fld(219) + Fld(223) + Fld(225) + Fld(227) + Fld(228) + Fld(229) + Fld(233) + Fld(235) + Fld(237) + Fld(238) + Fld(239) + Fld(247) + Fld(248) + Fld(249) + Fld(311) + Fld(312) + Fld(313) + Fld(314) + Fld(315) + Fld(316) + Fld(317) + Fld(318) + Fld(319) + Fld(323) + Fld(325) + Fld(327) + Fld(328) + Fld(329) + Fld(333) + Fld(335) + Fld(337) + Fld(338) + Fld(339) + Fld(347) + Fld(348) + Fld(349)
                                 html = html & "<TD>" + Format(tpa / ip, "0.00") + "</TD>"
                                 ' Earned runs per nine innings. For example, 20 ER over 180 outs
                                 ' (60 IP) gives 3.00.

@@ -578,4 +578,29 @@ Public Class StatsTests
         Assert.Equal("0", saved.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[2]/TOTAL").InnerText.Split("~"c)(80))
     End Sub
 
+    ' Compile a game file from before dates were kept (no version, no GAMEDATE): the day's date
+    ' is added and the file's first part, the league number, is kept.
+    <Fact>
+    Public Sub CompileOfOldGameFileAddsDateAndKeepsLeagueNumber()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        GameFile(games, "AA1-BB2-TL-20260101STATS.XGS", 1, 2, "0~2~0~3~", "0~0~2~0~")
+        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGS")
+        xmlStats.Load(StatsFile)
+        xmlStats.DocumentElement.RemoveAttribute("version")
+        xmlStats.DocumentElement.RemoveChild(xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE"))
+
+        Using w As New DialogWatch
+            stuff.Compile(New ToolStripProgressBar, New ToolStripTextBox, False, 1)
+            Assert.Empty(w.Unexpected)
+        End Using
+
+        Dim saved As New XmlDocument
+        saved.Load(Directory.GetFiles(games).Single())
+        Assert.Equal("1", saved.SelectSingleNode("/STATSDATA/LEAGUENUMBER").InnerText)
+        Assert.Equal("1/1/2026", saved.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText)
+    End Sub
+
 End Class

@@ -842,9 +842,9 @@ Partial Module stuff
                             Select Case outs
                                 Case 0
                                     ' The attribute is checked on this play, and the runner
-                                    ' attributes on the previous one. The runner and the
-                                    ' safe/out text are read from the previous play's
-                                    ' MATCHUPWINNER node, and the matchup from this one.
+                                    ' attributes on the previous one. The runner is read
+                                    ' from the previous play's MATCHUPWINNER node, and the
+                                    ' safe/out text and the matchup from this one.
                                     If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & playid & "]/MATCHUPWINNER").
                                         Attributes(
                                             "sendRunnerSafeOut") IsNot Nothing AndAlso playid > 1 AndAlso
@@ -864,7 +864,7 @@ Partial Module stuff
                                                             "sendRunner").InnerText.Trim())
                                             temp = "Run-" & ExtractLastName(outs) & "-" & _
                                                    xmlStats.SelectSingleNode(
-                                                       "/STATSDATA/PLAYDATA[" & playid - 1 &
+                                                       "/STATSDATA/PLAYDATA[" & playid &
                                                        "]/MATCHUPWINNER").Attributes("sendRunnerSafeOut").InnerText.Trim()
                                             temp = temp & " vs " &
                                                    xmlStats.SelectSingleNode(

@@ -476,7 +476,7 @@ Public Class CoachTests
         Assert.Equal(21, VLineup(1))
     End Sub
 
-    ' Issue 25: the starting pitcher picked first with the P button can then bat ninth without the
+    ' The starting pitcher picked first with the P button can then bat ninth without the
     ' DH (his slot gets position P); with the DH he is still refused.
     <Fact>
     Public Sub GameOptionsPitcherPickedFirstBatsNinthWithoutDH()

@@ -734,7 +734,7 @@ Public Class GameTests
         End Try
     End Sub
 
-    ' Issue 23: a league made by Organization > Create New, with the scripted league's players on
+    ' A league made by Organization > Create New, with the scripted league's players on
     ' teams 1 and 2, goes through the game options (home double-header innings 7, not the 9 innings)
     ' to an AutoPlay exhibition that plays to its end and is compiled.
     <Fact>
@@ -794,7 +794,7 @@ Public Class GameTests
         End Try
     End Sub
 
-    ' Issue 23: the toolbar's Board Game after a game, whose stats file path StatsFile still holds
+    ' The toolbar's Board Game after a game, whose stats file path StatsFile still holds
     ' and whose lineups the game options left, starts a new exhibition that plays to its end.
     <Fact>
     Public Sub BoardFromToolbarAfterAGamePlaysANewOne()
@@ -1007,7 +1007,7 @@ Public Class GameTests
         Return bbPath
     End Function
 
-    ' Issue 25: with manual dice, the first dice box (weather) answered OK with no die chosen comes
+    ' With manual dice, the first dice box (weather) answered OK with no die chosen comes
     ' back, and the board is built once the dice are given.
     <Fact>
     Public Sub ManualDiceBoxLeftUnchosenIsAskedAgain()

@@ -1014,8 +1014,6 @@ Public Class ImporterTests
 
 #End Region
 
-    ' Issue 27
-
     <Fact>
     Public Sub TeamImportAndManagerProfileCloseTheFileWhenRetroInitialsAreUnset()
         Dim f = ShowImporter()

@@ -338,7 +338,7 @@ Public Class MainTests
         Assert.Equal("1 Aces", f.lstTeams.Items(0))
     End Sub
 
-    ' Issue 23: a league made by Create New, with no alternate colour set by hand, is a source.
+    ' A league made by Create New, with no alternate colour set by hand, is a source.
     <Fact>
     Public Sub ImportColorsFromALeagueMadeByCreateNew()
         Dim f As Form1 = Opened()
@@ -626,7 +626,7 @@ Public Class MainTests
         Assert.Empty(Dialogs.Shown)
     End Sub
 
-    ' Issue 24: Jump To in a league whose schedule had no jump day goes to the first game day.
+    ' Jump To in a league whose schedule had no jump day goes to the first game day.
     <Fact>
     Public Sub JumpToInALeagueWithNoJumpDayGoesToTheFirstGameDay()
         Dim file As String = MakeLeague("Test League")
@@ -642,7 +642,7 @@ Public Class MainTests
         Assert.Equal("4/10/1960", f.lblToday2.Text)
     End Sub
 
-    ' Issue 24: a tick is kept for the day it was made on when another day is shown before Timer1
+    ' A tick is kept for the day it was made on when another day is shown before Timer1
     ' saves (Next > on the original schedule, a calendar date on the as-played one).
     <Fact>
     Public Sub PlayMarkIsKeptForItsDayWhenAnotherDayIsShownBeforeTheTimerSaves()

@@ -228,8 +228,6 @@ Public Class PlayersTests
         Return doc.SelectSingleNode(path).InnerText.Trim.Split("~"c)(i)
     End Function
 
-    ' ---------------------------------------------------------------- issue 16
-
     <Fact>
     Public Sub CreateNewLeagueWritesBlankLeague()
         Dim file As String = Path.Combine(Dir, "New1975.X4BB")
@@ -388,8 +386,6 @@ Public Class PlayersTests
         Next
         Assert.Equal("0", CType(x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/PLAYERS/PLAYER[4]"), XmlElement).GetAttribute("fatigue"))
     End Sub
-
-    ' ---------------------------------------------------------------- issue 17
 
     <Fact>
     Public Sub AddNewPlayer()
@@ -659,8 +655,6 @@ Public Class PlayersTests
         Assert.Equal("0", Field(x, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/POS[1]", 0))
         Assert.Equal("5", Field(x, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/POS[1]", 0))
     End Sub
-
-    ' ---------------------------------------------------------------- issue 27
 
     <Fact>
     Public Sub ClearFieldingLeavesNoPositionSoSaveWritesNothing()

@@ -465,7 +465,6 @@ Public Class StatsTests
         Assert.Equal({"AA1-BB2-TL-20260103STATS.XGM"}, Directory.GetFiles(games).Select(Function(n) Path.GetFileName(n)).ToArray())
     End Sub
 
-    ' Issue 26
     ' Pop-up schedule after stepping through games with Next: the picked day's first game of the
     ' team is shown.
     <Fact>

@@ -637,9 +637,9 @@ Partial Public Class frmGame
             ' not.
             If d20 <= IsE + 10 Then
                 If Possession = lblScoreBoardH.Text.Trim Then
-                    Errors(1) += 1 'home team error--first index is 1 not 0
+                    Errors(1) += 1 'visitor team error, made while the home team bats--first index is 1 not 0
                 Else
-                    Errors(2) += 1 'visitor team error
+                    Errors(2) += 1 'home team error
                 End If
                 ' A d20 of 1 always passes the test above, so a 1 always gives a two-base error
                 ' whenever IsE is in range.

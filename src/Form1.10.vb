@@ -407,28 +407,12 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' List row i-1 is written to GAME[i] of the day shown (PLAY 1 when checked, else 0).
+    ''' The list's ticks are written to PLAY of the day shown (1 when checked, else 0).
     ''' Only xmlBB changes; nothing here saves the file.
     ''' </summary>
     Public Sub SaveSchedGameStatus()
         If lstSched2.Items.Count = 0 Then Exit Sub
-        Dim i As Short
-        Dim sNode As XmlElement
-
-        Dim j As Short = 0
-        For i = 1 To 50
-            If j >= lstSched2.Items.Count Then Exit For
-            sNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & i & "]")
-            If sNode Is Nothing Then Exit For
-            If Val(sNode.GetAttribute("VIS")) <> 0 And Val(sNode.GetAttribute("HOM")) <> 0 Then
-                If lstSched2.Items().Item(j).Checked = True Then
-                    sNode.SetAttribute("PLAY", "1")
-                Else
-                    sNode.SetAttribute("PLAY", "0")
-                End If
-                j += 1
-            End If
-        Next
+        stuff.SaveSchedPlayMarks(lstSched2, SchedCurrentRecord)
     End Sub
 
     ''' <summary>

@@ -146,30 +146,13 @@ Partial Public Class frmSchedule
     End Sub
 
     ''' <summary>
-    ''' List items are written, in order, to the GAME entries whose VIS and HOM are both non-zero,
-    ''' matching the games ShowSched lists. Only the in-memory xmlBB changes, and nothing here saves the file.
+    ''' The list's ticks are written to PLAY of the day shown. Only the in-memory xmlBB changes, and
+    ''' nothing here saves the file.
     ''' </summary>
     Private Sub SaveSchedGameStatus()
         ' With an empty list, no PLAY attribute is touched.
         If lstSched2.Items.Count = 0 Then Exit Sub
-        Dim i As Short
-        Dim j As Short = 0
-        Dim sNode As XmlElement
-
-        'Capture current play status
-        For i = 1 To 50
-            If j >= lstSched2.Items.Count Then Exit For
-            sNode = xmlBB.SelectSingleNode("/LEAGUEDATA/" & BrileNex.SchedString & "/TODAY[" & SkedCurrent & "]/GAME[" & i & "]")
-            If sNode Is Nothing Then Exit For
-            If Val(sNode.GetAttribute("VIS")) <> 0 And Val(sNode.GetAttribute("HOM")) <> 0 Then
-                If lstSched2.Items().Item(j).Checked = True Then
-                    sNode.SetAttribute("PLAY", "1")
-                Else
-                    sNode.SetAttribute("PLAY", "0")
-                End If
-                j += 1
-            End If
-        Next
+        stuff.SaveSchedPlayMarks(lstSched2, SkedCurrent)
     End Sub
 
     Public Sub ShowSched(ByVal d As Short)

@@ -428,4 +428,18 @@ Partial Module stuff
         Dim oldFont As Font = lbl.Font
         lbl.Font = New Font(oldFont.Name, oldFont.SizeInPoints * vertRatio * 0.9)
     End Sub
+    ''' <summary>
+    ''' Writes a schedule list's ticks, in order, to PLAY (1 or 0) of the day's GAME entries whose VIS
+    ''' and HOM are both non-zero, the games ShowSched lists.
+    ''' </summary>
+    Public Sub SaveSchedPlayMarks(ByVal list As ListView, ByVal day As Short)
+        Dim j As Short = 0
+        For Each sNode As XmlElement In xmlBB.SelectNodes("/LEAGUEDATA/" & SchedString & "/TODAY[" & day & "]/GAME")
+            If j >= list.Items.Count Then Exit For
+            If Val(sNode.GetAttribute("VIS")) <> 0 And Val(sNode.GetAttribute("HOM")) <> 0 Then
+                sNode.SetAttribute("PLAY", If(list.Items(j).Checked, "1", "0"))
+                j += 1
+            End If
+        Next
+    End Sub
 End Module

@@ -159,7 +159,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub rdoUseOriginalSched_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoUseOriginalSched.CheckedChanged, rdoUseAsPlayedSched.CheckedChanged
         Dim imagePath As String = Application.StartupPath & "\Pics\Help\Check.png"
-        Dim oldImage As Object = sender.BackgroundImage
+        If sender.BackgroundImage IsNot Nothing Then sender.BackgroundImage.Dispose()
         If sender.checked = True Then
             If IO.File.Exists(imagePath) Then
                 sender.BackgroundImage = System.Drawing.Image.FromFile(imagePath.Replace("\", IO.Path.DirectorySeparatorChar))
@@ -168,9 +168,6 @@ Partial Public Class Form1
             End If
         Else
             sender.BackgroundImage = Nothing
-        End If
-        If oldImage IsNot Nothing Then
-            oldImage.Dispose()
         End If
 
 

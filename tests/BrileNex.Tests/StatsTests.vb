@@ -289,6 +289,19 @@ Public Class StatsTests
         File.WriteAllText(Path.Combine(games, name), x)
     End Sub
 
+    ' A new league with one game of team 1, AA 5 at BB 2, opened as the stats file; returns the
+    ' Games folder.
+    Private Shared Function OneGame(ext As String) As String
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        GameFile(games, "AA1-BB2-TL-20260101STATS." & ext, 1, 2, "0~2~0~3~", "0~0~2~0~")
+        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS." & ext)
+        xmlStats.Load(StatsFile)
+        Return games
+    End Function
+
     ' A new league with two played games of team 1: AA 5 at BB 2, then BB 4 at AA 1.
     Private Shared Sub TwoPlayedGames()
         Dim d As String = Folder()
@@ -349,13 +362,7 @@ Public Class StatsTests
     ' Compile one game (a game without plays): the teams' games and the file's new name.
     <Fact>
     Public Sub CompileAddsGameToTeamRecords()
-        Dim d As String = Folder()
-        NewLeague(d)
-        Dim games As String = Path.Combine(d, "Test League", "Games")
-        Directory.CreateDirectory(games)
-        GameFile(games, "AA1-BB2-TL-20260101STATS.XGS", 1, 2, "0~2~0~3~", "0~0~2~0~")
-        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGS")
-        xmlStats.Load(StatsFile)
+        Dim games As String = OneGame("XGS")
 
         stuff.Compile(New ToolStripProgressBar, New ToolStripTextBox, False, 1)
 
@@ -371,13 +378,7 @@ Public Class StatsTests
     ' Full box score of an opened game file: the line score and the runs of each team.
     <Fact>
     Public Sub BoxScoreShowsLineScore()
-        Dim d As String = Folder()
-        NewLeague(d)
-        Dim games As String = Path.Combine(d, "Test League", "Games")
-        Directory.CreateDirectory(games)
-        GameFile(games, "AA1-BB2-TL-20260101STATS.XGC", 1, 2, "0~2~0~3~", "0~0~2~0~")
-        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGC")
-        xmlStats.Load(StatsFile)
+        OneGame("XGC")
 
         Using f As New frmStats
             f.mnuDisplayStats.PerformClick()
@@ -581,13 +582,7 @@ Public Class StatsTests
     ' is added and the file's first part, the league number, is kept.
     <Fact>
     Public Sub CompileOfOldGameFileAddsDateAndKeepsLeagueNumber()
-        Dim d As String = Folder()
-        NewLeague(d)
-        Dim games As String = Path.Combine(d, "Test League", "Games")
-        Directory.CreateDirectory(games)
-        GameFile(games, "AA1-BB2-TL-20260101STATS.XGS", 1, 2, "0~2~0~3~", "0~0~2~0~")
-        StatsFile = Path.Combine(games, "AA1-BB2-TL-20260101STATS.XGS")
-        xmlStats.Load(StatsFile)
+        Dim games As String = OneGame("XGS")
         xmlStats.DocumentElement.RemoveAttribute("version")
         xmlStats.DocumentElement.RemoveChild(xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE"))
 

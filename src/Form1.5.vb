@@ -487,7 +487,7 @@ Partial Public Class Form1
             Me.Cursor = Cursors.WaitCursor
             Using GameForm As New frmGame 'this form will display results when the class has been sent completed
                 Try
-                    frmGame.ShowDialog()
+                    GameForm.ShowDialog()
                 Catch ex As Exception
                 End Try
             End Using

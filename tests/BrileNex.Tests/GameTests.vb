@@ -420,6 +420,46 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' J3 from the main window's Resume: each resume shows a board of its own, so a board closed
+    ' by its close box is not shown again, with its game, for the next one.
+    <Fact>
+    Public Sub ResumeFromMainWindowShowsANewBoardEachTime()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 3, 500)
+        Dim saved As String = [Global].StatsFile
+        CloseBoard(f)
+        [Global].DivisionCurrentRecord = 1
+        Made.AddRange(PutProgramFiles())
+        Dim boards As New List(Of frmGame)
+        Dim closer As New Timer With {.Interval = 20}
+        AddHandler closer.Tick, Sub()
+                                    For Each b In Application.OpenForms.OfType(Of frmGame)().Where(Function(x) x.Visible).ToList()
+                                        boards.Add(b)
+                                        b.Close()
+                                    Next
+                                End Sub
+        Dim main As New Form1
+        Try
+            closer.Start()
+            For k = 1 To 2
+                Using d As New DialogWatch
+                    d.Answers.Enqueue({"Open", saved})
+                    GetType(Form1).GetMethod("btnResume_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main, {main.btnResume, EventArgs.Empty})
+                    Assert.Empty(d.Unexpected)
+                End Using
+            Next
+            Assert.Equal(2, boards.Count)
+            Assert.NotSame(boards(0), boards(1))
+        Finally
+            closer.Dispose()
+            main.Dispose()
+            RemoveProgramFiles(Made)
+            Made.Clear()
+        End Try
+    End Sub
+
     ' The AI fielding coach throws home on a runner from third late in the game only when the
     ' score is tied; with a 5-0 lead it keeps its own choice.
     <Fact>

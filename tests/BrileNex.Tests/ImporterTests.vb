@@ -833,6 +833,20 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub BRefHitImportPutsIntentionalWalksInTheirOwnField()
+        Dim f = ShowImporter()
+        Try
+            OpenCsv(f, "bref.csv", "LAST,FIRST,BREF ID,BREF H-IBB", "x,x,FALSE,TRUE", "Doe,John,doejo01,7")
+            f.tbBtnLahmanHit.PerformClick()
+            ' intentional walks are field 17; field 11 holds sacrifice hits
+            Dim lhp = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP")
+            Assert.Equal({"7", "0"}, {Field(lhp, 17), Field(lhp, 11)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DefenseImportCreditsFieldersFromPlayByPlay()
         Dim f = ShowImporter()
         Try

@@ -283,8 +283,8 @@ Partial Public Class frmDataImporter
                             If SS(30) <> "0" Then PitchStatOtherBatter(i, 0, 13) = Val(SS(30))
 
                             ' This writes the pitcher fielding slot 8 for either hand. A "P" row
-                            ' in the Select below overwrites or adds to it.
-                            If SS(59) <> "0" Then HitStatOtherBatter(i, 1, 8) = Val(SS(59))
+                            ' leaves it to the Select below, which overwrites or adds to it.
+                            If SS(59) <> "0" And SS(53) <> "P" Then HitStatOtherBatter(i, 1, 8) = Val(SS(59))
 
                         ElseIf SS(4).Trim = "R" Or SS(4).Trim = "RHP" Then
 
@@ -312,7 +312,7 @@ Partial Public Class frmDataImporter
                             If SS(114) <> "0" Then PitchStatOtherBatter(i, 1, 9) = Val(SS(114))
                             If SS(30) <> "0" Then PitchStatOtherBatter(i, 1, 13) = Val(SS(30))
 
-                            If SS(59) <> "0" Then HitStatOtherBatter(i, 1, 8) = Val(SS(59))
+                            If SS(59) <> "0" And SS(53) <> "P" Then HitStatOtherBatter(i, 1, 8) = Val(SS(59))
 
                         End If
 

@@ -690,6 +690,18 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub RegularImportCountsPitcherPassedBallsOnceWhenRowsAddUp()
+        Dim f = ShowImporter()
+        Try
+            OpenCsv(f, "pb.csv", "LAST,FIRST,VS,POS,PB,RETRO GAME ID", "Roe,Rick,L,P,2,NYA196004120")
+            f.tbBtnRegular.PerformClick()
+            Assert.Equal("2", Field(Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/STATS[1]"), 8))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MasterImportReadsPitcherRows()
         Dim f = ShowImporter()
         Try

@@ -146,6 +146,7 @@ Partial Public Class frmDataImporter
             End If
 
         Loop
+        FileClose(SSNum)
 
         ProgressBar1.Maximum = PlayerLast
         For x = 1 To PlayerLast

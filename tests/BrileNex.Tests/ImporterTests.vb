@@ -833,12 +833,13 @@ Public Class ImporterTests
         Dim f = ShowImporter()
         Try
             ' line 2 ticks the columns to use; the ID links the player for later imports
-            OpenCsv(f, "bref.csv", "LAST,FIRST,BREF ID,BREF H-G,BREF H-H,BREF H-AB", "x,x,FALSE,TRUE,FALSE,TRUE", "Doe,John,doejo01,150,115,400", "Nobody,Known,nob01,1,1,1")
+            Dim csv = OpenCsv(f, "bref.csv", "LAST,FIRST,BREF ID,BREF H-G,BREF H-H,BREF H-AB", "x,x,FALSE,TRUE,FALSE,TRUE", "Doe,John,doejo01,150,115,400", "Nobody,Known,nob01,1,1,1")
             f.tbBtnLahmanHit.PerformClick()
             Dim lhp = Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT/STATSvsLHP")
             Assert.Equal({"150", "400", "0"}, {Field(lhp, 15), Field(lhp, 5), Field(lhp, 1)})
             Assert.Equal("doejo01", Saved([Global].BBFile, "/LEAGUEDATA/PLAYERDATA/PLAYER[2]", "bref"))
             Assert.Contains("Nobody, Known", f.txtNameless.Text)
+            AssertClosed(csv)
         Finally
             f.Dispose()
         End Try

@@ -481,10 +481,9 @@ Partial Public Class frmGame
                 If VH = "V" Then
 
                     ' The placed runner is the lineup slot before the next batter. For example,
-                    ' BatterV = 4 puts slot 3 on second. A value of 1 is clamped to slot 1 and
-                    ' does not wrap to 9.
+                    ' BatterV = 4 puts slot 3 on second, and BatterV = 1 wraps to slot 9.
                     HBatPos = BatterV - 1
-                    If HBatPos < 1 Then HBatPos = 1
+                    If HBatPos < 1 Then HBatPos = 9
                     Runners(2) = VLineup(HBatPos)
 
                     PitcherRunners(2) = HLineup(10)
@@ -492,7 +491,7 @@ Partial Public Class frmGame
                 Else
 
                     HBatPos = BatterH - 1
-                    If HBatPos < 1 Then HBatPos = 1
+                    If HBatPos < 1 Then HBatPos = 9
                     Runners(2) = HLineup(HBatPos)
 
                     PitcherRunners(2) = VLineup(10)

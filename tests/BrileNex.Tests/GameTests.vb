@@ -1110,4 +1110,19 @@ Public Class GameTests
             CloseBoard(f)
         End Try
     End Sub
+
+    ' An extra inning after the ninth hitter made the last out starts with slot 1 at bat, so the
+    ' runner put on second is slot 9.
+    <Fact>
+    Public Sub ExtraInningRunnerAfterNinthHitterIsSlotNine()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "Human")
+        Using f As New frmGame
+            f.OptionExtraInningsRunner2nd = True
+            SetField(f, "Inning", CShort(10))
+            SetField(f, "BatterV", CShort(1))
+            GetType(frmGame).GetMethod("CheckExtraInningRunner2nd", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {"V"})
+            Assert.Equal([Global].VLineup(9), f.Runners(2))
+        End Using
+    End Sub
 End Class

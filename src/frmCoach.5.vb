@@ -298,7 +298,7 @@ Partial Public Class frmCoach
                 oldcount = Int(oldcount / outcount * 1000 + 0.5)
                 ' This is the gap between the two rates in tenths of the first, centred on 14. For
                 ' example, rates of 100 and 80 give 20 / 10 + 14.5, which becomes 16.
-                oldcount = Int((run - oldcount) / (run / 10) + 14.5)
+                oldcount = Int((run - oldcount) / (Max(run, 1) / 10) + 14.5)
                 oldcount = MinMax(oldcount, 0, 20)
                 total = total & CStr(oldcount) & "~"
             Next z

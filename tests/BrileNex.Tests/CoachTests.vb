@@ -322,6 +322,20 @@ Public Class CoachTests
         End Try
     End Sub
 
+    ' With a league running rate typed in, a score situation where the league made no outs on the
+    ' bases and the team matched it gets the middle value.
+    <Fact>
+    Public Sub GenerateFlatRunWithNoBaserunningOutsGivesMiddleValue()
+        Dim f = OpenCoach()
+        Try
+            f.txtLgRunPer1000.Text = "50"
+            f.tbBtnGenerateCoach.PerformClick()
+            Assert.Equal(L(11, 14, 14, 14, 14, 14, 14, 14, 14, 14, 14, 14), xmlBB.SelectSingleNode(Team1Coach & "/RUN/PROFICIENCY").InnerText)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub GenerateAllBuildsEveryNamedTeam()
         Dim f = OpenCoach()

@@ -347,7 +347,7 @@ Partial Public Class frmGame
                 GameTimeTemp = xmlSelected.GetAttribute("gtTemp").Trim
             End If
             If xmlSelected.HasAttribute("gtWind") Then
-                GameTimeTemp = xmlSelected.GetAttribute("gtWind").Trim
+                GameTimeWind = xmlSelected.GetAttribute("gtWind").Trim
             End If
         End If
 

@@ -383,6 +383,32 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' A resumed game keeps the game-time temperature its save file holds.
+    <Fact>
+    Public Sub ResumedGameKeepsSavedTemperature()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        Dim saved As String
+        Try
+            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 2, 500)
+            saved = [Global].StatsFile
+        Finally
+            CloseBoard(f)
+        End Try
+        xmlStats.Load(saved)
+        Dim temp As String = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/WEATHER").Attributes("gtTemp").Value
+        [Global].StatsFile = saved
+        [Global].BC = "RESUME"
+        Dim g As frmGame = OpenBoard()
+        Try
+            Assert.NotEqual("", temp)
+            Assert.Equal("Temp: " & temp, g.ToolTip1.GetToolTip(g.picWeatherTemp))
+        Finally
+            CloseBoard(g)
+        End Try
+    End Sub
+
     ' J8: AutoPlay through inning 3 hands the game back to play by hand (the mode asked for) after
     ' the third inning.
     <Fact>

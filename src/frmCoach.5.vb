@@ -284,7 +284,7 @@ Partial Public Class frmCoach
             xnode.SetAttribute("out0", 0)
             xnode.SetAttribute("out1", 0)
             xnode.SetAttribute("out2", 0)
-            xnode.SetAttribute("tot", Int(oldcount / outcount * 1000 + 0.5).ToString)
+            xnode.SetAttribute("tot", Int(oldcount / Max(outcount, 1) * 1000 + 0.5).ToString)
 
             total = ""
             For z = 0 To 10

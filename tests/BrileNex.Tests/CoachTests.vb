@@ -331,6 +331,7 @@ Public Class CoachTests
             f.txtLgRunPer1000.Text = "50"
             f.tbBtnGenerateCoach.PerformClick()
             Assert.Equal(L(11, 14, 14, 14, 14, 14, 14, 14, 14, 14, 14, 14), xmlBB.SelectSingleNode(Team1Coach & "/RUN/PROFICIENCY").InnerText)
+            Assert.Equal("0", xmlBB.SelectSingleNode(Team1Coach & "/RUN/@tot").Value)
         Finally
             f.Close()
         End Try

@@ -389,6 +389,17 @@ Public Class StatsTests
         End Using
     End Sub
 
+    ' Box scores, team totals row: a triple down the line (33) counts in the batting average
+    ' as it does in the hits column. The game: 4 at bats, a single and that triple.
+    <Fact>
+    Public Sub BoxScoreTotalsAverageCountsTripleDownTheLine()
+        OneGame("XGC")
+        Dim extra(2, 20) As String
+
+        Assert.Contains("<td class=""highlightgray"" colspan=""0"">.500</td>", stuff.XLSPlayerStatsConstructorMini(1, 10, -1, extra, Stats(40, 4, 19, 1, 33, 1)))
+        Assert.Contains("<td class=""highlightgray"" colspan=""0"">.500</td>", stuff.XLSPlayerStatsConstructor(1, 10, 0, Stats(40, 4, 19, 1, 33, 1)))
+    End Sub
+
     ' The "Reset Stats" job below its confirmations: the steps of mnuResetStats_Click except
     ' ResetOriginalRosters (which asks two questions).
     <Fact>

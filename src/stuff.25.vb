@@ -186,7 +186,7 @@ Partial Module stuff
                     p = CType(xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & PlSort2(i) & "]"), XmlElement)
                     If p IsNot Nothing Then
 
-                        If TmGames(Stats(PlSort1(i), 401)) > 0 Then
+                        If TmGames(Stats(PlSort2(i), 401)) > 0 Then
                             dat(i) = dat(i) & TdLeft(p.GetAttribute("last") & ", " & Mid(p.GetAttribute("first"), 1, 1) & " " & p.GetAttribute("team"), 3) _
                              & Td(Avg(i), 0)
 

@@ -227,6 +227,21 @@ Public Class StatsTests
         End Using
     End Sub
 
+    ' League leaders (hitting), RBI column: the row's own player is checked for team games, not
+    ' the batting leader of that row. AA (player 14, best average) has no games, BB 5.
+    <Fact>
+    Public Sub LeadersRbiColumnChecksItsOwnPlayersTeam()
+        NewLeague(Folder())
+        Dim s(PlayerLast, 401) As Short
+        Dim games(80) As Short
+        games(2) = 5
+        s(14, 401) = 1 : s(14, 80) = 4 : s(14, 19) = 2
+        s(30, 401) = 2 : s(30, 50) = 3
+
+        Dim rows() As String = stuff.DisplayLdBatting1(New ToolStripProgressBar, False, s, games).Split({vbNewLine}, StringSplitOptions.None)
+        Assert.EndsWith("L30, F BB</td><td>3</td></tr>", rows.First(Function(r) r.StartsWith("<tr><td")))
+    End Sub
+
     ' Special report, hitting, for the checked team only.
     <Fact>
     Public Sub SpecialHittingReportListsCheckedTeamOnly()

@@ -49,9 +49,9 @@ Partial Module stuff
                 Array.Clear(sort, 0, [Global].PlayerLast)
                 For player = 1 To [Global].PlayerLast
                     playerorder(player) = player
-                    If (qulif And Stats(player, 70) > 0) And (Stats(player, 401) >= (i3 - 1) * 40 + 1 And Stats(player, 401) <= i3 * 40) Then
+                    If Stats(player, 70) > 0 And (Stats(player, 401) >= (i3 - 1) * 40 + 1 And Stats(player, 401) <= i3 * 40) Then
                         sort(player) = Stats(player, 63) / (Stats(player, 70) / 3) * 9
-                        If Stats(player, 70) / 3 < TmGames(Stats(player, 401)) Then sort(player) = 9999
+                        If qulif And Stats(player, 70) / 3 < TmGames(Stats(player, 401)) Then sort(player) = 9999
                     Else
                         sort(player) = 9999
                     End If
@@ -193,11 +193,11 @@ Partial Module stuff
                 'sort in order 
                 Array.Clear(sort, 0, [Global].PlayerLast)
                 For player = 1 To [Global].PlayerLast
-                    If (qulif And Stats(player, 70) > 0) And (Stats(player, 401) >= (i3 - 1) * 40 + 1 And Stats(player, 401) <= i3 * 40) Then
+                    If Stats(player, 70) > 0 And (Stats(player, 401) >= (i3 - 1) * 40 + 1 And Stats(player, 401) <= i3 * 40) Then
                         sort(player) = Stats(player, 211) + Stats(player, 212) + Stats(player, 213) + Stats(player, 214) + Stats(player, 215) + Stats(player, 216) + Stats(player, 217) + Stats(player, 218) + Stats(player, 219) + Stats(player, 223) + Stats(player, 225) + Stats(player, 227) + Stats(player, 228) + Stats(player, 229) + Stats(player, 233) + Stats(player, 235) + Stats(player, 237) + Stats(player, 238) + Stats(player, 239) + Stats(player, 247) + Stats(player, 248) + Stats(player, 249) + Stats(player, 311) + Stats(player, 312) + Stats(player, 313) + Stats(player, 314) + Stats(player, 315) + Stats(player, 316) + Stats(player, 317) + Stats(player, 318) + Stats(player, 319) + Stats(player, 323) + Stats(player, 325) + Stats(player, 327) + Stats(player, 328) + Stats(player, 329) + Stats(player, 333) + Stats(player, 335) + Stats(player, 337) + Stats(player, 338) + Stats(player, 339) + Stats(player, 347) + Stats(player, 348) + Stats(player, 349)
                         sort(player) += Stats(player, 244) + Stats(player, 344)
                         sort(player) = sort(player) / (Stats(player, 70) / 3)
-                        If Stats(player, 70) / 3 < TmGames(Stats(player, 401)) Then sort(player) = 9999
+                        If qulif And Stats(player, 70) / 3 < TmGames(Stats(player, 401)) Then sort(player) = 9999
                     Else
                         sort(player) = 9999
                     End If

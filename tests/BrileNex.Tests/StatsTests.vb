@@ -242,6 +242,21 @@ Public Class StatsTests
         Assert.EndsWith("L30, F BB</td><td>3</td></tr>", rows.First(Function(r) r.StartsWith("<tr><td")))
     End Sub
 
+    ' League leaders (pitching) without the qualifier: a pitcher's ERA and WHIP are listed.
+    ' Player 2 (AA): 9 innings (27 outs), 3 earned runs (63), 9 walks (244).
+    <Fact>
+    Public Sub PitchingLeadersWithoutQualifierListEraAndWhip()
+        NewLeague(Folder())
+        Dim s(PlayerLast, 401) As Short
+        Dim games(80) As Short
+        games(1) = 5
+        s(2, 401) = 1 : s(2, 70) = 27 : s(2, 63) = 3 : s(2, 244) = 9
+
+        Dim html As String = stuff.DisplayLdPitching1(New ToolStripProgressBar, False, s, games)
+        Assert.Contains("<tr><td class='left' colspan='3'>L2, F AA</td><td>3.00</td>", html)
+        Assert.Contains("L2, F AA</td><td>1.00</td></tr>", html)
+    End Sub
+
     ' Special report, hitting, for the checked team only.
     <Fact>
     Public Sub SpecialHittingReportListsCheckedTeamOnly()

@@ -216,7 +216,7 @@ Partial Module stuff
                                             Td(Format(sort(i), "0.00"), 0)
                         End If
                     Else
-                        PitchL(i - 1) = Td("", 3) & Td("", 0)
+                        PitchL(i - 1) += Td("", 3) & Td("", 0)
                     End If
                 Next i
 

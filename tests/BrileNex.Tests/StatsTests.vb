@@ -257,6 +257,20 @@ Public Class StatsTests
         Assert.Contains("L2, F AA</td><td>1.00</td></tr>", html)
     End Sub
 
+    ' League leaders (pitching): the last row shown keeps its wins leader when no further
+    ' pitcher has a WHIP. Player 2 qualifies and has 5 wins, player 3 has 2 wins.
+    <Fact>
+    Public Sub PitchingLeadersLastRowKeepsItsWinsLeader()
+        NewLeague(Folder())
+        Dim s(PlayerLast, 401) As Short
+        Dim games(80) As Short
+        games(1) = 5
+        s(2, 401) = 1 : s(2, 70) = 27 : s(2, 81) = 5
+        s(3, 401) = 1 : s(3, 81) = 2
+
+        Assert.Contains("L3, F AA</td><td>2</td>", stuff.DisplayLdPitching1(New ToolStripProgressBar, True, s, games))
+    End Sub
+
     ' Special report, hitting, for the checked team only.
     <Fact>
     Public Sub SpecialHittingReportListsCheckedTeamOnly()

@@ -57,15 +57,15 @@ Partial Module stuff
             t = t & TdCHighlightB(C(x, 43).ToString, "whitesmoke")
             t = t & "<TD>" & Format(((PosSeas(11) + PosSeas(12) + PosSeas(13) + PosSeas(14) + PosSeas(15) + _
                   PosSeas(16) + PosSeas(17) + PosSeas(18) + PosSeas(19) + PosSeas(23) + _
-                  PosSeas(25) + PosSeas(27) + PosSeas(28) + PosSeas(29) + PosSeas(37) + _
+                  PosSeas(25) + PosSeas(27) + PosSeas(28) + PosSeas(29) + PosSeas(33) + PosSeas(35) + PosSeas(37) + _
                   PosSeas(38) + PosSeas(39) + PosSeas(47) + PosSeas(48) + PosSeas(49) + _
                   C(x, 11) + C(x, 12) + C(x, 13) + C(x, 14) + C(x, 15) + _
                   C(x, 16) + C(x, 17) + C(x, 18) + C(x, 19) + C(x, 23) + _
-                  C(x, 25) + C(x, 27) + C(x, 28) + C(x, 29) + C(x, 37) + _
+                  C(x, 25) + C(x, 27) + C(x, 28) + C(x, 29) + C(x, 33) + C(x, 35) + C(x, 37) + _
                   C(x, 38) + C(x, 39) + C(x, 47) + C(x, 48) + C(x, 49) + _
                   PosSeas(111) + PosSeas(112) + PosSeas(113) + PosSeas(114) + PosSeas(115) + _
                   PosSeas(116) + PosSeas(117) + PosSeas(118) + PosSeas(119) + PosSeas(123) + _
-                  PosSeas(125) + PosSeas(127) + PosSeas(128) + PosSeas(129) + PosSeas(137) + _
+                  PosSeas(125) + PosSeas(127) + PosSeas(128) + PosSeas(129) + PosSeas(133) + PosSeas(135) + PosSeas(137) + _
                   PosSeas(138) + PosSeas(139) + PosSeas(147) + PosSeas(148) + PosSeas(149)) / _
                   (PosSeas(40) - PosSeas(44) - PosSeas(45) - PosSeas(60) - PosSeas(36) + _
                   PosSeas(140) - PosSeas(144) - PosSeas(145) - PosSeas(160) - PosSeas(136) + _
@@ -113,15 +113,15 @@ Partial Module stuff
             t = t & Td(C(x, 43).ToString)
             t = t & Td(Format(((PosSeas(11) + PosSeas(12) + PosSeas(13) + PosSeas(14) + PosSeas(15) + _
                   PosSeas(16) + PosSeas(17) + PosSeas(18) + PosSeas(19) + PosSeas(23) + _
-                  PosSeas(25) + PosSeas(27) + PosSeas(28) + PosSeas(29) + PosSeas(37) + _
+                  PosSeas(25) + PosSeas(27) + PosSeas(28) + PosSeas(29) + PosSeas(33) + PosSeas(35) + PosSeas(37) + _
                   PosSeas(38) + PosSeas(39) + PosSeas(47) + PosSeas(48) + PosSeas(49) + _
                   C(x, 11) + C(x, 12) + C(x, 13) + C(x, 14) + C(x, 15) + _
                   C(x, 16) + C(x, 17) + C(x, 18) + C(x, 19) + C(x, 23) + _
-                  C(x, 25) + C(x, 27) + C(x, 28) + C(x, 29) + C(x, 37) + _
+                  C(x, 25) + C(x, 27) + C(x, 28) + C(x, 29) + C(x, 33) + C(x, 35) + C(x, 37) + _
                   C(x, 38) + C(x, 39) + C(x, 47) + C(x, 48) + C(x, 49) + _
                   PosSeas(111) + PosSeas(112) + PosSeas(113) + PosSeas(114) + PosSeas(115) + _
                   PosSeas(116) + PosSeas(117) + PosSeas(118) + PosSeas(119) + PosSeas(123) + _
-                  PosSeas(125) + PosSeas(127) + PosSeas(128) + PosSeas(129) + PosSeas(137) + _
+                  PosSeas(125) + PosSeas(127) + PosSeas(128) + PosSeas(129) + PosSeas(133) + PosSeas(135) + PosSeas(137) + _
                   PosSeas(138) + PosSeas(139) + PosSeas(147) + PosSeas(148) + PosSeas(149)) / _
                   (PosSeas(40) - PosSeas(44) - PosSeas(45) - PosSeas(60) - PosSeas(36) + _
                   PosSeas(140) - PosSeas(144) - PosSeas(145) - PosSeas(160) - PosSeas(136) + _

@@ -444,6 +444,17 @@ Public Class StatsTests
         Assert.Contains("<td class=""highlightgray"" colspan=""0"">.500</td>", stuff.XLSPlayerStatsConstructor(1, 10, 0, Stats(40, 4, 19, 1, 33, 1)))
     End Sub
 
+    ' Mini box score, a batter's row: his triple down the line (33) counts in his average.
+    <Fact>
+    Public Sub MiniBoxBatterAverageCountsTripleDownTheLine()
+        OneGame("XGC")
+        Dim extra(2, 20) As String
+        Dim c(PlayerLast, 400) As Integer
+        c(14, 40) = 4 : c(14, 19) = 1 : c(14, 33) = 1
+
+        Assert.EndsWith("<td>.500</td><td>0</td>", stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c))
+    End Sub
+
     ' The "Reset Stats" job below its confirmations: the steps of mnuResetStats_Click except
     ' ResetOriginalRosters (which asks two questions).
     <Fact>

@@ -94,9 +94,11 @@ Partial Module stuff
         For j8 = 0 To 70
             StrtTxt = StrtTxt & "0~"
         Next
-        ' Index 0 is left Nothing. Plays 1 to 1000 start as all-zero strands, so RsTxt lookups
-        ' meet zero fields until a strand is copied in.
-        For j8 = 1 To 1000
+        ' Plays 0 to 1000 start as all-zero strands, so RsTxt lookups meet zero fields until a
+        ' strand is copied in. Play 0 stands for the one before the first play, so the strands
+        ' read from it on the first play are all zero as well.
+        CurPn(0) = StrtTxt : CurNm(0) = StrtTxt : Paa(0) = StrtTxt : OnBs(0) = StrtTxt
+        For j8 = 0 To 1000
             RsTxt(j8) = StrtTxt       ' fill all play run actual text with zeros
         Next
 
@@ -347,9 +349,10 @@ xmlStats.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText.Trim & "</H4>" & vbCr
                 HTMLpage = HTMLpage & TdCHighlightB(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/INNING").InnerText.Trim, hb, 0)
                 HTMLpage = HTMLpage & TdCHighlightB(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/OUTS").InnerText.Trim, hb, 0)
                 ' The Count column reads BALLS and STRIKES from the play before this one, which is
-                ' the count the batter faced. The later Count column shows this play's own values.
+                ' the count the batter faced (0-0 on the first play). The later Count column shows
+                ' this play's own values.
                 HTMLpage = HTMLpage & TdCHighlightB(TmpScrRunMtc(0).ToString & "-" & TmpScrRunMtc(1).ToString, hb, 0) _
-                & TdCHighlightB((xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/BALLS").InnerText.Trim _
+                & TdCHighlightB(If(i1 = 1, "0-0", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/BALLS").InnerText.Trim _
                 & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 - 1 & "]/STRIKES").InnerText.Trim), hb, 0) _
                 & TdCHighlightB(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i1 & "]/PITCHES").InnerText.Trim, hb, 0)
 

@@ -576,6 +576,25 @@ Public Class StatsTests
         End Using
     End Sub
 
+    ' Adds two plays to game file x; the play numbered written (field 46 of FIELDING0 set, no
+    ' outs) is the one the game logs write.
+    Private Shared Sub AddPlays(x As XmlDocument, written As Integer)
+        For p As Integer = 1 To 2
+            Dim play As XmlElement = Add(x.DocumentElement, "PLAYDATA")
+            play.SetAttribute("num", p.ToString)
+            For Each el As String In {"FIELDING0", "FIELDING1", "FIELDING2", "FIELDING3"}
+                Add(play, el).InnerText = If(p = written And el = "FIELDING0", String.Concat(Enumerable.Repeat("0~", 46)) & "1~" & String.Concat(Enumerable.Repeat("0~", 24)), String.Concat(Enumerable.Repeat("0~", 71)))
+            Next
+            For Each el As String In {"POSSESSION", "SCORERS0", "SCORERS1", "SCORERS2", "SCORERS3", "OUTS", "INNING", "BALLS", "STRIKES", "BATTER", "BATS", "PITCHER", "THROWS", "BEGINRUNNERS1", "BEGINRUNNERS2", "BEGINRUNNERS3", "DEFENSE2", "DEFENSE3", "DEFENSE4", "DEFENSE5", "DEFENSE6", "DEFENSE7", "DEFENSE8", "DEFENSE9", "RESULTNUMBER", "MATCHUPWINNER", "PITCHES", "DICE"}
+                Dim e As XmlElement = Add(play, el)
+                e.InnerText = "0"
+                For Each a As String In {"positioning", "matchup", "OPoints", "DPoints", "OPitch", "DPitch", "d10a", "d10b", "d20", "d6a", "d6b", "d10aZ", "d10bZ", "d20Z", "d6aZ", "d6bZ"}
+                    e.SetAttribute(a, "")
+                Next
+            Next
+        Next
+    End Sub
+
     ' Extracted reports, "Game Logs": each played game's rows come from its own file, not from
     ' the game loaded before.
     <Fact>
@@ -590,21 +609,7 @@ Public Class StatsTests
             x.Load(Path.Combine(games, n))
             x.DocumentElement.SetAttribute("version", "1.4")
             Add(x.DocumentElement, "NETFILEID").InnerText = n
-            ' Two plays; the second one (field 46 of FIELDING0 set, no outs) is written to the log.
-            For p As Integer = 1 To 2
-                Dim play As XmlElement = Add(x.DocumentElement, "PLAYDATA")
-                play.SetAttribute("num", p.ToString)
-                For Each el As String In {"FIELDING0", "FIELDING1", "FIELDING2", "FIELDING3"}
-                    Add(play, el).InnerText = If(p = 2 And el = "FIELDING0", String.Concat(Enumerable.Repeat("0~", 46)) & "1~" & String.Concat(Enumerable.Repeat("0~", 24)), String.Concat(Enumerable.Repeat("0~", 71)))
-                Next
-                For Each el As String In {"POSSESSION", "SCORERS0", "SCORERS1", "SCORERS2", "SCORERS3", "OUTS", "INNING", "BALLS", "STRIKES", "BATTER", "BATS", "PITCHER", "THROWS", "BEGINRUNNERS1", "BEGINRUNNERS2", "BEGINRUNNERS3", "DEFENSE2", "DEFENSE3", "DEFENSE4", "DEFENSE5", "DEFENSE6", "DEFENSE7", "DEFENSE8", "DEFENSE9", "RESULTNUMBER", "MATCHUPWINNER", "PITCHES", "DICE"}
-                    Dim e As XmlElement = Add(play, el)
-                    e.InnerText = "0"
-                    For Each a As String In {"positioning", "matchup", "OPoints", "DPoints", "OPitch", "DPitch", "d10a", "d10b", "d20", "d6a", "d6b", "d10aZ", "d10bZ", "d20Z", "d6aZ", "d6bZ"}
-                        e.SetAttribute(a, "")
-                    Next
-                Next
-            Next
+            AddPlays(x, 2)
             x.Save(Path.Combine(games, n))
         Next
         ' The first game is the one loaded earlier.
@@ -661,6 +666,17 @@ Public Class StatsTests
         saved.Load(Directory.GetFiles(games).Single())
         Assert.Equal("1", saved.SelectSingleNode("/STATSDATA/LEAGUENUMBER").InnerText)
         Assert.Equal("1/1/2026", saved.SelectSingleNode("/STATSDATA/GAMEDATE").InnerText)
+    End Sub
+
+    ' Extended game log: when the first play gets a row, it is written with the count 0-0 before it.
+    <Fact>
+    Public Sub ExtendedGameLogWritesFirstPlay()
+        OneGame("XGC")
+        AddPlays(xmlStats, 1)
+        Dim log As String = stuff.DisplayGameLogExtended(StatsFile, New ToolStripProgressBar, New ToolStripTextBox)
+        ' Rec 1, inning 0, outs 0, score 0-0, count 0-0.
+        Dim td As String = "<td class=""white"" colspan=""0"">"
+        Assert.Contains("<tr>" & td & "1</td>" & td & "0</td>" & td & "0</td>" & td & "0-0</td>" & td & "0-0</td>", log)
     End Sub
 
 End Class

@@ -42,15 +42,17 @@ Partial Module stuff
             Return LineBuf
         End If
 
-        ' Builds 71 "0" fields, each followed by "~". Slots 1 to 1000 of tempFielding get this
+        ' Builds 71 "0" fields, each followed by "~". Slots 0 to 1000 of tempFielding get this
         ' string, so a slot that is never copied into parses as "0" for every field asked of
-        ' TildaParser. Slot 0 is not filled.
+        ' TildaParser. Slot 0 of raw1 to raw4 stands for the record before the first and gets
+        ' it too.
         For tempBuffer = 0 To 70
             tempGameScoreString = tempGameScoreString & "0" & "~"
         Next tempBuffer
-        For temp = 1 To 1000
+        For temp = 0 To 1000
             tempFielding(temp) = tempGameScoreString
         Next temp
+        raw1(0) = tempGameScoreString : raw2(0) = tempGameScoreString : raw3(0) = tempGameScoreString : raw4(0) = tempGameScoreString
 
         Dim VisitTeamNumber = CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/VISITTEAM").InnerText.Trim()))
         Dim VisitInitials = xmlStats.SelectSingleNode("/STATSDATA/VISITINITIALS").InnerText.Trim()
@@ -315,8 +317,9 @@ Partial Module stuff
                 LineBuf = LineBuf & CSV("'" & BoxScore(0).ToString & "-" & BoxScore(1).ToString)
 
                 ' This Count is the count before the play, taken from the previous record's balls
-                ' and strikes. The second Count column later in the row uses the current record.
-                LineBuf = LineBuf & CSV("'" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BALLS").InnerText.Trim & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/STRIKES").InnerText.Trim)
+                ' and strikes (0-0 on the first record). The second Count column later in the row
+                ' uses the current record.
+                LineBuf = LineBuf & CSV("'" & If(NumRows = 1, "0-0", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BALLS").InnerText.Trim & "-" & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/STRIKES").InnerText.Trim))
 
                 If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows) & "]/POSSESSION").InnerText.Trim = VisitTeamNickname Then ' bat tm
                     LineBuf = LineBuf & CSV(VisitInitials)
@@ -335,10 +338,10 @@ Partial Module stuff
                 LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows) & "]/PITCHER").InnerText.Trim)))) 'pitcher
                 LineBuf = LineBuf & CSV(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows) & "]/THROWS").InnerText.Trim)
                 ' Runners on base come from the previous record's BEGINRUNNERS, so they show who
-                ' was on base before this play.
-                LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BEGINRUNNERS1").InnerText.Trim)))) 'runner 1
-                LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BEGINRUNNERS2").InnerText.Trim)))) 'runner 2
-                LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BEGINRUNNERS3").InnerText.Trim)))) 'runner 3
+                ' was on base before this play. The first record has none before it.
+                LineBuf = LineBuf & CSV(If(NumRows = 1, "", ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BEGINRUNNERS1").InnerText.Trim))))) 'runner 1
+                LineBuf = LineBuf & CSV(If(NumRows = 1, "", ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BEGINRUNNERS2").InnerText.Trim))))) 'runner 2
+                LineBuf = LineBuf & CSV(If(NumRows = 1, "", ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/BEGINRUNNERS3").InnerText.Trim))))) 'runner 3
                 ' DEFENSE2 to DEFENSE9 map to C through RF. The catcher has no positioning column,
                 ' matching the header.
                 LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows) & "]/DEFENSE2").InnerText.Trim)))) 'C
@@ -484,22 +487,22 @@ Partial Module stuff
 
                 ' Scorers are written in the order SCORERS3, 2, 1, 0. The header's Score 1
                 ' therefore holds SCORERS3 and Score 4 holds SCORERS0.
-                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS3").InnerText.Trim) <> 0 Then
+                If NumRows > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS3").InnerText.Trim) <> 0 Then
                     LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS3").InnerText.Trim)))) 'score 3
                 Else
                     LineBuf = LineBuf & CSV(" ") 'score 3
                 End If
-                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS2").InnerText.Trim) <> 0 Then
+                If NumRows > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS2").InnerText.Trim) <> 0 Then
                     LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS2").InnerText.Trim)))) 'score 2
                 Else
                     LineBuf = LineBuf & CSV(" ") 'score 2
                 End If
-                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS1").InnerText.Trim) <> 0 Then
+                If NumRows > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS1").InnerText.Trim) <> 0 Then
                     LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS1").InnerText.Trim)))) 'score 1
                 Else
                     LineBuf = LineBuf & CSV(" ") 'score 1
                 End If
-                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS0").InnerText.Trim) <> 0 Then
+                If NumRows > 1 AndAlso Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS0").InnerText.Trim) <> 0 Then
                     LineBuf = LineBuf & CSV(ExtractLastName(CShort(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & CStr(NumRows - 1) & "]/SCORERS0").InnerText.Trim)))) 'score 0
                 Else
                     LineBuf = LineBuf & CSV(" ") 'score 0

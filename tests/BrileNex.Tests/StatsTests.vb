@@ -679,4 +679,15 @@ Public Class StatsTests
         Assert.Contains("<tr>" & td & "1</td>" & td & "0</td>" & td & "0</td>" & td & "0-0</td>" & td & "0-0</td>", log)
     End Sub
 
+    ' Extended game log as CSV: when the first play gets a row, it is written with the count 0-0
+    ' before it.
+    <Fact>
+    Public Sub ExtendedGameLogCSVWritesFirstPlay()
+        OneGame("XGC")
+        Add(xmlStats.DocumentElement, "NETFILEID").InnerText = "G1"
+        AddPlays(xmlStats, 1)
+        Dim log As String = stuff.DisplayGameLogExtendedCSV(StatsFile, New ToolStripProgressBar, New ToolStripTextBox)
+        Assert.Contains("""1/1/2026"",""G1"",""1(1)"",""0"",""0"",""'0-0"",""'0-0"",", log)
+    End Sub
+
 End Class

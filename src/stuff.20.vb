@@ -331,13 +331,11 @@ Partial Module stuff
         Loop
     End Sub
     Public Sub AddTeamDataElement(ByVal elementName As String)
-        For Tm As Short = 1 To 5
-            For a As Short = 1 To 80
-                Dim adn As XmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & a & "]")
-                Dim anElement As XmlElement = xmlBB.CreateElement(elementName)
-                anElement.InnerText = ""
-                adn.AppendChild(anElement)
-            Next
+        For a As Short = 1 To 80
+            Dim adn As XmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & a & "]")
+            Dim anElement As XmlElement = xmlBB.CreateElement(elementName)
+            anElement.InnerText = ""
+            adn.AppendChild(anElement)
         Next
         SaveBBFile(xmlBB, BBFile)
     End Sub

@@ -690,4 +690,15 @@ Public Class StatsTests
         Assert.Contains("""1/1/2026"",""G1"",""1(1)"",""0"",""0"",""'0-0"",""'0-0"",", log)
     End Sub
 
+    ' Adding a team field puts one empty element of that name in each of the 80 teams and saves.
+    <Fact>
+    Public Sub AddedTeamFieldIsAddedOncePerTeam()
+        NewLeague(Folder())
+        stuff.AddTeamDataElement("NEWFIELD")
+        Dim saved As New XmlDocument
+        saved.Load(BBFile)
+        Assert.Equal(80, saved.SelectNodes("/LEAGUEDATA/LEAGUE/TEAMDATA/NEWFIELD").Count)
+        Assert.Equal(1, saved.SelectNodes("/LEAGUEDATA/LEAGUE/TEAMDATA[80]/NEWFIELD").Count)
+    End Sub
+
 End Class

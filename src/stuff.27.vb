@@ -24,7 +24,7 @@ Module stuff
         Next z
         ' When the scan reaches the end, the text after the last CR becomes the final line, which
         ' has no CR of its own.
-        If z >= Len(p) Then
+        If z > Len(p) Then
             z1 = ST + 1
             ST = Len(p)
         End If

@@ -671,6 +671,15 @@ Public Class GameTests
         Assert.Equal("one hundred third", NumToWord(103))
     End Sub
 
+    ' A play's play-by-play text is queued line by line, the last line too when the text ends
+    ' with a carriage return.
+    <Fact>
+    Public Sub PlayByPlayQueuesLastLineEndingInReturn()
+        Dim q As New Collections.Queue
+        stuff.PBPHasher("Strike one." & vbCr & "Smith singles." & vbCr, q)
+        Assert.Equal({"Strike one.", "Smith singles."}, q.Cast(Of String)().ToArray())
+    End Sub
+
     ' J13: the play-by-play tools of a game played by hand. Copy PBP puts the shown play-by-play
     ' on the clipboard; Replay shows the last batter's again after the next batter cleared it;
     ' Pause waits until Cancel (or Pause again) is pressed, and Cancel marks the game to be stopped.

@@ -180,7 +180,7 @@ Partial Module stuff
 
                 For i = 0 To 14 'place in order
                     PitNode = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & tempplayerorder5(i) & "]")
-                    If PitNode IsNot Nothing Then
+                    If PitNode IsNot Nothing And sort(i) <> 0 Then
                         If TmGames(Stats(tempplayerorder5(i), 401)) > 0 Then PitchL(i) += TdLeft(PitNode.GetAttribute("last") & ", " & Mid(PitNode.GetAttribute("first"), 1, 1) & " " & PitNode.GetAttribute("team"), 3, 0, "left") &
                                              Td(sort(i), 0)
                     Else

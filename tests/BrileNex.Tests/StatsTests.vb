@@ -258,7 +258,8 @@ Public Class StatsTests
     End Sub
 
     ' League leaders (pitching): the last row shown keeps its wins leader when no further
-    ' pitcher has a WHIP. Player 2 qualifies and has 5 wins, player 3 has 2 wins.
+    ' pitcher has a WHIP. Player 2 qualifies and has 5 wins, player 3 has 2 wins. Each row keeps
+    ' its six name and value cell pairs, the strikeout column of a row without a leader too.
     <Fact>
     Public Sub PitchingLeadersLastRowKeepsItsWinsLeader()
         NewLeague(Folder())
@@ -268,7 +269,9 @@ Public Class StatsTests
         s(2, 401) = 1 : s(2, 70) = 27 : s(2, 81) = 5
         s(3, 401) = 1 : s(3, 81) = 2
 
-        Assert.Contains("L3, F AA</td><td>2</td>", stuff.DisplayLdPitching1(New ToolStripProgressBar, True, s, games))
+        Dim html As String = stuff.DisplayLdPitching1(New ToolStripProgressBar, True, s, games)
+        Assert.Contains("L3, F AA</td><td>2</td>", html)
+        Assert.All(html.Split({vbNewLine}, StringSplitOptions.None).Where(Function(r) r.StartsWith("<tr><td")), Sub(r) Assert.Equal(12, r.Split({"<td"}, StringSplitOptions.None).Length - 1))
     End Sub
 
     ' Special report, hitting, for the checked team only.

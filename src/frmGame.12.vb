@@ -321,8 +321,8 @@ Partial Public Class frmGame
             If slot = 7 Then LabelSet(lblPlatoon7V, PlayerName, PlayerBats)
             If slot = 8 Then LabelSet(lblPlatoon8V, PlayerName, PlayerBats)
             If slot = 9 Then LabelSet(lblPlatoon9V, PlayerName, PlayerBats)
-            ' Both teams write the shared lblPitcher, so whichever side is labelled last wins.
-            If slot = 10 Then LabelSet(lblPitcherV, PlayerName, PlayerBats) : lblPitcher.Text = ExtractFirstName(x) & " " & ExtractLastName(x)
+            ' The shared lblPitcher is written only for the team in the field.
+            If slot = 10 Then LabelSet(lblPitcherV, PlayerName, PlayerBats) : If Possession = lblScoreBoardH.Text.Trim Then lblPitcher.Text = ExtractFirstName(x) & " " & ExtractLastName(x)
         Else
             If slot = 1 Then LabelSet(lblPlatoon1H, PlayerName, PlayerBats)
             If slot = 2 Then LabelSet(lblPlatoon2H, PlayerName, PlayerBats)
@@ -333,7 +333,7 @@ Partial Public Class frmGame
             If slot = 7 Then LabelSet(lblPlatoon7H, PlayerName, PlayerBats)
             If slot = 8 Then LabelSet(lblPlatoon8H, PlayerName, PlayerBats)
             If slot = 9 Then LabelSet(lblPlatoon9H, PlayerName, PlayerBats)
-            If slot = 10 Then LabelSet(lblPitcherH, PlayerName, PlayerBats) : lblPitcher.Text = ExtractFirstName(x) & " " & ExtractLastName(x)
+            If slot = 10 Then LabelSet(lblPitcherH, PlayerName, PlayerBats) : If Possession = lblScoreBoardV.Text.Trim Then lblPitcher.Text = ExtractFirstName(x) & " " & ExtractLastName(x)
         End If
     End Sub
 

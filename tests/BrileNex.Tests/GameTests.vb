@@ -409,6 +409,33 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' A game stopped while the home team bats is resumed with the visitors' pitcher in the pitcher
+    ' box, the one who pitches to the next batter.
+    <Fact>
+    Public Sub ResumedGameInBottomHalfShowsVisitorsPitcher()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        Dim saved As String
+        Try
+            PlayByHand(f, Function() xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION") IsNot Nothing AndAlso xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION").InnerText.Trim = "Team2", 2000)
+            saved = [Global].StatsFile
+        Finally
+            CloseBoard(f)
+        End Try
+        [Global].StatsFile = saved
+        [Global].BC = "RESUME"
+        xmlStats.Load(saved)
+        Dim g As frmGame = OpenBoard()
+        Try
+            Assert.Equal("Team2", g.Possession)
+            Assert.Equal(1, CInt(Field(g, "Pitcher")))
+            Assert.Equal("F1 Player1", g.lblPitcher.Text)
+        Finally
+            CloseBoard(g)
+        End Try
+    End Sub
+
     ' J8: AutoPlay through inning 3 hands the game back to play by hand (the mode asked for) after
     ' the third inning.
     <Fact>

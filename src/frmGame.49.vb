@@ -330,8 +330,8 @@ Partial Public Class frmGame
 
         Possession = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/POSSESSION").InnerText.Trim
 
-        ' Always the visitor's pitcher, whichever team is batting.
-        PitcherOther = VLineup(10)
+        ' The batting team's pitcher, as the change of sides leaves it.
+        If Possession = lblScoreBoardH.Text.Trim Then PitcherOther = HLineup(10) Else PitcherOther = VLineup(10)
 
         'Check the weather
         If WeatherRolled = False Then

@@ -436,6 +436,36 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' Plays recorded after a resume in the bottom half keep the home pitcher as the other pitcher
+    ' (PITCHEROTHER, the batting team's pitcher, which the compile offers the win).
+    <Fact>
+    Public Sub ResumedGameInBottomHalfRecordsHomePitcherAsOther()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        Dim saved As String
+        Dim plays As Integer
+        Try
+            PlayByHand(f, Function() xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION") IsNot Nothing AndAlso xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION").InnerText.Trim = "Team2", 2000)
+            saved = [Global].StatsFile
+            plays = xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count
+            Assert.Equal("26", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays & "]/PITCHEROTHER").InnerText.Trim)
+        Finally
+            CloseBoard(f)
+        End Try
+        [Global].StatsFile = saved
+        [Global].BC = "RESUME"
+        xmlStats.Load(saved)
+        Dim g As frmGame = OpenBoard()
+        Try
+            PlayByHand(g, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count > plays, 500)
+            Assert.Equal("Team2", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays + 1 & "]/POSSESSION").InnerText.Trim)
+            Assert.Equal("26", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays + 1 & "]/PITCHEROTHER").InnerText.Trim)
+        Finally
+            CloseBoard(g)
+        End Try
+    End Sub
+
     ' J8: AutoPlay through inning 3 hands the game back to play by hand (the mode asked for) after
     ' the third inning.
     <Fact>

@@ -137,6 +137,28 @@ Public Class GameTests
         Made.Clear()
     End Sub
 
+    ' Plays a new exhibition by hand until done(board), leaves it unfinished and returns its
+    ' save file.
+    Private Shared Function LeftGame(done As Func(Of frmGame, Boolean), maxSteps As Integer) As String
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            PlayByHand(f, Function() done(f), maxSteps)
+            Return [Global].StatsFile
+        Finally
+            CloseBoard(f)
+        End Try
+    End Function
+
+    ' Shows the board on save file saved, as Resume does.
+    Private Shared Function ResumedBoard(saved As String) As frmGame
+        [Global].StatsFile = saved
+        [Global].BC = "RESUME"
+        xmlStats.Load(saved)
+        Return OpenBoard()
+    End Function
+
     Private Shared Sub Pump(seconds As Double)
         Dim t As Date = Now.AddSeconds(seconds)
         Do While Now < t
@@ -348,27 +370,13 @@ Public Class GameTests
     ' same file.
     <Fact>
     Public Sub ResumedGameGoesOnWhereItStopped()
-        Dim dir As String = NewLeague()
-        PickGame("EXHIBITION", "NORMAL", "AI")
-        Dim f As frmGame = OpenBoard()
-        Dim saved As String
-        Dim plays As Integer
-        Dim inning As String
-        Try
-            PlayByHand(f, Function() Val(f.lblInning.Text) >= 2 And xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 10, 2000)
-            saved = [Global].StatsFile
-            plays = xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count
-            inning = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/INNING").InnerText.Trim
-        Finally
-            CloseBoard(f)
-        End Try
+        Dim saved As String = LeftGame(Function(f) Val(f.lblInning.Text) >= 2 And xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 10, 2000)
+        Dim plays As Integer = xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count
+        Dim inning As String = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/INNING").InnerText.Trim
 
         [Global].Visitor = 0
         [Global].Home = 0
-        [Global].StatsFile = saved
-        [Global].BC = "RESUME"
-        xmlStats.Load(saved)
-        Dim g As frmGame = OpenBoard()
+        Dim g As frmGame = ResumedBoard(saved)
         Try
             Assert.Equal(1, CInt([Global].Visitor))
             Assert.Equal(2, CInt([Global].Home))
@@ -386,21 +394,10 @@ Public Class GameTests
     ' A resumed game keeps the game-time temperature its save file holds.
     <Fact>
     Public Sub ResumedGameKeepsSavedTemperature()
-        NewLeague()
-        PickGame("EXHIBITION", "NORMAL", "AI")
-        Dim f As frmGame = OpenBoard()
-        Dim saved As String
-        Try
-            PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 2, 500)
-            saved = [Global].StatsFile
-        Finally
-            CloseBoard(f)
-        End Try
+        Dim saved As String = LeftGame(Function(f) xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 2, 500)
         xmlStats.Load(saved)
         Dim temp As String = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/WEATHER").Attributes("gtTemp").Value
-        [Global].StatsFile = saved
-        [Global].BC = "RESUME"
-        Dim g As frmGame = OpenBoard()
+        Dim g As frmGame = ResumedBoard(saved)
         Try
             Assert.NotEqual("", temp)
             Assert.Equal("Temp: " & temp, g.ToolTip1.GetToolTip(g.picWeatherTemp))
@@ -410,54 +407,19 @@ Public Class GameTests
     End Sub
 
     ' A game stopped while the home team bats is resumed with the visitors' pitcher in the pitcher
-    ' box, the one who pitches to the next batter.
+    ' box, the one who pitches to the next batter. The plays recorded after it keep the home
+    ' pitcher as the other pitcher (PITCHEROTHER, the batting team's pitcher, which the compile
+    ' offers the win), as the plays before the stop did.
     <Fact>
-    Public Sub ResumedGameInBottomHalfShowsVisitorsPitcher()
-        NewLeague()
-        PickGame("EXHIBITION", "NORMAL", "AI")
-        Dim f As frmGame = OpenBoard()
-        Dim saved As String
-        Try
-            PlayByHand(f, Function() xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION") IsNot Nothing AndAlso xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION").InnerText.Trim = "Team2", 2000)
-            saved = [Global].StatsFile
-        Finally
-            CloseBoard(f)
-        End Try
-        [Global].StatsFile = saved
-        [Global].BC = "RESUME"
-        xmlStats.Load(saved)
-        Dim g As frmGame = OpenBoard()
+    Public Sub ResumedGameInBottomHalfKeepsVisitorsPitcherPitching()
+        Dim saved As String = LeftGame(Function(f) xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION") IsNot Nothing AndAlso xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION").InnerText.Trim = "Team2", 2000)
+        Dim plays As Integer = xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count
+        Assert.Equal("26", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays & "]/PITCHEROTHER").InnerText.Trim)
+        Dim g As frmGame = ResumedBoard(saved)
         Try
             Assert.Equal("Team2", g.Possession)
             Assert.Equal(1, CInt(Field(g, "Pitcher")))
             Assert.Equal("F1 Player1", g.lblPitcher.Text)
-        Finally
-            CloseBoard(g)
-        End Try
-    End Sub
-
-    ' Plays recorded after a resume in the bottom half keep the home pitcher as the other pitcher
-    ' (PITCHEROTHER, the batting team's pitcher, which the compile offers the win).
-    <Fact>
-    Public Sub ResumedGameInBottomHalfRecordsHomePitcherAsOther()
-        NewLeague()
-        PickGame("EXHIBITION", "NORMAL", "AI")
-        Dim f As frmGame = OpenBoard()
-        Dim saved As String
-        Dim plays As Integer
-        Try
-            PlayByHand(f, Function() xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION") IsNot Nothing AndAlso xmlStats.SelectSingleNode("(/STATSDATA/PLAYDATA)[last()]/POSSESSION").InnerText.Trim = "Team2", 2000)
-            saved = [Global].StatsFile
-            plays = xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count
-            Assert.Equal("26", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays & "]/PITCHEROTHER").InnerText.Trim)
-        Finally
-            CloseBoard(f)
-        End Try
-        [Global].StatsFile = saved
-        [Global].BC = "RESUME"
-        xmlStats.Load(saved)
-        Dim g As frmGame = OpenBoard()
-        Try
             PlayByHand(g, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count > plays, 500)
             Assert.Equal("Team2", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays + 1 & "]/POSSESSION").InnerText.Trim)
             Assert.Equal("26", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & plays + 1 & "]/PITCHEROTHER").InnerText.Trim)
@@ -507,12 +469,7 @@ Public Class GameTests
     ' by its close box is not shown again, with its game, for the next one.
     <Fact>
     Public Sub ResumeFromMainWindowShowsANewBoardEachTime()
-        NewLeague()
-        PickGame("EXHIBITION", "NORMAL", "AI")
-        Dim f As frmGame = OpenBoard()
-        PlayByHand(f, Function() xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 3, 500)
-        Dim saved As String = [Global].StatsFile
-        CloseBoard(f)
+        Dim saved As String = LeftGame(Function(f) xmlStats.SelectNodes("/STATSDATA/PLAYDATA").Count >= 3, 500)
         [Global].DivisionCurrentRecord = 1
         Made.AddRange(PutProgramFiles())
         Dim boards As New List(Of frmGame)

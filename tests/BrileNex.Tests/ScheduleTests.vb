@@ -705,6 +705,12 @@ Public Class ScheduleTests
     <Fact>
     Public Sub DraftExportARosterAndImportItAgain()
         RosterLeague()
+        Dim sits = {"SIT000", "SIT100", "SIT010", "SIT001", "SIT110", "SIT101", "SIT011", "SIT111"}
+        For i As Integer = 0 To 7
+            Node("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/COACH/BUNT/" & sits(i)).InnerText = (i + 1) & "~0~"
+            Node("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/COACH/STEAL/" & sits(i)).InnerText = (i + 11) & "~0~"
+        Next
+        stuff.SaveBBFile(xmlBB, BBFile)
         Dim before As List(Of Integer) = RosterOf(xmlBB, 1)
         Dim f As frmDraft = Open(New frmDraft)
         Dim exp As String = Path.Combine(Dir, "Aces.X4BBRST")
@@ -716,7 +722,12 @@ Public Class ScheduleTests
         Assert.NotEqual(before, RosterOf(Saved(), 1))
         Answer("Open", exp)
         f.mnuImportRoster.PerformClick()
-        Assert.Equal(before, RosterOf(Saved(), 1))
+        Dim x As XmlDocument = Saved()
+        Assert.Equal(before, RosterOf(x, 1))
+        For i As Integer = 0 To 7
+            Assert.Equal((i + 1) & "~0~", x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/COACH/BUNT/" & sits(i)).InnerText)
+            Assert.Equal((i + 11) & "~0~", x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/COACH/STEAL/" & sits(i)).InnerText)
+        Next
     End Sub
 
     <Fact>

@@ -118,7 +118,7 @@ Partial Public Class frmDataImporter
 
             ' Record 1 is skipped as the header line.
             If RecCount <> 1 Then
-                PlyrStats3kyr = False
+                PlyrStats3kyr = False : ThrowH = "" : ThrowH2 = ""
                 For ThrowCount = 1 To PlayerLast
                     ' Names are matched exactly, case included. A pitcher found in AR(25) marks
                     ' the game for the winning team's slot 23.
@@ -128,9 +128,9 @@ Partial Public Class frmDataImporter
 
                     If AR(25) = PlayerList(ThrowCount) Then PlyrStats3kyr = True : PStats(ThrowCount, 0, 23) += 1
 
-                    ' ThrowH and ThrowH2 change only on a match and are not cleared between
-                    ' records. The ElseIf means a name matching both AR(720) and AR(740) sets only
-                    ' ThrowH.
+                    ' ThrowH and ThrowH2 are cleared for each record and set only on a match, so a
+                    ' starter not in the list counts in no hand split. The ElseIf means a name
+                    ' matching both AR(720) and AR(740) sets only ThrowH.
                     If AR(720) = PlayerList(ThrowCount) Then
                         ThrowH = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & ThrowCount & "]").Attributes("throws").InnerText.Trim
                     ElseIf AR(740) = PlayerList(ThrowCount) Then

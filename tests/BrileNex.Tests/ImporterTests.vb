@@ -748,6 +748,25 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub WlsImportLeavesHandSplitsOfAnUnlistedStarterUncounted()
+        Dim f = ShowImporter()
+        Try
+            ' New York (retro NYA) visits and wins twice: first with Roe (throws R), then with a starter not in the league
+            OpenCsv(f, "wlshand.csv",
+                "RETRO GAME ID,RETRO VIS,RETRO HOM,RETRO VIS SCORE,RETRO HOME SCORE,RETRO VIS STARTING PITCHER,RETRO HOM STARTING PITCHER",
+                "BOS196004120,NYA,BOS,5,2,roer001,zedb001",
+                "BOS196004130,NYA,BOS,3,1,xxxx001,zedb001")
+            f.tbBtnWLS.PerformClick()
+
+            Dim l = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/PITCH[1]")
+            Dim r = Saved([Global].BBFile, "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/PITCH[2]")
+            Assert.Equal({"0", "1"}, {Field(l, 21), Field(r, 21)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TeamInitialsImportSetsRetroCodeOfMatchingTeam()
         Dim f = ShowImporter()
         Try

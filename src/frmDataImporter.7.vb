@@ -120,9 +120,10 @@ Partial Public Class frmDataImporter
                 vArray(x) = TildaParser(node.InnerText.Trim(), 0, x)
             Next
 
-            ' Pads FIELD/STATS to 41 fields so the final write can read indices 0 to 40.
+            ' Keeps fields 13 to 40 and pads a missing one with "0", so FIELD/STATS has the 41
+            ' fields that the final write reads.
             For x = 13 To 40
-                vArray(x) = "0"
+                vArray(x) = TildaParser(node.InnerText.Trim(), 0, x)
             Next
 
             vArray(1) = "0"

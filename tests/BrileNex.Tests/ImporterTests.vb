@@ -1058,6 +1058,25 @@ Public Class ImporterTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CgImportKeepsTheOtherPitcherFieldingStats()
+        Dim f = ShowImporter()
+        Try
+            Dim stats = "/LEAGUEDATA/PLAYERDATA/PLAYER[1]/FIELD/STATS[1]"
+            Dim old = Zeros(41).Split("~"c)
+            old(14) = "3" : old(36) = "0.9" : old(40) = "12"
+            [Global].xmlBB.SelectSingleNode(stats).InnerText = String.Join("~", old)
+            OpenCsv(f, "cgfield.csv", "RETRO GAME ID,RETRO VIS,RETRO BATTING TEAM,RETRO INNING,RETRO PITCHER,RETRO VIS SCORE,RETRO HOME SCORE,RETRO PUTOUT1,RETRO PUTOUT2",
+                "NYA196004120,BOS,0,1,roer001,0,0,3,0")
+            CallM(f, "tbBtnCG_Click", f.tbBtnCG, EventArgs.Empty)
+
+            Dim st = Saved([Global].BBFile, stats)
+            Assert.Equal({"1", "1", "3", "0.9", "12"}, {Field(st, 1), Field(st, 2), Field(st, 14), Field(st, 36), Field(st, 40)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
 #End Region
 
     <Fact>

@@ -340,7 +340,7 @@ Module stuff
                 Else
                     'search for anyone that can play the position and set them accordingly
                     tmp = FindTopDefender(clp, needNewPos.ToString)
-                    If tmp <> 0 Then
+                    If tmp <> 0 And relher > 0 Then
                         tmpLineup(relher) = tmp : tmpLineup(relher + 10) = needNewPos : tmpQ = -1
                     End If
                 End If
@@ -358,7 +358,8 @@ Module stuff
                             For j = 1 To 9
                                 If FindPos(tmpLineup(j), needNewPos.ToString) > 0 Then
                                     ' Yes - make the move
-                                    tmpLineup(j + 10) = needNewPos : tmpLineup(relher + 10) = tmpQ : Exit For
+                                    tmpLineup(j + 10) = needNewPos : If relher > 0 Then tmpLineup(relher + 10) = tmpQ
+                                    Exit For
                                 End If
                             Next j
                         End If

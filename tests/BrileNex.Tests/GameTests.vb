@@ -275,6 +275,24 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' The lineup check before a game, with the catcher listed at DH in a game without one and a
+    ' catcher on the bench: the pitcher stays in the pitcher's slot and the catcher goes back to
+    ' catching.
+    <Fact>
+    Public Sub LineupFixWithCatcherAtDHKeepsPitcher()
+        NewLeague()
+        PickGame("EXHIBITION", "NORMAL", "AI")
+        [Global].VLineup(11) = 10
+        For k = 19 To 25
+            [Global].VBench(k - 18) = CShort(k)
+            [Global].HBench(k - 18) = CShort(25 + k)
+        Next
+        stuff.XXAutoFixDefense()
+        Assert.Equal(1S, [Global].VLineup(10))
+        Assert.Equal(1S, [Global].VLineup(20))
+        Assert.Equal(2S, [Global].VLineup(11))
+    End Sub
+
     ' J1: a scheduled game played by the computer for both teams.
     <Fact>
     Public Sub AutoPlayGameWritesStatsFileAndMarksGamePlayed()

@@ -463,10 +463,14 @@ Partial Public Class frmGame
             Else
                 'put pbp out at real time
                 'pbp for screen
+                PlayByPlay = PBPGenerator(pString, HitType, CStr(ResultNumber))
+                If InStr(PlayByPlay, PBPScoring) < 1 And PBPScoring <> "" Then PlayByPlay = PlayByPlay & PBPScoring
+                If InStr(PlayByPlay, PBPInjury) < 1 And PBPInjury <> "" Then PlayByPlay = PlayByPlay & PBPInjury
+                If InStr(PlayByPlay, vbNewLine) < 1 And Len(PlayByPlay) > 0 Then PlayByPlay = PlayByPlay & vbNewLine
                 rtfPBP.Text = rtfPBP.Text & PlayByPlay
                 rtfPBP.SelectionStart = Len(rtfPBP.Text)
                 rtfPBP.ScrollToCaret()
-                PlayByPlay = ""
+                PlayByPlay = "" : PBPRunning = "" : PBPScoring = "" : PBPInjury = ""
             End If
 
             If CBS = 4 And (HitType = "pick off" Or HitType = "wild pitch" Or _

@@ -363,6 +363,24 @@ Public Class GameTests
         End Try
     End Sub
 
+    ' With no play-by-play delay, a computer game shown with graphics writes each announced line
+    ' (here a final score line) to the box at once.
+    <Fact>
+    Public Sub AutoPlayWithoutDelayShowsAnnouncedLine()
+        NewLeague()
+        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = "1"
+        [Global].xmlUser.Save([Global].UserFile)
+        PickGame("EXHIBITION", "AutoPlay", "AI")
+        Dim f As frmGame = OpenBoard()
+        Try
+            Assert.Equal(1S, f.UseAutoPlayGraphics)
+            GetType(frmGame).GetMethod("PBPAnnouncer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {vbCrLf & "Final score, Team2 3, Team1 1"})
+            Assert.Contains("Final score, Team2 3, Team1 1", f.rtfPBP.Text)
+        Finally
+            CloseBoard(f)
+        End Try
+    End Sub
+
     ' J4: plate appearances played by hand for both teams (pitch choices, dice, next batter); each
     ' play is added to the game's stats file.
     <Fact>

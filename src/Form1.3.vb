@@ -60,8 +60,8 @@ Partial Public Class Form1
                     iVis = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & d & "]/GAME[" & i & "]").Attributes("VIS").InnerText.Trim)
                     iHome = Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & d & "]/GAME[" & i & "]").Attributes("HOM").InnerText.Trim)
 
-                    ' A game missing either team adds no row, so later rows no longer line up with
-                    ' their GAME index.
+                    ' A game missing either team adds no row, so each row keeps its GAME index in
+                    ' its Tag.
                     If iVis = 0 Or iHome = 0 Then
                     Else
 
@@ -98,6 +98,7 @@ Partial Public Class Form1
                             End If
 
                         End If
+                        lstSched2.Items(lstSched2.Items.Count - 1).Tag = i
 
                     End If
 
@@ -189,9 +190,8 @@ Partial Public Class Form1
         If lstSched2.Items.Count > 0 Then
             For i = 0 To lstSched2.Items.Count - 1
                 If lstSched2.Items.Item(i).Selected Then
-                    ' Converts the 0-based list position to the 1-based GAME index. This holds
-                    ' only while ShowSched adds one row per GAME in order.
-                    GameNum = CShort(i + 1)
+                    ' The row's Tag is the 1-based GAME index that ShowSched listed on it.
+                    GameNum = lstSched2.Items.Item(i).Tag
                     Exit For
                 End If
             Next

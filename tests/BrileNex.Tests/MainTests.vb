@@ -550,6 +550,35 @@ Public Class MainTests
         Assert.StartsWith("Aces does not have enough active players.", f.lblTeams.Text)
     End Sub
 
+    ''' <summary>A main window with a league whose 4/10 starts with a game of no teams, which ShowSched does not list.</summary>
+    Private Function OpenedWithEmptyGameFirst() As Form1
+        Dim file As String = MakeLeague("Test League")
+        Dim x As XmlDocument = Saved(file)
+        Dim g As XmlElement = x.CreateElement("GAME")
+        g.SetAttribute("VIS", "0")
+        g.SetAttribute("HOM", "0")
+        g.SetAttribute("PLAY", "1")
+        Node(x, "/LEAGUEDATA/SCHEDDATA/TODAY[101]").PrependChild(g)
+        x.Save(file)
+        Dim f As Form1 = MainWindow()
+        OpenFromMenu(f, file)
+        Assert.Equal(2, f.lstSched2.Items.Count)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ReadyAfterAnUnlistedGameStartsTheGameOfTheRowPicked()
+        Dim f As Form1 = OpenedWithEmptyGameFirst()
+        PickGameRow(f, 1)
+        Click(f, "btnReady_Click", f.btnReady)
+        Assert.Equal("Selected game from schedule is not marked for play.", f.lblTeams.Text)
+        PickGameRow(f, 0)
+        Click(f, "btnReady_Click", f.btnReady)
+        Assert.Equal(2, SchedCurrentGame)
+        Assert.Equal(#4/10/1960#, GameDate)
+        Assert.StartsWith("Aces does not have enough active players.", f.lblTeams.Text)
+    End Sub
+
     <Fact>
     Public Sub ReadyWithTeamsOutsideTheDemoTeamsIsRefusedInTheDemo()
         Dim f As Form1 = Opened()

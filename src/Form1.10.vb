@@ -416,14 +416,14 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' 0-based index of the selected schedule row, -1 when none is selected.
+    ''' 0-based GAME index of the selected schedule row (its Tag less 1), -1 when none is selected.
     ''' </summary>
     Public Function FindSelectedGame() As Int16
         Dim i As Int16
         If lstSched2.Items.Count > 0 Then
             For i = 0 To lstSched2.Items.Count - 1
                 If lstSched2.Items.Item(i).Selected Then
-                    Return i
+                    Return lstSched2.Items.Item(i).Tag - 1
                 End If
             Next
         End If

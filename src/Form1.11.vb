@@ -230,8 +230,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub lstSched2_ItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles lstSched2.ItemChecked
-        ' The row's play mark goes to its own day in xmlBB now; Timer1 saves the file a few seconds later.
-        CType(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]/GAME[" & e.Item.Index + 1 & "]"), XmlElement).SetAttribute("PLAY", If(e.Item.Checked, "1", "0"))
+        ' The list's play marks go to their own day in xmlBB now; Timer1 saves the file a few seconds later.
+        SaveSchedGameStatus()
         tmr = 0
         Timer1.Enabled = True
     End Sub

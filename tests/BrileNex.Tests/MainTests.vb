@@ -484,6 +484,21 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub PickTickAndDeleteAfterAnUnlistedGameWorkOnTheGameOfTheRow()
+        Dim f As Form1 = OpenedWithEmptyGameFirst()
+        f.lstSched2.Items(1).Checked = True
+        CallPrivate(f, "lstSched2_ItemChecked", f.lstSched2, New ItemCheckedEventArgs(f.lstSched2.Items(1)))
+        Assert.Equal("1", Node(xmlBB, "/LEAGUEDATA/SCHEDDATA/TODAY[101]/GAME[3]").GetAttribute("PLAY"))
+        PickGameRow(f, 0)
+        Assert.Equal("Aces @ Bears", f.lblTeams.Text)
+        Assert.Equal(2, SchedCurrentGame)
+        Answer("Yes")
+        Click(f, "btnDeleteGameFromSchedule_Click", f.btnDeleteGameFromSchedule)
+        Dim games = Saved().SelectNodes("/LEAGUEDATA/SCHEDDATA/TODAY[101]/GAME").Cast(Of XmlElement)().ToList()
+        Assert.Equal({"0", "3"}, games.Select(Function(g) g.GetAttribute("VIS")))
+    End Sub
+
+    <Fact>
     Public Sub CloneCopiesTheSelectedGameToTheNextDay()
         Dim f As Form1 = Opened()
         PickGameRow(f, 0)

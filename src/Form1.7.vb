@@ -213,7 +213,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub mnuCopyTeam_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopyTeam.Click
-        ' Only the team's record number is kept. Pasting is enabled only after a copy.
+        ' Only the team's record number is kept. Pasting is enabled only after a copy of a
+        ' selected slot (a value of 0 or less means none is selected).
+        If TeamCurrentRecord <= 0 Then
+            Exit Sub
+        End If
         CopyTeamCurrent = TeamCurrentRecord
         mnuPasteTeam.Enabled = True
     End Sub

@@ -283,6 +283,13 @@ Public Class MainTests
         Assert.False(f.mnuPasteTeam.Enabled)
     End Sub
 
+    <Fact>
+    Public Sub CopyWithNoTeamSelectedLeavesPasteOff()
+        Dim f As Form1 = Opened()
+        Click(f, "mnuCopyTeam_Click", f.mnuCopyTeam)
+        Assert.False(f.mnuPasteTeam.Enabled)
+    End Sub
+
     ' ---------------------------------------------------------------- imports
 
     ''' <summary>A second league file to import from: colours, alternate colours and weather set.</summary>

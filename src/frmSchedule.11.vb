@@ -114,14 +114,15 @@ Partial Public Class frmSchedule
     End Function
 
     ''' <summary>
-    ''' Index (0-based) of the game selected in lstSched2, or -1 when none is selected.
+    ''' GAME index (0-based, the row's Tag less 1) of the game selected in lstSched2, or -1 when
+    ''' none is selected.
     ''' </summary>
     Private Function FindSelectedGame() As Short
         If lstSched2.SelectedIndices.Count = 0 Then
             tbTxtInfo.Text = "Select a game, first"
             Return -1
         End If
-        Return lstSched2.SelectedIndices(0)
+        Return lstSched2.Items(lstSched2.SelectedIndices(0)).Tag - 1
     End Function
 
 End Class

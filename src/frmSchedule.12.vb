@@ -121,7 +121,7 @@ Partial Public Class frmSchedule
         ' Games already played (a stats file was found) stay unchecked.
         SchedLoading = True
         For i = 0 To lstSched2.Items.Count - 1
-            If SchedStorage(i + 1) = "" Then lstSched2.Items(i).Checked = (sender Is btnSelectAll)
+            If SchedStorage(lstSched2.Items(i).Tag) = "" Then lstSched2.Items(i).Checked = (sender Is btnSelectAll)
         Next
         SchedLoading = False
         SaveSchedGameStatus()
@@ -161,7 +161,7 @@ Partial Public Class frmSchedule
 
         If SchedLoading Then Exit Sub
         ' A played game cannot be scheduled again.
-        If SchedStorage(e.Item.Index + 1) <> "" Then
+        If SchedStorage(e.Item.Tag) <> "" Then
             If e.Item.Checked Then
                 SchedLoading = True
                 e.Item.Checked = False
@@ -169,7 +169,7 @@ Partial Public Class frmSchedule
             End If
             Exit Sub
         End If
-        game = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SkedCurrent & "]/GAME[" & e.Item.Index + 1 & "]")
+        game = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SkedCurrent & "]/GAME[" & e.Item.Tag & "]")
         If game Is Nothing Then Exit Sub
         game.SetAttribute("PLAY", If(e.Item.Checked, "1", "0"))
         SaveBBFile(xmlBB, BBFile)
@@ -179,7 +179,7 @@ Partial Public Class frmSchedule
         Dim game As XmlElement
 
         If lstSched2.SelectedIndices.Count = 0 Then Exit Sub
-        game = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SkedCurrent & "]/GAME[" & lstSched2.SelectedIndices(0) + 1 & "]")
+        game = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SkedCurrent & "]/GAME[" & lstSched2.Items(lstSched2.SelectedIndices(0)).Tag & "]")
         If game Is Nothing Then Exit Sub
         If game.GetAttribute("DAYNIGHT") = "1" Then
             lblGameCode.Text = game.InnerText.Trim & " (Day)"

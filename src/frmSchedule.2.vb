@@ -245,6 +245,8 @@ Partial Public Class frmSchedule
                                 lstSched2.Items.Add(BrileNex.TeamInitials(VIS) & " @ " & BrileNex.TeamInitials(HOM)).Checked = False
                             End If
                         End If
+                        ' A game missing either team adds no row, so each row keeps its GAME index in its Tag.
+                        lstSched2.Items(lstSched2.Items.Count - 1).Tag = Count1
                     End If
                 End If
             Catch ex As Exception

@@ -875,4 +875,26 @@ Public Class ScheduleTests
         Assert.NotEqual(x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/ROTATION/PITCHER[12]").InnerText, x.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/ROTATION/PITCHER[13]").InnerText)
     End Sub
 
+    ' A day whose first game has no teams: that game gets no row, and each row still works on its own game.
+    <Fact>
+    Public Sub PickTickAndDeleteAfterAGameWithNoTeamsWorkOnTheGameOfTheRow()
+        League(1, 2, 3, 4)
+        PutGame(100, 0, 0)
+        PutGame(100, 1, 2)
+        PutGame(100, 3, 4)
+        Node("/LEAGUEDATA/SCHEDDATA/FIRSTGAME").InnerText = "0"
+        stuff.SaveBBFile(xmlBB, BBFile)
+        Dim f As frmSchedule = Open(New frmSchedule)
+        Assert.Equal(2, f.lstSched2.Items.Count)
+        f.lstSched2.Items(1).Selected = True
+        Assert.Equal("Cats @ Dogs", f.lblTeams.Text)
+        f.lstSched2.Items(1).Checked = False
+        Assert.Equal("0", CType(Saved().SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[100]/GAME[3]"), XmlElement).GetAttribute("PLAY"))
+        f.lstSched2.Items(1).Selected = False
+        f.lstSched2.Items(0).Selected = True
+        Answer("Yes")
+        f.btnDeleteGameFromSchedule.PerformClick()
+        Assert.Equal({"0", "3"}, Games(Saved()).Select(Function(g) g.GetAttribute("VIS")))
+    End Sub
+
 End Class

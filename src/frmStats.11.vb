@@ -334,14 +334,16 @@ Partial Public Class frmStats
                         ' stored, and any other value is stored as that game's score differential.
                         tmp = ExtractSchedGameResult(CntrG, CntrC, CntrM, ClickThroughEvent)
                         ' Once the first result day is known, a day whose first call already
-                        ' returns 10000 adds to Dly while Dly is below CntrM2. On the tenth such
-                        ' day Dly becomes that day minus 9. For example, with CntrM2 = 90 and the
-                        ' tenth counted day at 300, Dly = 291.
+                        ' returns 10000 adds to Dly while Dly is below CntrM2, and a day with games
+                        ' sets it back to 0. On the tenth such day in a row Dly becomes that day
+                        ' minus 9. For example, with CntrM2 = 90 and the tenth day at 300, Dly = 291.
                         If CntrM2 > 0 And CntrC = 1 And tmp = 10000 And Dly < CntrM2 Then
                             Dly += 1
                             If Dly = 10 Then
                                 Dly = CntrG - 9                     ' oops increment already made
                             End If
+                        ElseIf CntrM2 > 0 And CntrC = 1 And Dly < CntrM2 Then
+                            Dly = 0
                         End If
                         If tmp <> 10000 And tmp <> 20000 Then
                             If CntrM2 = 0 Then CntrM2 = CntrG

@@ -317,6 +317,33 @@ Public Class StatsTests
         End Using
     End Sub
 
+    ' Extracted reports, "Game Results": off days between the games do not end the chart; it
+    ' ends at the first of ten days in a row without games. AA plays BB every other day from
+    ' day 20 to day 60 (3/1/2026) and wins the first and last games 5-2.
+    <Fact>
+    Public Sub GameResultsChartKeepsGamesAfterTenOffDays()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        For dday As Integer = 20 To 60 Step 2
+            Dim game As XmlElement = Add(xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[" & dday & "]"), "GAME")
+            game.SetAttribute("VIS", "1") : game.SetAttribute("HOM", "2") : game.SetAttribute("PLAY", "0")
+            game.InnerText = "TL-g" & dday
+        Next
+        For Each n As String In {"AA1-BB2-TL-g20STATS.XGC", "AA1-BB2-TL-g60STATS.XGC"}
+            File.WriteAllText(Path.Combine(games, n), "<STATSDATA><SCORE><VIS>0~2~0~3~</VIS><HOM>0~0~2~0~</HOM></SCORE></STATSDATA>")
+        Next
+        Dim teams(80) As Boolean
+        teams(1) = True
+
+        Using f As New frmStats
+            f.GetType().GetMethod("ExtractedGameResults", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {teams})
+            Assert.Contains("labels:['1/20/2026 Win @ BB 5-2',", f.TextBox1.Text)
+            Assert.Contains("'3/1/2026 Win @ BB 5-2','3/2/2026 '],", f.TextBox1.Text)
+        End Using
+    End Sub
+
     ' A compiled game file with the parts the mini box score reads (no plays).
     Private Shared Sub GameFile(games As String, name As String, vis As Integer, hom As Integer, visLine As String, homLine As String)
         Dim ini() As String = {"", "AA", "BB"}

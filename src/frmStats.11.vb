@@ -244,9 +244,12 @@ Partial Public Class frmStats
                     CntrC = CntrC
                 ElseIf RetVal <> "" Then
                     tbTxtInfo.Text = RetVal
-                    ' The log is built from xmlStats, so the found game is loaded first.
+                    ' The log is built from xmlStats, so the found game is loaded first. Only games
+                    ' of the checked teams are logged.
                     xmlStats.Load(RetVal)
-                    TmpText &= DisplayGameLogExtendedCSV(RetVal, ToolStripProgressBar1, tbTxtInfo)
+                    If Tm(Val(xmlStats.SelectSingleNode("/STATSDATA/VISITTEAM").InnerText)) Or Tm(Val(xmlStats.SelectSingleNode("/STATSDATA/HOMETEAM").InnerText)) Then
+                        TmpText &= DisplayGameLogExtendedCSV(RetVal, ToolStripProgressBar1, tbTxtInfo)
+                    End If
                 End If
             Loop While CntrC <> 0
         Next CntrM

@@ -655,6 +655,38 @@ Public Class StatsTests
         End Using
     End Sub
 
+    ' Extracted reports, "Game Logs": only the games of the checked teams are logged. Day 1,
+    ' game 2 is played by teams 3 and 4; team 1 is checked.
+    <Fact>
+    Public Sub ExtractedGameLogsLogCheckedTeamsOnly()
+        Dim d As String = Folder()
+        NewLeague(d)
+        Dim game2 As XmlElement = xmlBB.SelectSingleNode("/LEAGUEDATA/SCHEDDATA/TODAY[1]/GAME[2]")
+        game2.SetAttribute("VIS", "3") : game2.SetAttribute("HOM", "4")
+        Dim games As String = Path.Combine(d, "Test League", "Games")
+        Directory.CreateDirectory(games)
+        For Each n As String In {"AA1-BB2-TL-20260101STATS.XGC", "3-4-TL-20260102STATS.XGC"}
+            GameFile(games, n, 1, 2, "0~", "0~")
+            Dim x As New XmlDocument
+            x.Load(Path.Combine(games, n))
+            If n.StartsWith("3") Then
+                x.SelectSingleNode("/STATSDATA/VISITTEAM").InnerText = "3"
+                x.SelectSingleNode("/STATSDATA/HOMETEAM").InnerText = "4"
+            End If
+            Add(x.DocumentElement, "NETFILEID").InnerText = n
+            AddPlays(x, 2)
+            x.Save(Path.Combine(games, n))
+        Next
+        Dim teams(80) As Boolean
+        teams(1) = True
+
+        Using f As New frmStats
+            f.GetType().GetMethod("ExtractedGameLog", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {teams})
+            Assert.Contains("""AA1-BB2-TL-20260101STATS.XGC""", f.TextBox1.Text)
+            Assert.DoesNotContain("3-4-TL-20260102STATS.XGC", f.TextBox1.Text)
+        End Using
+    End Sub
+
     ' Hitting editor, Add: with an empty roster slot before them, the figures go to the player
     ' picked in the list and to no one else.
     <Fact>

@@ -249,7 +249,8 @@ Partial Module stuff
                     outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 10), "whitesmoke", 1)
                     outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 13), "whitesmoke", 1)
                     outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 14), "whitesmoke", 1)
-                    outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 8), "whitesmoke", 1)
+                    ' PPB is field 8 of the pitcher's fielding stats string, not of the split strings.
+                    outgoing = outgoing & TdCHighlightB(TildaParser(xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & PlayerNumber & "]/FIELD/STATS[1]").InnerText.Trim, 0, 8), "whitesmoke", 1)
                     outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 18), "whitesmoke", 1)
                     outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 28), "whitesmoke", 1)
                     outgoing = outgoing & TdCHighlightB(TildaParser(eleft.InnerText.Trim, 0, 29), "whitesmoke", 1)

@@ -274,6 +274,25 @@ Public Class StatsTests
         Assert.All(html.Split({vbNewLine}, StringSplitOptions.None).Where(Function(r) r.StartsWith("<tr><td")), Sub(r) Assert.Equal(12, r.Split({"<td"}, StringSplitOptions.None).Length - 1))
     End Sub
 
+    ' Compare this team, pitching: the shaded row of actual statistics shows the passed balls
+    ' of field 8 of the pitcher's fielding stats, not the walks of field 8 of his splits.
+    <Fact>
+    Public Sub PitchingComparisonShowsActualPassedBalls()
+        NewLeague(Folder())
+        TeamCurrentRecord = 1
+        stuff.PutStat(False, 1, Stats(70, 27), Stats(70, 27), "AA")
+        Dim pl As XmlNode = xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[1]")
+        ' Split fields: 8 (BB) 4 and 3, 13 (WP) 5, 14 (BK) 6, 18 (GDP) 9. Fielding field 8 (PB) 2.
+        Add(pl.SelectSingleNode("PITCH"), "STATSvsLHB").InnerText = "0~0~0~0~0~0~0~0~4~0~0~0~0~5~6~0~0~0~9~" & Zeros
+        Add(pl.SelectSingleNode("PITCH"), "STATSvsRHB").InnerText = "0~0~0~0~0~0~0~0~3~" & Zeros
+        Add(pl.SelectSingleNode("FIELD"), "STATS").InnerText = "0~0~0~0~0~0~0~0~2~" & Zeros
+        Dim st As XmlElement = Add(pl, "STATS")
+        st.SetAttribute("G", "1") : st.SetAttribute("GS", "1") : st.SetAttribute("IP", "9")
+
+        stuff.ShowStatsComparePitchingHTML(New ToolStripProgressBar, New TextBox, New WebBrowser, New CheckBox, New CheckBox, New CheckBox)
+        Assert.Contains(">5</td><td class=""whitesmoke"" colspan=""1"">6</td><td class=""whitesmoke"" colspan=""1"">2</td><td class=""whitesmoke"" colspan=""1"">9</td>", Report())
+    End Sub
+
     ' Special report, hitting, for the checked team only.
     <Fact>
     Public Sub SpecialHittingReportListsCheckedTeamOnly()

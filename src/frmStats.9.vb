@@ -145,17 +145,17 @@ Partial Public Class frmStats
         DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(70) \ 3).ToString & "." & (aVals(70) Mod 3).ToString & "</TD>"
         'PITCHER TEXT LINES
         DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(240) + aVals(340)).ToString & "</TD>" '41= Opponent Batting at Bats Top Pitcher (240) / 341= Opponent Batting at Bats Bottom Pitcher (340)
-        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(244) + aVals(344)).ToString & "</TD>" '45= Opponent Hits Top Pitcher (244) / 345= Opponent Hits Bottom Pitcher (344)
-        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(230) + aVals(330)).ToString & "</TD>" '31= Runs top pitcher (230) / 331= Runs bottom pitcher (330)
-        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(243) + aVals(343)).ToString & "</TD>" '44=Opponent Home Runs Top Pitcher (243) / 344=Opponent Home Runs Bottom Pitcher (343)
-        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & aVals(62).ToString & "</TD>" '62=Wild Pitch Team Defensive
-        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & aVals(63).ToString & "</TD>" '63=Balk Team Defensive
-        'TB
+        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(244) + aVals(344)).ToString & "</TD>" 'BB: walks top pitcher (244) / bottom pitcher (344)
+        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(230) + aVals(330)).ToString & "</TD>" 'IBB: intentional walks top pitcher (230) / bottom pitcher (330)
+        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(243) + aVals(343)).ToString & "</TD>" 'SO: strikeouts top pitcher (243) / bottom pitcher (343)
+        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & aVals(62).ToString & "</TD>" '62=Runs Team Defensive
+        DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & aVals(63).ToString & "</TD>" '63=Earned Runs Team Defensive
+        'H
         DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(211) + aVals(212) + aVals(213) + aVals(214) + aVals(215) + aVals(216) + aVals(217) + aVals(218) + aVals(219) + aVals(223) + aVals(225) + aVals(227) + aVals(228) + aVals(229) + aVals(233) + aVals(235) + aVals(237) + aVals(238) + aVals(239) + aVals(247) + aVals(248) + aVals(249) + aVals(311) + aVals(312) + aVals(313) + aVals(314) + aVals(315) + aVals(316) + aVals(317) + aVals(318) + aVals(319) + aVals(323) + aVals(325) + aVals(327) + aVals(328) + aVals(329) + aVals(333) + aVals(335) + aVals(337) + aVals(338) + aVals(339) + aVals(347) + aVals(348) + aVals(349)).ToString & "</TD>"
         DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(247) + aVals(248) + aVals(249) + aVals(347) + aVals(348) + aVals(349)).ToString & "</TD>"
         DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(245) + aVals(345)).ToString & "</TD>"
         DisplayStatsTeamP = DisplayStatsTeamP & "<TD>" & (aVals(241) + aVals(341)).ToString & "</TD>"
-        DisplayStatsTeamP = DisplayStatsTeamP & "<td>" & (aVals(246) + aVals(346)).ToString & "</td>" 'Hit Batter 46=Bottom 346
+        DisplayStatsTeamP = DisplayStatsTeamP & "<td>" & (aVals(246) + aVals(346)).ToString & "</td>" 'Balk 246=Top 346=Bottom
         DisplayStatsTeamP = DisplayStatsTeamP & "<td>" & (aVals(261) + aVals(361)).ToString & "</td>" 'GDP 61=Bottom 361
         DisplayStatsTeamP = DisplayStatsTeamP & "<td>" & aVals(84).ToString & "</td>" '84= Complete Game team(84/384) defense 
         DisplayStatsTeamP = DisplayStatsTeamP & "<td>" & aVals(85).ToString & "</td>" '85= Shutout team(85/385) defense 

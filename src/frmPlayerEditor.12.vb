@@ -46,6 +46,10 @@ Partial Public Class frmPlayerEditor
         ' Leaves everything unchanged when no at-bats are entered. This check also keeps the
         ' at-bat denominators in the GDP and sacrifice-fly fallbacks below above zero.
         If Val(txtPLeftAB.Text) + Val(txtPRightAB.Text) <= 0 Then Exit Sub
+        ' An empty or zero ground/fly ratio is taken as 1, as ShowPlayer shows an unknown one, so
+        ' the fly-out counts below never divide by zero.
+        If Val(txtGFRatioL.Text) = 0 Then txtGFRatioL.Text = "1"
+        If Val(txtGFRatioR.Text) = 0 Then txtGFRatioR.Text = "1"
 
         ' Runs before the grade nodes are read back from xmlBB below, so those reads see whatever
         ' this call writes.

@@ -446,6 +446,20 @@ Public Class PlayersTests
     End Sub
 
     <Fact>
+    Public Sub GeneratePitcherTakesEmptyOrZeroGroundFlyRatioAsOne()
+        League()
+        Dim f = Editor()
+        Press(f.btnCalculatePitcher)
+        Press(f.btnGeneratePitcher)
+        Dim cards As String = Saved().SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH").InnerXml
+        Press(f.btnCalculatePitcher)
+        f.txtGFRatioL.Text = ""
+        f.txtGFRatioR.Text = "0"
+        Press(f.btnGeneratePitcher)
+        Assert.Equal(cards, Saved().SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[1]/PITCH").InnerXml)
+    End Sub
+
+    <Fact>
     Public Sub GenerateAllPitchers()
         League()
         Dim f = Editor()

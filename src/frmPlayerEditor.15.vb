@@ -51,6 +51,10 @@ Partial Public Class frmPlayerEditor
         If Val(txtGames.Text) <= 0 Then
             Return 'if player hasnt played that position exit sub
         End If
+        ' An empty or zero ground/fly ratio is taken as 1, as ShowPlayer shows an unknown one, so
+        ' the fly-out shares below never divide by zero.
+        If Val(txtGFRatioBatL.Text) = 0 Then txtGFRatioBatL.Text = "1"
+        If Val(txtGFRatioBatR.Text) = 0 Then txtGFRatioBatR.Text = "1"
 
         If chkIgnorePitcher.Checked Then
             Dim Action As DialogResult = MsgBox("Do you wish to mark this player to have 2 cards created?", MsgBoxStyle.OkCancel, "Multi-Position Player")

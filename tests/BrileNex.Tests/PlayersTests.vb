@@ -499,6 +499,19 @@ Public Class PlayersTests
     End Sub
 
     <Fact>
+    Public Sub GenerateBatterTakesEmptyOrZeroGroundFlyRatioAsOne()
+        League()
+        PlayerCurrentRecord = 2
+        Dim f = Editor()
+        Press(f.btnGenerate)
+        Dim cards As String = Saved().SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT").InnerXml
+        f.txtGFRatioBatL.Text = ""
+        f.txtGFRatioBatR.Text = "0"
+        Press(f.btnGenerate)
+        Assert.Equal(cards, Saved().SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[2]/HIT").InnerXml)
+    End Sub
+
+    <Fact>
     Public Sub SavePitchingStats()
         League()
         Dim f = Editor()

@@ -417,6 +417,8 @@ Partial Module stuff
     End Sub
     Public Sub ChangeFontSizeToFitLabel4(ByVal lbl As Windows.Forms.Label)
         'http://www.codeproject.com/Articles/31415/Compute-Best-Fontsize
+        ' Empty text leaves the font unchanged.
+        If lbl.Text.Length = 0 Then Exit Sub
         Dim g As Graphics = lbl.CreateGraphics()
         Dim stringSize As SizeF
         Dim labelStringFormat As StringFormat = StringFormat.GenericTypographic

@@ -353,6 +353,18 @@ Public Class PlayersTests
     End Sub
 
     <Fact>
+    Public Sub FitLabelFontKeepsFontOfEmptyLabel()
+        Dim f As New Form
+        Forms.Add(f)
+        Dim lbl As New Label With {.Size = New Drawing.Size(120, 30), .Text = ""}
+        f.Controls.Add(lbl)
+        f.Show()
+        Dim size As Single = lbl.Font.SizeInPoints
+        stuff.ChangeFontSizeToFitLabel4(lbl)
+        Assert.Equal(size, lbl.Font.SizeInPoints)
+    End Sub
+
+    <Fact>
     Public Sub MedicalRestsMarkedPlayerOfGappedRoster()
         League()
         Dim m As New frmMedical

@@ -141,7 +141,7 @@ Partial Public Class frmCoach
 
         total = "0~"
         xnode = xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[" & x & "]/COACH/PITCHING/CLOSER")
-        ' When maxSV is 0, none of the three closer flags are written.
+        ' When maxSV is 0, the three closer flags are all 0.
         If maxSV > 0 Then
             ' This is innings per save of the top-save pitcher. For example, 60 IP over 40 SV
             ' gives 1.5, which selects the first flag.
@@ -155,6 +155,8 @@ Partial Public Class frmCoach
                     total += "0~0~1" & "~"
                 End If
             End If
+        Else
+            total += "0~0~0~"
         End If
         total = total & "0~0~0~0~0~0~0" & "~"
         xnode.InnerText = total

@@ -311,6 +311,8 @@ Public Class CoachTests
             Assert.True(f.chkPullStarterIgnoreNoHitter.Checked)
             Assert.True(f.chkPullStarterIgnoreShutout.Checked)
             Assert.False(f.chkPullStarter9th.Checked)
+            ' No closer: the three closer flags (fields 1 to 3) are 0 and the list keeps its 11 fields.
+            Assert.Equal(Z(11), xmlBB.SelectSingleNode(Team1Coach & "/PITCHING/CLOSER").InnerText)
             ' No pitcher with more than 25 starts: the shortest rotation.
             Assert.Equal("4", xmlBB.SelectSingleNode("/LEAGUEDATA/LEAGUE/TEAMDATA[1]/ROTATION/@days").Value)
             Assert.Equal(4D, f.numStartingPitchersInRotation.Value)

@@ -139,8 +139,9 @@ Partial Public Class frmPBP
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
         '----This function displays the description record appended to info from other fields on screen
         Try
-            ' Reloading from disk means the preview uses the saved file and drops any unsaved
-            ' in-memory edits.
+            ' The in-memory edits (such as replacements) are written first, so reloading from
+            ' disk keeps them.
+            xmlPBP.Save(Application.StartupPath & "\pbp.xml")
             xmlPBP.Load(Application.StartupPath & "\pbp.xml")
         Catch ex As Exception
             MsgBox("Error loading pbp.xml file")

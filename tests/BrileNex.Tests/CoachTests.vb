@@ -575,6 +575,20 @@ Public Class CoachTests
             Pump()
             x.Load(file)
             Assert.Equal({"pulls", "slaps"}, x.SelectNodes("/PBP/KEYWORDS/KEYWORD[1]/SYNONYM").Cast(Of XmlElement).Select(Function(sy) sy.InnerText).ToArray())
+
+            ' Two replacements (records 2 and 3), a preview, then Update: the preview shows the
+            ' replaced text and both replacements are saved.
+            ShowTab(f.TabControl1, 0)
+            f.txtPBPSearch.Text = "singles"
+            f.txtPBPReplace.Text = "lines out"
+            f.btnPBPReplace.PerformClick()
+            f.btnPBPReplace.PerformClick()
+            f.btnPreview.PerformClick()
+            Assert.Contains("lines out", f.rtfPBP.Text)
+            f.btnPBPUpdate.PerformClick()
+            Pump()
+            x.Load(file)
+            Assert.Equal({"xxxHitter doubles.", "xxxHitter lines out.", "xxxHitter lines out."}, x.SelectNodes("/PBP/DESCRIPTIONS/DESCRIPTION").Cast(Of XmlElement).Select(Function(d) d.InnerText).ToArray())
         Finally
             f.Close()
             For Each m In made

@@ -342,16 +342,21 @@ Public Class GameTests
         End Try
     End Sub
 
+    ''' <summary>The board of a computer exhibition game (AutoPlay) with UseAutoPlayGraphics=1 in the user file.</summary>
+    Private Function AutoPlayBoardWithGraphics() As frmGame
+        NewLeague()
+        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = "1"
+        [Global].xmlUser.Save([Global].UserFile)
+        PickGame("EXHIBITION", "AutoPlay", "AI")
+        Return OpenBoard()
+    End Function
+
     ' J1 with the user file's default UseAutoPlayGraphics=1: the panels over the field get their
     ' windows with the board, so their labels' windows (made early when the code fits a label's
     ' font) sit inside them; otherwise Mono raised X BadMatch errors mid-game.
     <Fact>
     Public Sub AutoPlayGameWithGraphicsRunsToItsEnd()
-        NewLeague()
-        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = "1"
-        [Global].xmlUser.Save([Global].UserFile)
-        PickGame("EXHIBITION", "AutoPlay", "AI")
-        Dim f As frmGame = OpenBoard()
+        Dim f As frmGame = AutoPlayBoardWithGraphics()
         Try
             For Each p In {f.pnlRunner1, f.pnlRunner2, f.pnlRunner3, f.pnlBatterL, f.pnlBatterR, f.pnlPitcher, f.pnlFielder}
                 Assert.True(p.IsHandleCreated, p.Name)
@@ -367,11 +372,7 @@ Public Class GameTests
     ' (here a final score line) to the box at once.
     <Fact>
     Public Sub AutoPlayWithoutDelayShowsAnnouncedLine()
-        NewLeague()
-        [Global].xmlUser.SelectSingleNode("/USER/SETTINGS/UseAutoPlayGraphics").InnerText = "1"
-        [Global].xmlUser.Save([Global].UserFile)
-        PickGame("EXHIBITION", "AutoPlay", "AI")
-        Dim f As frmGame = OpenBoard()
+        Dim f As frmGame = AutoPlayBoardWithGraphics()
         Try
             Assert.Equal(1S, f.UseAutoPlayGraphics)
             GetType(frmGame).GetMethod("PBPAnnouncer", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {vbCrLf & "Final score, Team2 3, Team1 1"})

@@ -89,9 +89,9 @@ Partial Public Class frmDataImporter
             ' Row 1 is never counted.
             If ICnt <> 1 Then
 
-                ' This pass never clears PlayerOrder, so a position with no match keeps the index
-                ' from an earlier row.
+                ' PlayerOrder is cleared on each row, so a position with no match maps to row 0.
                 If Cell(143) <> "0" Then 'Cell 143 = mm file 144
+                    Array.Clear(PlayerOrder, 0, 10)
                     For IP = 1 To PlayerLast
                         If Cell(134) = PlayerList(IP) Then PlayerOrder(1) = IP
                         If Cell(152) = PlayerList(IP) Then PlayerOrder(2) = IP

@@ -917,6 +917,25 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub DefenseImportLeavesAnUnknownFielderOutOfAnEarlierRowsFielderInnings()
+        Dim f = ShowImporter()
+        Try
+            ' Doe plays 1B to CF in both plays, and RF in the first only: a man not in the league plays it in the second
+            Dim t = ",roer001,poes001" & String.Concat(Enumerable.Repeat(",doej001", 6))
+            OpenCsv(f, "unknown.csv",
+                "RETRO GAME ID,RETRO RESULT CODE,RETRO BATTER,RETRO PITCHER,RETRO C,RETRO 1B,RETRO 2B,RETRO 3B,RETRO SS,RETRO LF,RETRO CF,RETRO RF,RETRO FIELDED BY",
+                "NYA196004120,2,bat0001" & t & ",doej001,6",
+                "NYA196004120,2,bat0001" & t & ",zedz001,6")
+            f.tbBtnDefense.PerformClick()
+
+            Dim pl = "/LEAGUEDATA/PLAYERDATA/PLAYER[2]/FIELD/STATS["
+            Assert.Equal({"2", "1"}, {Field(Saved([Global].BBFile, pl & "6]"), 35), Field(Saved([Global].BBFile, pl & "9]"), 35)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WpPbImportCountsEventsAndOpportunitiesByBases()
         Dim f = ShowImporter()
         Try

@@ -276,7 +276,7 @@ Partial Public Class frmDataImporter
 											TeamFieldBatUnassisted(z1, BattingTeam, 13) = TeamFieldBatUnassisted(z1, BattingTeam, 13) + 1
 										End If
 										If PitchingTeam = 2 Then
-											TeamFieldUnassisted(z1, BattingTeam, 12) = TeamFieldUnassisted(z1, BattingTeam, 12) + 1
+											TeamFieldUnassisted(z1, 2, 12) = TeamFieldUnassisted(z1, 2, 12) + 1
 										End If
 									Case 10
 									Case 11

@@ -541,6 +541,25 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub TeamImportCreditsWildPitchToTheCatcherWhateverTheBatterHand()
+        Dim f = ShowImporter()
+        Try
+            AddBoston()
+            stuff.UpdateBBFile([Global].xmlBB, [Global].BBFile, f.tbTxtInfo, f.ProgressBar1)
+            OpenCsv(f, "wp.csv",
+                "RETRO GAME ID,RETRO VIS,RETRO BATTING TEAM,RETRO INNING,RETRO BATTER,RETRO BATTER HAND,RETRO PITCHER,RETRO PITCHER HAND,RETRO RESULT CODE",
+                "NYA196004120,BOS,0,1,bosa001,L,roer001,R,9",
+                "NYA196004120,BOS,0,1,bosb001,R,roer001,R,9")
+            f.tbBtnTeamImport.PerformClick()
+
+            Dim tm = "/LEAGUEDATA/LEAGUE/TEAMDATA[1]/STATS/"
+            Assert.Equal({"2", "0"}, {Field(Saved([Global].BBFile, tm & "FIELD[2]"), 12), Field(Saved([Global].BBFile, tm & "FIELD[1]"), 12)})
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub GameStartersImportWritesLineupsOfScheduledGames()
         Dim f = ShowImporter()
         Try

@@ -358,7 +358,7 @@ Partial Public Class frmDataImporter
 
         txtFoundLabels.Text &= "Total Records: " & Records.ToString() & " Total Stats per Record: " & StatsCount.ToString
         lblFileName.Text = SSFile
-        FileClose(SSNum)
+        FileClose(ReconcileNum)
         Me.Cursor = Cursors.Default
     End Sub
 

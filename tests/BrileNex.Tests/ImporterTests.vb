@@ -1165,6 +1165,23 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub LoadReconcilerClosesTheMasterList()
+        Dim f = ShowImporter()
+        Dim master = Application.StartupPath & "\masterIDList.CSV"
+        Try
+            IO.File.WriteAllText(master, "retro_id,lahman_id" & vbCrLf & "doej001,doejo01" & vbCrLf)
+            ' the form's import file number is one an earlier import used, closed since
+            SetF(f, "SSNum", 2)
+            f.LoadReconciler()
+            Assert.Equal("doejo01", CType(GetF(f, "BRefIDList"), String())(2))
+            AssertClosed(master)
+        Finally
+            f.Dispose()
+            IO.File.Delete(master)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MeldDivisionSwitchKeepsTheEditedTeamName()
         OpenLeague()
         [Global].LeagueCurrentRecord = 1

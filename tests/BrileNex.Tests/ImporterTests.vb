@@ -709,6 +709,17 @@ Public Class ImporterTests
     End Sub
 
     <Fact>
+    Public Sub ImporterReadsPitchRatingHeadingsInAnyCase()
+        Dim f = ShowImporter()
+        Try
+            OpenCsv(f, "ratings.csv", "LAST,FIRST,P-RAT Pw L,P-RAT vsP L,P-RAT Prk L,P-RAT Pw R,P-RAT vsP R,P-RAT Prk R", "doe,john,1,2,3,4,5,6")
+            Assert.Equal({630, 640, 641, 650, 660, 661}, CType(GetF(f, "StatsNumber"), Integer()).Skip(3).Take(6).ToArray())
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RegularImportCountsPitcherPassedBallsOnceWhenRowsAddUp()
         Dim f = ShowImporter()
         Try

@@ -504,6 +504,23 @@ Public Class StatsTests
         Assert.EndsWith("<td>.500</td><td>0</td>", stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c))
     End Sub
 
+    ' Mini box score, 2B and 3B notes: a batter's one double (or triple) of the game shows his
+    ' season total with both blocks of his season so far (23-29 and 123-129), as for two.
+    <Fact>
+    Public Sub MiniBoxOneDoubleShowsSeasonTotalOfBothBlocks()
+        OneGame("XGC")
+        Dim team As XmlElement = xmlStats.SelectSingleNode("/STATSDATA/TEAMDATA[1]")
+        Add(team, "PLAYERS").InnerText = "14"
+        CType(team.LastChild, XmlElement).SetAttribute("stats", String.Join("~", Stats(23, 3, 123, 2, 33, 1, 135, 4)) & "~")
+        Dim extra(2, 20) As String
+        Dim c(PlayerLast, 400) As Integer
+        c(14, 40) = 4 : c(14, 23) = 1 : c(14, 35) = 1
+
+        stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c)
+        Assert.Equal("L14 (6) ", extra(1, 2))
+        Assert.Equal("L14 (6) ", extra(1, 3))
+    End Sub
+
     ' The "Reset Stats" job below its confirmations: the steps of mnuResetStats_Click except
     ' ResetOriginalRosters (which asks two questions).
     <Fact>

@@ -293,14 +293,14 @@ Partial Module stuff
                             sort(player) = (Stats(player, 100 + j) + Stats(player, 200 + j)) / (Stats(player, 100 + j) + Stats(player, 200 + j) + Stats(player, 300 + j))
                             Select Case j
                                 Case 1
-                                    If qulif And Stats(player, 70) / 3 < TmGames(Stats(player, 401)) Then sort(player) = 0
+                                    If qulif And Stats(player, 70) / 3 < TmGames(Stats(player, 401)) Then sort(player) = -1
                                 Case 2
-                                    If qulif And Stats(player, 52) < (TmGames(Stats(player, 401)) * 1 / 2) Then sort(player) = 0
+                                    If qulif And Stats(player, 52) < (TmGames(Stats(player, 401)) * 1 / 2) Then sort(player) = -1
                                 Case Else
-                                    If qulif And Stats(player, 50 + j) < (TmGames(Stats(player, 401)) * 2 / 3) Then sort(player) = 0
+                                    If qulif And Stats(player, 50 + j) < (TmGames(Stats(player, 401)) * 2 / 3) Then sort(player) = -1
                             End Select
                         Else
-                            sort(player) = 0
+                            sort(player) = -1
                         End If
                     Next player
 
@@ -314,7 +314,7 @@ Partial Module stuff
                     For i = 0 To 14 'place in order
                         PitNode = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & tempplayerorder(i) & "]")
                         If PitNode IsNot Nothing Then
-                            If TmGames(Stats(tempplayerorder(i), 401)) > 0 And Stats(tempplayerorder(i), 100 + j) + Stats(tempplayerorder(i), 200 + j) + Stats(tempplayerorder(i), 300 + j) > 0 Then
+                            If TmGames(Stats(tempplayerorder(i), 401)) > 0 And Stats(tempplayerorder(i), 100 + j) + Stats(tempplayerorder(i), 200 + j) + Stats(tempplayerorder(i), 300 + j) > 0 And sort(i) >= 0 Then
                                 FldL(j, i) = TdLeft(PitNode.GetAttribute("last") & ", " & Mid(PitNode.GetAttribute("first"), 1, 1) & " " & PitNode.GetAttribute("team"), 3, 0, "left") &
                                               Td(Format(sort(i), "0.000"), 0)
                             Else
@@ -357,9 +357,9 @@ Partial Module stuff
                         If (Stats(player, 100 + j) + Stats(player, 200 + j) + Stats(player, 300 + j)) > 0 And (Stats(player, 401) >= (i3 - 1) * 40 + 1 And Stats(player, 401) <= i3 * 40) Then
                             sort(player) = (Stats(player, 100 + j) + Stats(player, 200 + j)) / (Stats(player, 100 + j) + Stats(player, 200 + j) + Stats(player, 300 + j))
 
-                            If qulif And Stats(player, 50 + j) < (TmGames(Stats(player, 401)) * 2 / 3) Then sort(player) = 0
+                            If qulif And Stats(player, 50 + j) < (TmGames(Stats(player, 401)) * 2 / 3) Then sort(player) = -1
                         Else
-                            sort(player) = 0
+                            sort(player) = -1
                         End If
 
                     Next player
@@ -375,7 +375,7 @@ Partial Module stuff
                     For i = 0 To 14 'place in order
                         PitNode = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & tempplayerorder(i) & "]")
                         If PitNode IsNot Nothing Then
-                            If TmGames(Stats(tempplayerorder(i), 401)) > 0 And Stats(tempplayerorder(i), 100 + j) + Stats(tempplayerorder(i), 200 + j) + Stats(tempplayerorder(i), 300 + j) > 0 Then
+                            If TmGames(Stats(tempplayerorder(i), 401)) > 0 And Stats(tempplayerorder(i), 100 + j) + Stats(tempplayerorder(i), 200 + j) + Stats(tempplayerorder(i), 300 + j) > 0 And sort(i) >= 0 Then
                                 FldL(j, i) = TdLeft(PitNode.GetAttribute("last") & ", " & Mid(PitNode.GetAttribute("first"), 1, 1) & " " & PitNode.GetAttribute("team"), 3, 0, "left") &
                                               Td(Format(sort(i), "0.000"), 0)
                             Else
@@ -410,7 +410,7 @@ Partial Module stuff
                     For i = 0 To 14 'place in order
                         PitNode = xmlBB.SelectSingleNode("/LEAGUEDATA/STATSDATA/PLAYERDATA/STATS[" & tempplayerorder(i) & "]")
                         If PitNode IsNot Nothing Then
-                            If TmGames(Stats(tempplayerorder(i), 401)) > 0 And Stats(tempplayerorder(i), 200 + j - 3) > 0 Then
+                            If TmGames(Stats(tempplayerorder(i), 401)) > 0 And Stats(tempplayerorder(i), 200 + j - 3) > 0 And sort(i) > 0 Then
                                 FldL(j, i) = TdLeft(PitNode.GetAttribute("last") & ", " & Mid(PitNode.GetAttribute("first"), 1, 1) & " " & PitNode.GetAttribute("team"), 3, 0, "left") &
                                           Td(sort(i), 0)
                             Else

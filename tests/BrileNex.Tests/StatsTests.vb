@@ -274,6 +274,28 @@ Public Class StatsTests
         Assert.All(html.Split({vbNewLine}, StringSplitOptions.None).Where(Function(r) r.StartsWith("<tr><td")), Sub(r) Assert.Equal(12, r.Split({"<td"}, StringSplitOptions.None).Length - 1))
     End Sub
 
+    ' League leaders (fielding) with the qualifier: a catcher with too few games behind the
+    ' plate (player 12) and an outfielder of the other league (player 14, team 41) are left out
+    ' of the first league's lists; player 14 leads only the second league's LF assists. With 14
+    ' players every one of them gets a row of the lists.
+    <Fact>
+    Public Sub FieldingLeadersLeaveOutUnqualifiedAndOtherLeaguePlayers()
+        NewLeague(Folder())
+        PlayerLast = 14
+        Dim s(PlayerLast, 401) As Short
+        Dim games(80) As Short
+        games(1) = 6 : games(41) = 6
+        s(12, 401) = 1 : s(12, 52) = 1 : s(12, 102) = 10 : s(12, 202) = 1
+        s(13, 401) = 1 : s(13, 52) = 5 : s(13, 102) = 9 : s(13, 302) = 1
+        s(14, 401) = 41 : s(14, 207) = 2
+
+        Dim html As String = stuff.DisplayLdFielding1(New ToolStripProgressBar, True, s, games)
+        Assert.Contains("L13, F AA</td><td>0.900</td>", html)
+        Assert.DoesNotContain("L12, F", html)
+        Assert.Single(html.Split({"L14, F"}, StringSplitOptions.None).Skip(1))
+        Assert.Contains("L14, F AA</td><td>2</td>", html)
+    End Sub
+
     ' Compare this team, pitching: the shaded row of actual statistics shows the passed balls
     ' of field 8 of the pitcher's fielding stats, not the walks of field 8 of his splits.
     <Fact>

@@ -526,6 +526,18 @@ Public Class StatsTests
         Assert.EndsWith("<td>.500</td><td>0</td>", stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c))
     End Sub
 
+    ' Mini box score, the totals branch (row -1): the team's triple down the line (33) counts in
+    ' the average.
+    <Fact>
+    Public Sub MiniBoxTotalsAverageCountsTripleDownTheLine()
+        OneGame("XGC")
+        Dim extra(2, 20) As String
+        Dim c(,) As Integer = CType(Array.CreateInstance(GetType(Integer), {2, 401}, {-1, 0}), Integer(,))
+        c(-1, 40) = 4 : c(-1, 19) = 1 : c(-1, 33) = 1
+
+        Assert.Contains("<TD>.500</TD>", stuff.XLSPlayerStatsConstructorMini2(1, 2, -1, extra, c))
+    End Sub
+
     ' Mini box score, 2B and 3B notes: a batter's one double (or triple) of the game shows his
     ' season total with both blocks of his season so far (23-29 and 123-129), as for two.
     <Fact>

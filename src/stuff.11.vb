@@ -96,11 +96,11 @@ Partial Module stuff
             If C(x, 34) = 1 Then txtExtra(Tm, 6) = txtExtra(Tm, 6) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " (" & (C(x, 34) + PosSeas(34)).ToString & ") "
             If C(x, 34) > 1 Then txtExtra(Tm, 6) = txtExtra(Tm, 6) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " " & C(x, 34).ToString.Trim() & "(" & (C(x, 34) + PosSeas(34)).ToString & ") "
 
-            If C(x, 36) = 1 Then txtExtra(Tm, 7) = txtExtra(Tm, 7) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " (" & (C(x, 36) + PosSeas(36)).ToString & ") "
-            If C(x, 36) > 1 Then txtExtra(Tm, 7) = txtExtra(Tm, 7) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " " & C(x, 36).ToString.Trim() & "(" & (C(x, 36) + PosSeas(36)).ToString & ") "
+            If C(x, 36) = 1 Then txtExtra(Tm, 7) = txtExtra(Tm, 7) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " (" & (C(x, 36) + PosSeas(36) + PosSeas(136)).ToString & ") "
+            If C(x, 36) > 1 Then txtExtra(Tm, 7) = txtExtra(Tm, 7) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " " & C(x, 36).ToString.Trim() & "(" & (C(x, 36) + PosSeas(36) + PosSeas(136)).ToString & ") "
 
-            If C(x, 60) = 1 Then txtExtra(Tm, 8) = txtExtra(Tm, 8) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " (" & (C(x, 60) + PosSeas(60)).ToString & ") "
-            If C(x, 60) > 1 Then txtExtra(Tm, 8) = txtExtra(Tm, 8) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " " & C(x, 60).ToString.Trim() & "(" & (C(x, 60) + PosSeas(60)).ToString & ") "
+            If C(x, 60) = 1 Then txtExtra(Tm, 8) = txtExtra(Tm, 8) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " (" & (C(x, 60) + PosSeas(60) + PosSeas(160)).ToString & ") "
+            If C(x, 60) > 1 Then txtExtra(Tm, 8) = txtExtra(Tm, 8) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " " & C(x, 60).ToString.Trim() & "(" & (C(x, 60) + PosSeas(60) + PosSeas(160)).ToString & ") "
 
             If C(x, 45) = 1 Then txtExtra(Tm, 9) = txtExtra(Tm, 9) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " (" & (C(x, 45) + PosSeas(45) + PosSeas(145)).ToString & ") "
             If C(x, 45) > 1 Then txtExtra(Tm, 9) = txtExtra(Tm, 9) & xmlBB.SelectSingleNode("/LEAGUEDATA/PLAYERDATA/PLAYER[" & x & "]").Attributes("last").InnerText.Trim & " " & C(x, 45).ToString.Trim() & "(" & (C(x, 45) + PosSeas(45) + PosSeas(145)).ToString & ") "

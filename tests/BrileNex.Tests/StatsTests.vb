@@ -555,6 +555,23 @@ Public Class StatsTests
         Assert.Equal("L14 (6) ", extra(1, 3))
     End Sub
 
+    ' Mini box score, SH and SF notes: the season total counts both blocks of the season so far
+    ' (36 and 136, 60 and 160), as the hitting editor's totals do.
+    <Fact>
+    Public Sub MiniBoxSacrificesShowSeasonTotalOfBothBlocks()
+        OneGame("XGC")
+        Dim team As XmlElement = xmlStats.SelectSingleNode("/STATSDATA/TEAMDATA[1]")
+        Add(team, "PLAYERS").InnerText = "14"
+        CType(team.LastChild, XmlElement).SetAttribute("stats", String.Join("~", Stats(36, 1, 136, 2, 60, 3, 160, 4)) & "~")
+        Dim extra(2, 20) As String
+        Dim c(PlayerLast, 400) As Integer
+        c(14, 40) = 4 : c(14, 36) = 1 : c(14, 60) = 2
+
+        stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c)
+        Assert.Equal("L14 (4) ", extra(1, 7))
+        Assert.Equal("L14 2(9) ", extra(1, 8))
+    End Sub
+
     ' The "Reset Stats" job below its confirmations: the steps of mnuResetStats_Click except
     ' ResetOriginalRosters (which asks two questions).
     <Fact>

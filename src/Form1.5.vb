@@ -225,11 +225,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnJumpTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnJumpTo.Click
-        ' The jump point is stored as a TODAY index, not a date. It is capped at 365 so the lookup
-        ' stays within the season records.
-        SchedCurrentRecord = CShort(Val(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "").Attributes("jump").InnerText.Trim))
+        ' The jump point is stored as a TODAY index, not a date. It is kept within 1 to 365 so the
+        ' lookup stays within the season records; a schedule with no jump day goes to day 1.
+        SchedCurrentRecord = CShort(Val(CType(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & ""), XmlElement).GetAttribute("jump")))
         If SchedCurrentRecord > 365 Then
             SchedCurrentRecord = 365
+        End If
+        If SchedCurrentRecord < 1 Then
+            SchedCurrentRecord = 1
         End If
         lblJumpDate.Text = xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & SchedCurrentRecord & "]").Attributes("THISDATE").InnerText.Trim
         Calendar1.SetDate(Date.Parse(lblJumpDate.Text))

@@ -542,6 +542,25 @@ Public Class MainTests
         Assert.Equal("1", u.SelectSingleNode("/USER/SETTINGS/UseAsPlayedSchedule").InnerText)
     End Sub
 
+    ' Jump To on the as-played schedule when it has no jump day, or day 0, goes to its first day.
+    <Fact>
+    Public Sub JumpToOnTheAsPlayedScheduleWithNoJumpDayGoesToDayOne()
+        Dim file As String = MakeLeague("Test League")
+        Dim x As XmlDocument = Saved(file)
+        Node(x, "/LEAGUEDATA/SCHEDDATAB").SetAttribute("jump", "0")
+        x.Save(file)
+        Dim f As Form1 = MainWindow()
+        OpenFromMenu(f, file)
+        f.rdoUseAsPlayedSched.Checked = True
+        Click(f, "btnJumpTo_Click", f.btnJumpTo)
+        Assert.Equal(1, SchedCurrentRecord)
+        Assert.Equal("1/1/1960", f.lblToday2.Text)
+        Node(xmlBB, "/LEAGUEDATA/SCHEDDATAB").RemoveAttribute("jump")
+        Click(f, "btnNextGame_Click", f.btnNextGame)
+        Click(f, "btnJumpTo_Click", f.btnJumpTo)
+        Assert.Equal(1, SchedCurrentRecord)
+    End Sub
+
     <Fact>
     Public Sub ScheduleButtonOpensTheScheduleModuleAndShowsTheScheduleAgain()
         Dim f As Form1 = Opened()

@@ -205,6 +205,9 @@ Partial Public Class Form1
     Private Sub picTeamPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picTeamPicture.Click
         Dim xAttrib As XmlElement
         Dim pictFile As String = ""
+        If TeamCurrentRecord < 1 Then
+            Exit Sub
+        End If
         OpenFileDialog1.InitialDirectory = FilePath & "Uniforms\"
         OpenFileDialog1.Filter = "Picture Files|*.PNG"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -386,6 +389,9 @@ Partial Public Class Form1
     Private Sub picTeamLogo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picTeamLogo.Click
         Dim xAttrib As XmlElement
         Dim pictFile As String = ""
+        If TeamCurrentRecord < 1 Then
+            Exit Sub
+        End If
 
         ' The folder is created so the dialog can open in it and the saved name can be trimmed
         ' against it.

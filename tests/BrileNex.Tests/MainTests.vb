@@ -290,6 +290,23 @@ Public Class MainTests
         Assert.False(f.mnuPasteTeam.Enabled)
     End Sub
 
+    ' With no team picked a uniform or logo picture has no team to go to: no file is asked for.
+    <Fact>
+    Public Sub UniformAndLogoPicturesWithNoTeamSelectedAskForNoFile()
+        Dim f As Form1 = Opened()
+        Dialogs.Shown.Clear()
+        For Each pic As String() In {({"Uniforms", "picTeamPicture_Click"}), ({"Logos", "picTeamLogo_Click"})}
+            Directory.CreateDirectory(Path.Combine(Dir, pic(0)))
+            Using b As New System.Drawing.Bitmap(2, 2)
+                b.Save(Path.Combine(Dir, pic(0), "cap.png"), System.Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Dialogs.Answers.Clear()
+            Answer("Open", Path.Combine(Dir, pic(0), "cap.png"))
+            Click(f, pic(1), f)
+        Next
+        Assert.Empty(Dialogs.Shown)
+    End Sub
+
     ' ---------------------------------------------------------------- imports
 
     ''' <summary>A second league file to import from: colours, alternate colours and weather set.</summary>

@@ -248,6 +248,10 @@ Partial Public Class Form1
         'after date, find the record
         Dim NextDate As Int16
         Dim TodayIndex As Int16 = 0
+        ' Text that is not a date matches no record, so nothing is saved.
+        If Not IsDate(txtStartDate.Text) Then
+            Exit Sub
+        End If
         ' A linear search for the TODAY record whose date matches the typed start date.
         For NextDate = 1 To 365
             If Date.Parse(xmlBB.SelectSingleNode("/LEAGUEDATA/" & SchedString & "/TODAY[" & NextDate & "]").Attributes("THISDATE").InnerText.Trim) = Date.Parse(txtStartDate.Text) Then

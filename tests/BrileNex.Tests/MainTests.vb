@@ -559,6 +559,15 @@ Public Class MainTests
         Assert.Equal("1", u.SelectSingleNode("/USER/SETTINGS/UseAsPlayedSchedule").InnerText)
     End Sub
 
+    ' Set Jump with text that is not a date in the date box saves nothing.
+    <Fact>
+    Public Sub SetJumpWithTextThatIsNoDateKeepsTheJumpDay()
+        Dim f As Form1 = Opened()
+        f.txtStartDate.Text = "Opening Day"
+        Click(f, "btnSetJumpToDate_Click", f.btnSetJumpToDate)
+        Assert.Equal("1", Node(Saved(), "/LEAGUEDATA/SCHEDDATA").GetAttribute("jump"))
+    End Sub
+
     ' Jump To on the as-played schedule when it has no jump day, or day 0, goes to its first day.
     <Fact>
     Public Sub JumpToOnTheAsPlayedScheduleWithNoJumpDayGoesToDayOne()

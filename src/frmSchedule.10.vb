@@ -147,10 +147,10 @@ Partial Public Class frmSchedule
             For i = 0 To 1
                 For g = 0 To 1
                     If i = 0 And CalArray(t, g, i) <> 0 Then
-                        rowTmp = TeamInitials(CalArray(t, g, 0)) & "<br>"
+                        rowTmp = If(GmsEntered, rowTmp, "") & TeamInitials(CalArray(t, g, 0)) & "<br>"
                         GmsEntered = True
                     ElseIf i = 1 And CalArray(t, g, i) <> 0 Then
-                        rowTmp = "@" & TeamInitials(CalArray(t, g, 1)) & "<br>"
+                        rowTmp = If(GmsEntered, rowTmp, "") & "@" & TeamInitials(CalArray(t, g, 1)) & "<br>"
                         GmsEntered = True
                     End If
                 Next g

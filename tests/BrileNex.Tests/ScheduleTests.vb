@@ -317,6 +317,19 @@ Public Class ScheduleTests
     End Sub
 
     <Fact>
+    Public Sub TeamCalendarShowsBothGamesOfADoubleheader()
+        LeagueWithGames()
+        PutGame(101, 2, 1)
+        stuff.SaveBBFile(xmlBB, BBFile)
+        Dim f As frmSchedule = Open(New frmSchedule)
+        f.lstTeams.SelectedIndex = 0
+        CallPrivate(f, "lstTeams_Click", f.lstTeams, EventArgs.Empty)
+        Dim page As String = IO.File.ReadAllText(Application.StartupPath & "\tmpCal.htm")
+        Assert.Contains("<b>10</b><br>@BE<br>", page)
+        Assert.Contains("<b>11</b><br>BE<br>BE<br>", page)
+    End Sub
+
+    <Fact>
     Public Sub AddAGameFromVisitorAndHome()
         LeagueWithGames()
         Dim f As frmSchedule = Open(New frmSchedule)

@@ -538,38 +538,21 @@ Public Class StatsTests
         Assert.Contains("<TD>.500</TD>", stuff.XLSPlayerStatsConstructorMini2(1, 2, -1, extra, c))
     End Sub
 
-    ' Mini box score, 2B and 3B notes: a batter's one double (or triple) of the game shows his
-    ' season total with both blocks of his season so far (23-29 and 123-129), as for two.
+    ' Mini box score, 2B, 3B, SH and SF notes: a batter's season total counts both blocks of his
+    ' season so far (23-29 and 123-129, 33-39 and 133-139, 36 and 136, 60 and 160), for one as
+    ' for several, as the hitting editor's totals do.
     <Fact>
-    Public Sub MiniBoxOneDoubleShowsSeasonTotalOfBothBlocks()
+    Public Sub MiniBoxNotesShowSeasonTotalOfBothBlocks()
         OneGame("XGC")
         Dim team As XmlElement = xmlStats.SelectSingleNode("/STATSDATA/TEAMDATA[1]")
         Add(team, "PLAYERS").InnerText = "14"
-        CType(team.LastChild, XmlElement).SetAttribute("stats", String.Join("~", Stats(23, 3, 123, 2, 33, 1, 135, 4)) & "~")
+        CType(team.LastChild, XmlElement).SetAttribute("stats", String.Join("~", Stats(23, 3, 123, 2, 33, 1, 135, 4, 36, 1, 136, 2, 60, 3, 160, 4)) & "~")
         Dim extra(2, 20) As String
         Dim c(PlayerLast, 400) As Integer
-        c(14, 40) = 4 : c(14, 23) = 1 : c(14, 35) = 1
+        c(14, 40) = 4 : c(14, 23) = 1 : c(14, 35) = 1 : c(14, 36) = 1 : c(14, 60) = 2
 
         stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c)
-        Assert.Equal("L14 (6) ", extra(1, 2))
-        Assert.Equal("L14 (6) ", extra(1, 3))
-    End Sub
-
-    ' Mini box score, SH and SF notes: the season total counts both blocks of the season so far
-    ' (36 and 136, 60 and 160), as the hitting editor's totals do.
-    <Fact>
-    Public Sub MiniBoxSacrificesShowSeasonTotalOfBothBlocks()
-        OneGame("XGC")
-        Dim team As XmlElement = xmlStats.SelectSingleNode("/STATSDATA/TEAMDATA[1]")
-        Add(team, "PLAYERS").InnerText = "14"
-        CType(team.LastChild, XmlElement).SetAttribute("stats", String.Join("~", Stats(36, 1, 136, 2, 60, 3, 160, 4)) & "~")
-        Dim extra(2, 20) As String
-        Dim c(PlayerLast, 400) As Integer
-        c(14, 40) = 4 : c(14, 36) = 1 : c(14, 60) = 2
-
-        stuff.XLSPlayerStatsConstructorMini2(1, 2, 14, extra, c)
-        Assert.Equal("L14 (4) ", extra(1, 7))
-        Assert.Equal("L14 2(9) ", extra(1, 8))
+        Assert.Equal({"L14 (6) ", "L14 (6) ", "L14 (4) ", "L14 2(9) "}, {extra(1, 2), extra(1, 3), extra(1, 7), extra(1, 8)})
     End Sub
 
     ' The "Reset Stats" job below its confirmations: the steps of mnuResetStats_Click except
